@@ -1,0 +1,120 @@
+Imports System.Net.Http
+Imports System.IO
+Namespace clever_FFmpeg_GUI
+Public Class Update_me
+    Private my_OS, last_rel As String
+    Private OS_aut As Integer = 0
+    Private DL_fn As String
+    Private Sub Update_me_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.BackColor = bg_color_code
+        Me.ControlBox = False
+        Start_controls()
+    End Sub
+    Private Sub Start_controls()
+        my_OS = My.Computer.Info.OSFullName
+        last_rel = CL_Settings.last_release
+        If Not String.IsNullOrEmpty(last_rel) Then
+            RadioButton1.Text = "Update to v" & last_rel
+            RadioButton1.Checked = True
+        End If
+    End Sub
+    Private Sub End_controls()
+        If RadioButton2.Checked = True Then
+            CL_Settings.no_update = 1
+        End If
+    End Sub
+    Private Sub Aut_update()
+        Dim ap_name As String = """" & "clever FFmpeg GUI.exe" & """"
+        Dim ap_path As String = """" & Path.Combine(appPath, "clever FFmpeg GUI.exe") & """"
+        Dim zip_path As String = Path.Combine(appPath, DL_fn)
+        Dim WTxt As StreamWriter
+        WTxt = My.Computer.FileSystem.OpenTextFileWriter("Updater.bat", False)
+        WTxt.BaseStream.SetLength(0)
+        WTxt.WriteLine("@ clever FFmpeg Updater")
+        WTxt.WriteLine("")
+        WTxt.WriteLine("taskkill /im " & ap_name)
+        WTxt.WriteLine("del " & ap_path)
+        WTxt.WriteLine("start /wait tar -xf " & """" & zip_path & """" & " " & ap_name)
+        WTxt.WriteLine("del " & """" & Path.Combine(appPath, "*.zip") & """")
+        WTxt.WriteLine("start """" /b " & ap_path)
+        WTxt.WriteLine("exit")
+        WTxt.Close()
+        App_stop()
+    End Sub
+    Private Sub How_to()
+        Select Case True
+            Case my_OS.Contains("10"), my_OS.Contains("11"), my_OS.Contains("12")
+                Label3.Text = "An automatic update will be done."
+                OS_aut = 1
+            Case Else
+                Label3.Text = "If you click OK, app folder" & vbLf &
+                  " is opened in a new Explorer Window." & vbLf &
+                  "The app is closed." & vbLf &
+                  "Open the zip file in the new Window," & vbLf &
+                 "extract clever FFmpeg-GUI.exe and" & vbLf &
+                 "replace the existing one."
+
+
+        End Select
+    End Sub
+    Private Sub Old_os()
+        Call Shell("explorer " & appPath, AppWinStyle.NormalFocus)
+        App_stop()
+    End Sub
+    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
+        How_to()
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
+        Label3.Text = "No update will be done."
+    End Sub
+
+    Private Async Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        End_controls()
+        If Me.RadioButton2.Checked = True Then
+            Me.Dispose()
+            Exit Sub
+        End If
+        Await DL_file()
+        If Me.IsDisposed Then
+            Exit Sub
+        End If
+        If OS_aut = 1 Then
+            Aut_update()
+        Else
+            Old_os()
+        End If
+    End Sub
+
+    Private appPath As String = My.Application.Info.DirectoryPath
+    Private Async Function DL_file() As Task
+        If last_rel.Trim.Length = 5 Then
+            Dim LR_str As String = last_rel
+            DL_fn = "clever_ffmpeg_gui_" & LR_str.Split(".")(0) & LR_str.Split(".")(1) & LR_str.Split(".")(2) & ".zip"
+        Else
+            DL_fn = "clever_ffmpeg_gui_newest_beta.zip"
+        End If
+        Try
+            Dim url_str As String = "https://files.example/u/100000/" & DL_fn & "?" & Path.Combine(appPath, DL_fn)
+            Dim urlP As String = url_str.Split("?"c)(0)
+            Dim savePath As String = url_str.Split("?"c)(1)
+            Dim client As HttpClient = New HttpClient()
+            Using httpresult As HttpResponseMessage = Await client.GetAsync(urlP, HttpCompletionOption.ResponseHeadersRead)
+                httpresult.EnsureSuccessStatusCode()
+                Using contentStream = Await httpresult.Content.ReadAsStreamAsync(),
+                                       fileStream = New FileStream(savePath, FileMode.Create, FileAccess.Write, FileShare.None)
+                    Await contentStream.CopyToAsync(fileStream)
+                End Using
+            End Using
+        Catch ex As Exception
+            msbx_info = "The server is not reachable." & vbLf &
+                            "The update can't be done." & vbLf &
+                            "Retry later." & "~Server not reachable!~1"
+            Show_msbx(msbx_cf)
+            CL_Settings.Dispose()
+            Me.Dispose()
+        End Try
+
+    End Function
+End Class
+End Namespace
