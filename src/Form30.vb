@@ -132,8 +132,8 @@ Public Class Form30
         If CheckBox2.Checked = True Then
             If Form4.af3.Contains("loudnorm") = False Then
                 Module1.form_pos = Me.Left & "?" & Me.Top
-                Form20.ShowDialog(Me)
-                Do Until Form20.Visible = False : Loop
+                LN_set.ShowDialog(Me)
+                Do Until LN_set.Visible = False : Loop
                 ' Loud_norm is "pass?I?LRA?TP". Pass "1" with "1?-16?11?-1.5" gives
                 ' "loudnorm=I=-16:LRA=11:TP=-1.5,". Any pass other than 1 or 2 leaves af3
                 ' unchanged.
@@ -175,8 +175,8 @@ Public Class Form30
         If CheckBox3.Checked = True Then
             If Form4.af3.Contains("speechnorm") = False Then
                 Module1.form_pos = Me.Left & "?" & Me.Top
-                Form32.ShowDialog(Me)
-                Do Until Form32.Visible = False : Loop
+                Sn_set.ShowDialog(Me)
+                Do Until Sn_set.Visible = False : Loop
                 ' af3 is not changed here; only the summary slot is set once the dialog closes.
                 Form4.array1(3) = selected
                 Lb13_disp_check()
@@ -205,8 +205,8 @@ Public Class Form30
         If CheckBox4.Checked = True Then
             If Form4.af3.Contains("compand") = False Then
                 Module1.form_pos = Me.Left & "?" & Me.Top
-                Form33.ShowDialog(Me)
-                Do Until Form33.Visible = False : Loop
+                Comp_set.ShowDialog(Me)
+                Do Until Comp_set.Visible = False : Loop
                 Form4.array1(4) = selected
                 Lb13_disp_check()
             End If

@@ -26,7 +26,7 @@ Public Class Form42
         End If
         Replace_ch()
         ' "?" ends each entry, and commas become dots, so 0,4 reads as 0.4.
-        Form18.customs &= TextBox1.Text.Replace(",", ".").Trim & "?"
+        Ch_remap.customs &= TextBox1.Text.Replace(",", ".").Trim & "?"
         Me.Dispose()
     End Sub
 
@@ -42,7 +42,7 @@ Public Class Form42
         End Select
 
         ' active_ch is 1-based, hence the -1 when indexing the "?"-separated layout names.
-        Label1.Text = "Set for channel " + Form18.active_ch.ToString + " - " + ch_comp.Split("?")(Form18.active_ch - 1)
+        Label1.Text = "Set for channel " + Ch_remap.active_ch.ToString + " - " + ch_comp.Split("?")(Ch_remap.active_ch - 1)
         TextBox1.Text = "c1"
     End Sub
 
