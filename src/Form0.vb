@@ -181,7 +181,9 @@ Public Class Form0
         ' The form is minimized and hidden from the taskbar instead of closed, because closing it
         ' runs FormClosing, which exits the application.
         WindowState = FormWindowState.Minimized
-        ShowInTaskbar = False
+        ' Taken off the taskbar once Load has ended: a new window handle made inside Load hangs
+        ' Mono's X11 driver.
+        BeginInvoke(Sub() ShowInTaskbar = False)
     End Sub
 
     Private Sub FFmpeg_locate() 'Yes, it is missing, go down that tree

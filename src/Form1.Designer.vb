@@ -1,0 +1,143 @@
+Namespace clever_FFmpeg_GUI
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.GroupBox10.SuspendLayout()
+        Me.FlowLayoutPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label20
+        '
+        Me.Label20.ForeColor = System.Drawing.Color.White
+        Me.Label20.Location = New System.Drawing.Point(12, 20)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(500, 13)
+        Me.Label20.Text = "Source file:"
+        '
+        'GroupBox10
+        '
+        Me.GroupBox10.Controls.Add(Me.Label40)
+        Me.GroupBox10.Controls.Add(Me.Label41)
+        Me.GroupBox10.Controls.Add(Me.Label42)
+        Me.GroupBox10.Controls.Add(Me.Label43)
+        Me.GroupBox10.Controls.Add(Me.Label22)
+        Me.GroupBox10.Controls.Add(Me.Label44)
+        Me.GroupBox10.ForeColor = System.Drawing.Color.White
+        Me.GroupBox10.Location = New System.Drawing.Point(12, 44)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(212, 72)
+        Me.GroupBox10.TabStop = False
+        '
+        'Label40
+        '
+        Me.Label40.Location = New System.Drawing.Point(14, 16)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(108, 13)
+        Me.Label40.Text = "Duration"
+        '
+        'Label41
+        '
+        Me.Label41.Location = New System.Drawing.Point(128, 16)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(75, 13)
+        Me.Label41.Text = "FPS"
+        '
+        'Label42
+        '
+        Me.Label42.Location = New System.Drawing.Point(128, 32)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(75, 13)
+        Me.Label42.Text = "Resolution"
+        '
+        'Label43
+        '
+        Me.Label43.Location = New System.Drawing.Point(14, 32)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(108, 13)
+        Me.Label43.Text = "Scan Type"
+        '
+        'Label22
+        '
+        Me.Label22.Location = New System.Drawing.Point(14, 48)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(108, 13)
+        Me.Label22.Text = "Offset"
+        '
+        'Label44
+        '
+        Me.Label44.Location = New System.Drawing.Point(128, 48)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(75, 13)
+        Me.Label44.Text = "Value"
+        '
+        'FlowLayoutPanel1
+        '
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
+        Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
+        Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(115, 30)
+        Me.Button1.Text = "New Source"
+        '
+        'Form1
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(524, 242)
+        Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.GroupBox10)
+        Me.Controls.Add(Me.FlowLayoutPanel1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = My.Resources.Resources.icon
+        Me.MaximizeBox = False
+        Me.Name = "Form1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.GroupBox10.ResumeLayout(False)
+        Me.FlowLayoutPanel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents Label20 As Label
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents Label40 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label43 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label44 As Label
+    Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
+    Friend WithEvents Button1 As Button
+End Class
+End Namespace
