@@ -15,6 +15,8 @@ Public Class Ch_remap
             active_ch = i
             Chl_cs.ShowDialog(Me)
         Next
+        ' Chl_cs disposes itself, which on Mono leaves this dialog disabled
+        Me.Enabled = True
         Label1.Text = ""
         For i As Integer = 0 To customs.Split("?"c).Length - 2
             Label1.Text &= "Channel " & (i + 1) & " <- " & customs.Split("?"c)(i) & vbCrLf

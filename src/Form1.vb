@@ -53,5 +53,9 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Open_screen(Form2)
     End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Open_screen(Form4)
+    End Sub
 End Class
 End Namespace
