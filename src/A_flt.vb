@@ -9,6 +9,11 @@ Public Class A_flt
         Start_controls()
     End Sub
 
+    ' Mono disables every other form while a dialog is modal; the filter dialogs click Button3.
+    Private Sub A_flt_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+        If Not Enabled Then Enabled = True
+    End Sub
+
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         End_controls()
         Me.Dispose()

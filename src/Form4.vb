@@ -100,26 +100,26 @@ Public Class Form4
         aborted_text = "Audio encoding aborted."
         aborted = 1
     End Sub
-    ' The dialogs end by disposing or hiding themselves, which on Mono leaves their owner
-    ' disabled, so Form4 enables itself again when one returns.
+    ' Mono disables every other form while a dialog is modal and, when the dialog disposes or
+    ' hides itself, does not enable them again.
+    Private Sub Form4_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+        If Not Enabled Then Enabled = True
+    End Sub
+    ' A_flt is closed by the filter dialogs it opens, so it is not modal itself.
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
-        A_flt.ShowDialog(Me)
-        Me.Enabled = True
+        A_flt.Show(Me)
     End Sub
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         A_extra.ShowDialog(Me)
-        Me.Enabled = True
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Downmix.ShowDialog(Me)
-        Me.Enabled = True
         Ch_count()
     End Sub
     Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         ' A new remap starts from a fresh dialog
         Ch_remap.Dispose()
         Ch_remap.ShowDialog(Me)
-        Me.Enabled = True
     End Sub
     ' The gain found by the volume detection becomes the volume
     Public Sub Vol_det()

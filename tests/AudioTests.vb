@@ -56,15 +56,10 @@ Public Class AudioTests
 
     ''' <summary>Start on Form4; the job ends on Form1. Returns the file written.</summary>
     Private Function Encode() As String
-        Dim target As String = Ui.Get(Function() output1)
         Ui.Post(Sub() My.Forms.Form4.Button1.PerformClick())
-        Try
-            Ui.WaitFor(Function() My.Forms.Form1.Visible)
-        Catch ex As Exception
-            Console.WriteLine("DBG " & Ui.Get(Function() My.Forms.Form4.Label3.Text & "|" & My.Forms.Form4.not_allwd & My.Forms.Form4.Button1.Visible & My.Forms.Form4.Enabled & My.Forms.Form4.Button1.CanSelect & audio_codec & "|" & audio_channels & "|" & My.Forms.Form4.Label23.Text & "|" & target & "|" & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & f.Visible))))
-            Throw
-        End Try
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
         Assert.Contains(Ui.Messages, Function(m) m.Contains("Done!"))
+        Dim target As String = Ui.Get(Function() output1)
         Assert.True(File.Exists(target), target)
         Return target
     End Function
