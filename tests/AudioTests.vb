@@ -32,8 +32,9 @@ Public Class AudioTests
     End Sub
 
     ''' <summary>Each dialog named in steps gets its step once, when no dialog of its own is open.</summary>
+    Private done As New HashSet(Of Form)
     Private Sub On_dialogs(steps As Dictionary(Of String, Action(Of Form)))
-        Dim done As New HashSet(Of Form)
+        done.Clear()
         Ui.Dialogs = Sub(f)
                          If steps.ContainsKey(f.Name) AndAlso f.Visible AndAlso Not done.Contains(f) AndAlso
                             Not Application.OpenForms.Cast(Of Form).Any(Function(o) o.Owner Is f AndAlso o.Visible) Then
@@ -147,7 +148,10 @@ Public Class AudioTests
                                   Ctl(Of TextBox)(f, "TextBox1").Text = {"c2", "c1", "0.5*c3+0.5*c4"}(My.Forms.Ch_remap.active_ch - 1)
                                   Ctl(Of Button)(f, "Button1").PerformClick()
                               End Sub},
-                   {"Ch_remap", Sub(f) Ctl(Of Button)(f, "Button1").PerformClick()}})
+                   {"Ch_remap", Sub(f)
+                                    ' OK once every channel is set
+                                    If Ctl(Of Label)(f, "Label1").Text = "" Then done.Remove(f) Else Ctl(Of Button)(f, "Button1").PerformClick()
+                                End Sub}})
         Dialog_from_form4("Button3", "Downmix")
         Ui.Run(Sub() My.Forms.Form4.DomainUpDown3.SelectedItem = "3")
         Dialog_from_form4("Button13", "Ch_remap")
@@ -188,7 +192,8 @@ Public Class AudioTests
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
                    {"A_extra", Sub(f) Ctl(Of Button)(f, "Button1").PerformClick()}})
         Ui.Post(Sub() My.Forms.Form4.Button8.PerformClick())
-        Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("spectrogram")) AndAlso My.Forms.Form4.Button8.Visible)
+        ' ffmpeg 5.1 takes about a minute for a 1280x720 spectrum picture
+        Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("spectrogram")) AndAlso My.Forms.Form4.Button8.Visible, 400)
         Assert.True(File.Exists(Path.Combine(Ui.Work, "audio_src_spectrogram.jpg")))
     End Sub
 
