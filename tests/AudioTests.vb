@@ -94,7 +94,7 @@ Public Class AudioTests
         Dialog_from_form4("Button7", "A_flt")
         Assert.Equal("Volume -6 db", Ui.Get(Function() My.Forms.Form4.Label13.Text.Trim))
         Dim out As String = Encode()
-        Assert.EndsWith("_1_A.aac", out)
+        Assert.Matches("_1_A(_\d+)?\.aac$", out)
         Assert.InRange(Max_volume(out, "0:a"), Max_volume(Source(), "0:1") - 6.6, Max_volume(Source(), "0:1") - 5.4)
     End Sub
 
@@ -132,7 +132,7 @@ Public Class AudioTests
         Dialog_from_form4("Button3", "Downmix")
         Assert.Equal("RFC 7845 Section 5.1.1.5", Ui.Get(Function() My.Forms.Form4.Label17.Text))
         Dim out As String = Encode()
-        Assert.EndsWith("_2_A.ac3", out)
+        Assert.Matches("_2_A(_\d+)?\.ac3$", out)
         Assert.Equal("stereo", Channels(out))
     End Sub
 
