@@ -28,6 +28,8 @@ Partial Class Form1
         Me.Label44 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button38 = New System.Windows.Forms.Button()
+        Me.Button39 = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -99,6 +101,8 @@ Partial Class Form1
         'FlowLayoutPanel1
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button38)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button39)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -109,6 +113,20 @@ Partial Class Form1
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(115, 30)
         Me.Button1.Text = "New Source"
+        '
+        'Button38
+        '
+        Me.Button38.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button38.Name = "Button38"
+        Me.Button38.Size = New System.Drawing.Size(115, 30)
+        Me.Button38.Text = "Batch Tasks"
+        '
+        'Button39
+        '
+        Me.Button39.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button39.Name = "Button39"
+        Me.Button39.Size = New System.Drawing.Size(115, 30)
+        Me.Button39.Text = "Scan for Errors"
         '
         'Form1
         '
@@ -139,5 +157,7 @@ Partial Class Form1
     Friend WithEvents Label44 As Label
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Button1 As Button
+    Friend WithEvents Button38 As Button
+    Friend WithEvents Button39 As Button
 End Class
 End Namespace

@@ -53,5 +53,15 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Open_screen(Form2)
     End Sub
+
+    Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button38.Click
+        batch_sfe = 0
+        Open_screen(Form38)
+    End Sub
+
+    Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
+        batch_sfe = 1
+        Open_screen(Form38)
+    End Sub
 End Class
 End Namespace

@@ -25,12 +25,15 @@ Public Class Form38
     ''' PowerSaveOn must run after every batch, or sleep stays blocked.
     ''' </summary>
     Private Function PowerSaveOff()
+        ' kernel32 exists only on Windows.
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Return Nothing
         Return SetThreadExecutionState(EXECUTION_STATE.ES_SYSTEM_REQUIRED Or EXECUTION_STATE.ES_DISPLAY_REQUIRED Or EXECUTION_STATE.ES_CONTINUOUS)
     End Function
     ''' <summary>
     ''' ES_CONTINUOUS on its own clears the system and display flags set by PowerSaveOff.
     ''' </summary>
     Private Function PowerSaveOn() As EXECUTION_STATE
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Return Nothing
         Return SetThreadExecutionState(EXECUTION_STATE.ES_CONTINUOUS)
     End Function
     ''' <summary>
@@ -182,7 +185,8 @@ Public Class Form38
             DataGridView1(4, dgv_counter).Value = BT_open_obj(dgv_counter).Split("?")(2)
             DataGridView1(5, dgv_counter).Value = BT_open_obj(dgv_counter).Split("?")(3)
             DataGridView1(6, dgv_counter).Value = BT_open_obj(dgv_counter).Split("?")(4)
-            DataGridView1(7, dgv_counter).Value = BT_open_obj(dgv_counter).Split("?")(5)
+            DataGridView1(7, dgv_counter).Value = BT_open_obj(dgv_counter).Split("?")(6)
+            DataGridView1(10, dgv_counter).Value = BT_open_obj(dgv_counter).Split("?")(5)
         Next
         Label4.Show()
         Streams_selected_count()
@@ -432,6 +436,10 @@ Public Class Form38
         If batch_sfe = 1 Then
             batch0_cmd = "Scan for errors:"
             Label7.Show()
+        ElseIf DataGridView1.Rows.Count = 0 Then
+            ' No task 0 to copy: drops are refused.
+            D_and_D = 0
+            Label7.Hide()
         Else
             batch0_cmd = DataGridView1(2, 0).Value
             If batch0_cmd.Substring(0, 11) = "Stream cut:" Then
