@@ -5,6 +5,13 @@ Imports System.Reflection
 ''' run and aborted, a dropped clip copies task 0, and clips are scanned for errors.
 ''' </summary>
 Public Class BatchTests
+    Implements IDisposable
+
+    ' The next test starts with no screen open.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() Dispose_open_forms(""))
+    End Sub
+
     ''' <summary>A task record as the producers write it (formats.md).</summary>
     Private Shared Function Task(action As String, src As String, args As String, out As String, mux As String, Optional cut As String = "") As String
         Return action & "?" & src & "?2000?" & args & "?" & Path.Combine(Ui.Work, out) & "?" & mux & "?" & cut
@@ -94,7 +101,6 @@ Public Class BatchTests
         Assert.False(File.Exists(Path.Combine(Ui.Work, "abort_remux.mkv")))
         Assert.Equal({slow}, Ui.Get(Function() BT_open_obj.ToArray()))
         Assert.Equal(1, Ui.Get(Function() My.Forms.Form38.DataGridView1.Rows.Count))
-        Ui.Run(Sub() My.Forms.Form38.Button6.PerformClick())
     End Sub
 
     <Fact>
@@ -135,7 +141,5 @@ Public Class BatchTests
         Assert.False(Ui.Get(Function() My.Forms.Form38.Button4.Visible))
         Drop(Path.Combine(Ui.Work, "batch_src.mkv"))
         Assert.Empty(BT_open_obj)
-        Ui.Run(Sub() My.Forms.Form38.Button6.PerformClick())
-        Ui.WaitFor(Function() My.Forms.Form1.Visible)
     End Sub
 End Class
