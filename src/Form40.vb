@@ -27,8 +27,8 @@ Public Class Form40
         active_form = Me.Name
         caller = 40
         Label26.Text = Show_d(change_destination)
-        If HDR_type_label <> "" Then
-            Label24.Text = HDR_type_label
+        If HDR_type <> "" Then
+            Label24.Text = HDR_type
             Label24.Show()
         End If
         Button4.Hide()
@@ -144,7 +144,7 @@ Public Class Form40
                         DataGridView1(7, ix).Value = ast.Attachment_fn
                     End If
                 ' Chapter rows show no codec.
-                Case GetType(Chapters_form)
+                Case GetType(Chapters)
                     DataGridView1(3, ix).Value = ""
             End Select
         Next
