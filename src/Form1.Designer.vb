@@ -28,6 +28,9 @@ Partial Class Form1
         Me.Label44 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.Button40 = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -99,6 +102,9 @@ Partial Class Form1
         'FlowLayoutPanel1
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -109,6 +115,27 @@ Partial Class Form1
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(115, 30)
         Me.Button1.Text = "New Source"
+        '
+        'Button8
+        '
+        Me.Button8.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(115, 30)
+        Me.Button8.Text = "Video Cut"
+        '
+        'Button9
+        '
+        Me.Button9.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(115, 30)
+        Me.Button9.Text = "Join Videos"
+        '
+        'Button40
+        '
+        Me.Button40.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button40.Name = "Button40"
+        Me.Button40.Size = New System.Drawing.Size(115, 30)
+        Me.Button40.Text = "Extract Streams"
         '
         'Form1
         '
@@ -139,5 +166,8 @@ Partial Class Form1
     Friend WithEvents Label44 As Label
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Button1 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button40 As Button
 End Class
 End Namespace

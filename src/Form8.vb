@@ -229,7 +229,7 @@ Public Class Form8
                                     ' TimeSpan.ToString drops the fraction when it is zero, so
                                     ' ".000" is appended to guarantee a dot. Substring(k - 8, 12)
                                     ' then keeps hh:mm:ss.fff.
-                                    Dim j = TimeSpan.FromMilliseconds(CDbl(hms.Substring(k - 6, 10))).ToString & ".000"
+                                    Dim j = TimeSpan.FromSeconds(CDbl(hms.Substring(k - 6, 10))).ToString & ".000"
                                     k = j.IndexOf(".")
                                     j = j.Substring(k - 8, 12)
                                     ' 2 stops the TextChanged handlers from calling Kf_hide when
@@ -273,7 +273,7 @@ Public Class Form8
                                 If t1 <> -1 Then
                                     Dim hms = "000000" & ary(f).Substring(2, t1 - 1)
                                     Dim k = hms.IndexOf(".")
-                                    Dim j = TimeSpan.FromMilliseconds(CDbl(hms.Substring(k - 6, 10))).ToString & ".000"
+                                    Dim j = TimeSpan.FromSeconds(CDbl(hms.Substring(k - 6, 10))).ToString & ".000"
                                     k = j.IndexOf(".")
                                     j = j.Substring(k - 8, 12)
                                     [switch] = 2

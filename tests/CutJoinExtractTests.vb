@@ -1,0 +1,103 @@
+''' <summary>
+''' Cut (Form8), join (Form9) and extract (Form40 with Vs_ext), each opened from Form1's button.
+''' </summary>
+Public Class CutJoinExtractTests
+    Private Shared Function Duration(file As String) As Double
+        Dim p = Process.Start(New ProcessStartInfo("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim d As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return Val(d)
+    End Function
+
+    Private Shared Sub Open_cut(clip As String, start As String, [end] As String)
+        Ui.Select_source(clip)
+        Ui.Run(Sub()
+                   My.Forms.Form1.Button8.PerformClick()
+                   My.Forms.Form8.MaskedTextBox1.Text = start
+                   My.Forms.Form8.MaskedTextBox2.Text = [end]
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Cut_finds_the_keyframe_previews_and_copies_the_part()
+        Dim clip = Ui.Make_clip("cut_src.mp4", "-f lavfi -i testsrc=size=320x240:rate=25:duration=4 -c:v libx264 -g 25")
+        Open_cut(clip, "00:00:01.500", "00:00:02.500")
+        Ui.Run(Sub()
+                   My.Forms.Form8.CheckBox1.Checked = True
+                   My.Forms.Form8.Button3.PerformClick()
+               End Sub)
+        ' Keyframes stand at 1 s and 3 s: the start moves to the P frame after the first, the end
+        ' to the P frame before the second.
+        Assert.Equal({"1.000", "3.000", "00:00:01.160", "00:00:02.960"}, Ui.Get(Function() {My.Forms.Form8.TextBox14.Text, My.Forms.Form8.TextBox23.Text, My.Forms.Form8.MaskedTextBox1.Text, My.Forms.Form8.MaskedTextBox2.Text}))
+        ' The preview blocks the screen until ffplay ends; the notice stands meanwhile.
+        Ui.Post(Sub() My.Forms.Form8.Button4.PerformClick())
+        Dim until = Now.AddSeconds(20)
+        Do While ProcessId1 = 0 AndAlso Now < until
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.Single(Application.OpenForms.OfType(Of Form13)())
+        Process.GetProcessById(ProcessId1).Kill()
+        Ui.WaitFor(Function() My.Forms.Form8.Button4.Visible AndAlso Not Application.OpenForms.OfType(Of Form13)().Any())
+        Ui.Post(Sub() My.Forms.Form8.Button2.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Assert.Contains("Video Cut: Done!", Ui.Messages)
+        Assert.InRange(Duration(Path.Combine(Ui.Work, "cut_src_cutted.mp4")), 1.7, 2.0)
+    End Sub
+
+    <Fact>
+    Public Sub Cut_refuses_a_start_after_the_end()
+        Dim clip = Ui.Make_clip("cut_bad.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
+        Open_cut(clip, "00:00:01.500", "00:00:01.000")
+        Ui.Post(Sub() My.Forms.Form8.Button3.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form8.Button3.Visible)
+        Assert.Contains("Selected Times Error!: Starttime >= Endtime.", Ui.Messages)
+        Assert.False(Ui.Get(Function() My.Forms.Form8.Button2.Visible))
+        Ui.Run(Sub() My.Forms.Form8.Button6.PerformClick())
+        Assert.True(Ui.Get(Function() My.Forms.Form1.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub Join_puts_the_dropped_file_after_the_source()
+        Dim a = Ui.Make_clip("join_a.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=1 -c:v mpeg4")
+        Dim b = Ui.Make_clip("join_b.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
+        Ui.Select_source(a)
+        Ui.Run(Sub()
+                   My.Forms.Form1.Button9.PerformClick()
+                   Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {b}), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)
+                   GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(My.Forms.Form9, {drop})
+               End Sub)
+        Ui.Post(Sub() My.Forms.Form9.Button2.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Assert.Contains("Join Video: Done!", Ui.Messages)
+        Assert.InRange(Duration(Path.Combine(Ui.Work, "join_a_joined.mkv")), 2.9, 3.1)
+        Assert.False(File.Exists(Path.Combine(Ui.Work, "vidlist.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub Extract_writes_each_stream_and_the_chapters()
+        Ui.Start()
+        File.WriteAllText(Path.Combine(Ui.Work, "ex.srt"), "1" & vbLf & "00:00:00,500 --> 00:00:01,500" & vbLf & "Hello" & vbLf)
+        File.WriteAllText(Path.Combine(Ui.Work, "ex_meta.txt"), ";FFMETADATA1" & vbLf & "[CHAPTER]" & vbLf & "TIMEBASE=1/1000" & vbLf & "START=0" & vbLf & "END=1000" & vbLf & "title=One" & vbLf)
+        Dim clip = Ui.Make_clip("ex_src.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -f lavfi -i sine=duration=2 -i """ & Path.Combine(Ui.Work, "ex.srt") & """ -i """ & Path.Combine(Ui.Work, "ex_meta.txt") & """ -map 0 -map 1 -map 2 -map_chapters 3 -c:v libx264 -c:a aac -c:s srt -metadata:s:a:0 language=eng")
+        Ui.Select_source(clip)
+        ' Vs_ext asks how the h264 stream is kept: as a raw stream.
+        Ui.Dialogs = Sub(f)
+                         If TypeOf f Is Vs_ext Then
+                             DirectCast(f, Vs_ext).RadioButton2.Checked = True
+                             DirectCast(f, Vs_ext).Button3.PerformClick()
+                         End If
+                     End Sub
+        Try
+            Ui.Run(Sub() My.Forms.Form1.Button40.PerformClick())
+            Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
+            Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Finally
+            Ui.Dialogs = Nothing
+        End Try
+        Dim names = {"ex_src_0.h264", "ex_src_1.eng.aac", "ex_src_2.srt", "ex_src_chapters.txt"}
+        Assert.All(names, Sub(n) Assert.True(New FileInfo(Path.Combine(Ui.Work, n)).Length > 0, n))
+        Assert.Contains("title=One", File.ReadAllText(Path.Combine(Ui.Work, "ex_src_chapters.txt")))
+        Assert.Equal(99, caller)
+        Assert.Equal(4, Streams_wf_obj.Count)
+    End Sub
+End Class
