@@ -2,6 +2,13 @@
 ''' Cut (Form8), join (Form9) and extract (Form40 with Vs_ext), each opened from Form1's button.
 ''' </summary>
 Public Class CutJoinExtractTests
+    Implements IDisposable
+
+    ' Each job ends on the main screen; the next source is chosen from there, as the user does.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() If My.Forms.Form1.Visible Then My.Forms.Form1.Button1.PerformClick())
+    End Sub
+
     Private Shared Function Duration(file As String) As Double
         Dim p = Process.Start(New ProcessStartInfo("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & file & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim d As String = p.StandardOutput.ReadToEnd()
@@ -57,6 +64,20 @@ Public Class CutJoinExtractTests
     End Sub
 
     <Fact>
+    Public Sub Abort_stops_the_cut_and_removes_its_output()
+        Dim clip = Ui.Make_clip("cut_ab.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
+        Open_cut(clip, "00:00:00.000", "00:00:01.000")
+        Ui.Run(Sub() My.Forms.Form8.Button3.PerformClick())
+        Ui.Post(Sub()
+                    My.Forms.Form8.Button2.PerformClick()
+                    My.Forms.Form8.Button7.PerformClick()
+                End Sub)
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Assert.Contains("Process aborted!: Video cutting aborted.", Ui.Messages)
+        Assert.False(File.Exists(Path.Combine(Ui.Work, "cut_ab_cutted.mkv")))
+    End Sub
+
+    <Fact>
     Public Sub Join_puts_the_dropped_file_after_the_source()
         Dim a = Ui.Make_clip("join_a.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=1 -c:v mpeg4")
         Dim b = Ui.Make_clip("join_b.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
@@ -99,5 +120,23 @@ Public Class CutJoinExtractTests
         Assert.Contains("title=One", File.ReadAllText(Path.Combine(Ui.Work, "ex_src_chapters.txt")))
         Assert.Equal(99, caller)
         Assert.Equal(4, Streams_wf_obj.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Abort_of_the_extraction_removes_its_files_and_hands_none_on()
+        Dim clip = Ui.Make_clip("ex_ab.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -f lavfi -i sine=duration=2 -c:v mpeg4 -c:a ac3")
+        Ui.Select_source(clip)
+        Ui.Run(Sub()
+                   Streams_wf_obj.Clear()
+                   My.Forms.Form1.Button40.PerformClick()
+               End Sub)
+        Ui.Post(Sub()
+                    My.Forms.Form40.Button4.PerformClick()
+                    My.Forms.Form40.Button7.PerformClick()
+                End Sub)
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Assert.Contains("Process aborted!: Extracting aborted.", Ui.Messages)
+        Assert.Empty(Directory.GetFiles(Ui.Work, "ex_ab_*"))
+        Assert.Empty(Streams_wf_obj)
     End Sub
 End Class
