@@ -4,9 +4,9 @@
 Public Class CutJoinExtractTests
     Implements IDisposable
 
-    ' Each job ends on the main screen; the next source is chosen from there, as the user does.
+    ' Each job ends on the main screen; the next test starts with no screen open.
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub() If My.Forms.Form1.Visible Then My.Forms.Form1.Button1.PerformClick())
+        Ui.Run(Sub() Dispose_open_forms(""))
     End Sub
 
     Private Shared Function Duration(file As String) As Double
