@@ -30,6 +30,9 @@ Partial Class Form1
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button38 = New System.Windows.Forms.Button()
         Me.Button39 = New System.Windows.Forms.Button()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.Button40 = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -103,6 +106,9 @@ Partial Class Form1
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button38)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button39)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -127,6 +133,26 @@ Partial Class Form1
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(115, 30)
         Me.Button39.Text = "Scan for Errors"
+        'Button8
+        '
+        Me.Button8.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(115, 30)
+        Me.Button8.Text = "Video Cut"
+        '
+        'Button9
+        '
+        Me.Button9.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(115, 30)
+        Me.Button9.Text = "Join Videos"
+        '
+        'Button40
+        '
+        Me.Button40.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button40.Name = "Button40"
+        Me.Button40.Size = New System.Drawing.Size(115, 30)
+        Me.Button40.Text = "Extract Streams"
         '
         'Form1
         '
@@ -159,5 +185,8 @@ Partial Class Form1
     Friend WithEvents Button1 As Button
     Friend WithEvents Button38 As Button
     Friend WithEvents Button39 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button40 As Button
 End Class
 End Namespace

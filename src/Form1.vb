@@ -62,6 +62,16 @@ Public Class Form1
     Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
         batch_sfe = 1
         Open_screen(Form38)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
+        Open_screen(Form8)
+    End Sub
+
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+        Open_screen(Form9)
+    End Sub
+
+    Private Sub Button40_Click(sender As Object, e As EventArgs) Handles Button40.Click
+        Open_screen(Form40)
     End Sub
 End Class
 End Namespace
