@@ -133,6 +133,7 @@ Partial Class Form1
         Me.Button39.Name = "Button39"
         Me.Button39.Size = New System.Drawing.Size(115, 30)
         Me.Button39.Text = "Scan for Errors"
+        '
         'Button8
         '
         Me.Button8.BackColor = System.Drawing.Color.LightSteelBlue

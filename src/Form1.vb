@@ -62,6 +62,8 @@ Public Class Form1
     Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
         batch_sfe = 1
         Open_screen(Form38)
+    End Sub
+
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Open_screen(Form8)
     End Sub
