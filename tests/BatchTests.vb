@@ -7,9 +7,13 @@ Imports System.Reflection
 Public Class BatchTests
     Implements IDisposable
 
-    ' The next test starts with no screen open.
+    ' The next test starts with no screen open and no task or result left over.
     Public Sub Dispose() Implements IDisposable.Dispose
-        Ui.Run(Sub() Dispose_open_forms(""))
+        Ui.Run(Sub()
+                   Dispose_open_forms("")
+                   BT_open_obj.Clear()
+                   Streams_wf_obj.Clear()
+               End Sub)
     End Sub
 
     ''' <summary>A task record as the producers write it (formats.md).</summary>
