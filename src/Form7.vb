@@ -36,7 +36,7 @@ Public Class Form7
         DataGridView1.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         ' Only these columns are shown; the others stay as hidden places.
         Dim shown() As Integer = {0, 1, 2, 3, 4, 5, 6, 7, 13, 16, 18, 25}
-        Dim heads() As String = {"Mux", "In", "Idx", "Codec", "Info", "Type", "Lang", "File", "Offset", "FPS", "Duration ms", "Resolution"}
+        Dim heads() As String = {"Mux", "In", "Idx", "Codec", "Info", "Type", "Lang", "File", "Offset", "FPS", "Duration s", "Resolution"}
         For i As Integer = 1 To DataGridView1.Columns.Count - 1
             DataGridView1.Columns(i).Visible = False
             DataGridView1.Columns(i).ReadOnly = True
@@ -70,7 +70,6 @@ Public Class Form7
                 If DataGridView1(5, i).Value = "Video" And s_v = 0 Then
                     s_v = 1
                     DGV_idx = i
-                    selected_stream = DataGridView1(2, i).Value
                 ElseIf DataGridView1(5, i).Value = "Audio" And DGV_idx = -1 Then
                     DGV_idx = i
                 End If
@@ -86,6 +85,8 @@ Public Class Form7
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Mux_att.ShowDialog(Me)
+        ' Mux_att disposes itself, and Mono then leaves this owner disabled.
+        Me.Enabled = True
     End Sub
     Private Sub Form7_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Chp_label()
@@ -146,7 +147,8 @@ Public Class Form7
             DataGridView1(6, ix).Value = stream.Language
             DataGridView1(7, ix).Value = fn
             DataGridView1(13, ix).Value = stream.StartTime
-            DataGridView1(18, ix).Value = stream.Duration
+            ' In seconds, as TimeConversion1 takes it: 2000 ms gives "2".
+            DataGridView1(18, ix).Value = (Val(stream.Duration) / 1000).ToString(Globalization.CultureInfo.InvariantCulture)
             If stream.GetType() = GetType(Video) Then
                 DataGridView1(16, ix).Value = DirectCast(stream, Video).Framerate
                 DataGridView1(25, ix).Value = DirectCast(stream, Video).Resolution

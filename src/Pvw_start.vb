@@ -4,7 +4,12 @@ Namespace clever_FFmpeg_GUI
 ''' (" -ast N", one of A_streams). Opened by Chapters_form at form_pos.
 ''' </summary>
 Public Class Pvw_start
-    Private Sub Pvw_start_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    ''' <summary>
+    ''' Runs at every showing: the dialog is closed, not disposed, since Mono leaves the owner
+    ''' disabled when a modal dialog disposes itself.
+    ''' </summary>
+    Private Sub Pvw_start_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Not Visible Then Exit Sub
         Me.BackColor = bg_color_code
         Me.ControlBox = False
         Me.Location = New Point(form_pos.Split("?")(0), form_pos.Split("?")(1))
@@ -12,7 +17,7 @@ Public Class Pvw_start
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Call End_controls()
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub Start_controls()
         DomainUpDown1.Items.Clear()

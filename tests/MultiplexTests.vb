@@ -1,0 +1,173 @@
+''' <summary>
+''' Multiplex (issue 7): Form1 opens Form7, which muxes the ticked streams with the chapters of
+''' Chapters_form and the attachments of Mux_att into one .mkv.
+''' </summary>
+Public Class MultiplexTests
+    Public Sub New()
+        Ui.Start()
+    End Sub
+
+    ''' <summary>Source (video + audio), chapter state cleared, Form7 opened from Form1.</summary>
+    Private Function Open_form7(clip As String) As String
+        Ui.Select_source(clip)
+        Ui.Run(Sub()
+                   ' ffmpeg on Linux takes "\" as part of a name: outputs and chapter files go
+                   ' to a folder written with "/".
+                   destination_folder = Ui.Work & "/"
+                   chapters_type = ""
+                   chapters_activated = 0
+                   Chapters_Source = ""
+                   My.Forms.Form1.Button7.PerformClick()
+               End Sub)
+        Ui.WaitFor(Function() My.Forms.Form7.Visible)
+        Return clip
+    End Function
+
+    ''' <summary>Clicks Multiplex and waits for Form1; returns ffprobe's answer on the output.</summary>
+    Private Function Mux(entries As String) As String
+        Dim out As String = Ui.Get(Function() Path.Combine(destination_folder, Path.GetFileNameWithoutExtension(InputVideo) & "_muxed.mkv"))
+        Ui.Run(Sub() My.Forms.Form7.Button4.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Dim p = Process.Start(New ProcessStartInfo("ffprobe", "-v error " & entries & " -of csv=p=0 """ & out & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim res As String = p.StandardOutput.ReadToEnd().Replace(vbCr, "")
+        p.WaitForExit()
+        Return res
+    End Function
+
+    Private Function Av_clip(name As String, Optional extra As String = "") As String
+        Return Ui.Make_clip(name, "-f lavfi -i testsrc=size=320x240:rate=25:duration=3 -f lavfi -i sine=duration=3 " & extra & " -c:v mpeg4 -c:a ac3")
+    End Function
+
+    <Fact>
+    Public Sub Muxes_the_video_and_two_audio_streams_one_of_them_extracted_before()
+        Dim clip As String = Av_clip("mux_av.mkv")
+        Ui.Select_source(clip)
+        ' The extracted audio reaches Form7 as Form40.Zero_file hands it on: probed (flag 1), kind P.
+        Dim ac3 As String = Ui.Make_clip("mux_av_1.ac3", "-i """ & clip & """ -map 0:1 -c copy")
+        Ui.Run(Sub() Streams_wf_obj.Add(ac3 & "??0?P?1"))
+        Open_form7(clip)
+        Assert.Equal(3, Ui.Get(Function() My.Forms.Form7.DataGridView1.Rows.Count))
+        Assert.Equal("video,audio,audio,", Mux("-show_entries stream=codec_type").Replace(vbLf, ","))
+        Assert.DoesNotContain(Streams_wf_obj, Function(wf) wf.StartsWith(ac3))
+    End Sub
+
+    <Fact>
+    Public Sub Chapters_made_by_hand_refuse_bad_times_and_are_muxed()
+        Open_form7(Av_clip("mux_chp.mkv"))
+        Ui.Run(Sub() My.Forms.Form7.Button1.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Chapters_form.Visible)
+        Dim add = Sub(t As String)
+                      Ui.Post(Sub()
+                                  My.Forms.Chapters_form.MaskedTextBox1.Text = t
+                                  My.Forms.Chapters_form.Button1.PerformClick()
+                              End Sub)
+                      Ui.WaitFor(Function() True)
+                  End Sub
+        Ui.Messages.Clear()
+        For Each t In {"000009", "000001", "000001", "000002"}
+            add(t)
+        Next
+        Assert.Equal(2, Ui.Messages.Count)
+        Assert.Contains("greater than stream duration", Ui.Messages(0))
+        Assert.Contains("smaller or equal", Ui.Messages(1))
+        Ui.Run(Sub()
+                   My.Forms.Chapters_form.Button2.PerformClick()
+                   My.Forms.Chapters_form.Button8.PerformClick()
+               End Sub)
+        Assert.Equal("C", chapters_type)
+        Assert.Equal("0.000000" & vbLf & "1.000000" & vbLf & "2.000000" & vbLf, Mux("-show_entries chapter=start_time"))
+    End Sub
+
+    <Fact>
+    Public Sub Takes_an_external_chapter_file()
+        Dim chp As String = Path.Combine(Ui.Work, "ext_chapters.txt")
+        File.WriteAllText(chp, ";FFMETADATA1" & vbLf & "[CHAPTER]" & vbLf & "TIMEBASE=1/1000" & vbLf & "START=0" & vbLf & "END=1500" & vbLf & "title=Outer" & vbLf)
+        Open_form7(Av_clip("mux_ext.mkv"))
+        Ui.Run(Sub() My.Forms.Form7.Button1.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Chapters_form.Visible)
+        Ui.Dialogs = Sub(f) Choose_file(f, chp)
+        Try
+            Ui.Post(Sub() My.Forms.Chapters_form.Button5.PerformClick())
+            Ui.WaitFor(Function() chapters_type = "F")
+        Finally
+            Ui.Dialogs = Nothing
+        End Try
+        Ui.Run(Sub() My.Forms.Chapters_form.Button8.PerformClick())
+        Assert.Equal("Outer" & vbLf, Mux("-show_entries chapter_tags=title"))
+    End Sub
+
+    ''' <summary>Answers a file dialog of Mono: types the path in its name box and clicks Open.</summary>
+    Private Sub Choose_file(f As Form, file As String)
+        Dim ctl As New List(Of Control)
+        Dim walk As Action(Of Control) = Sub(c)
+                                             ctl.Add(c)
+                                             For Each k As Control In c.Controls
+                                                 walk(k)
+                                             Next
+                                         End Sub
+        walk(f)
+        Dim box = ctl.OfType(Of ComboBox)().LastOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim ok = ctl.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+        If box Is Nothing Or ok Is Nothing Then Exit Sub
+        box.Text = file
+        ok.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Uses_the_source_chapters()
+        Dim meta As String = Path.Combine(Ui.Work, "src_meta.txt")
+        File.WriteAllText(meta, ";FFMETADATA1" & vbLf & "[CHAPTER]" & vbLf & "TIMEBASE=1/1000" & vbLf & "START=0" & vbLf & "END=1000" & vbLf & "title=Inner" & vbLf)
+        Open_form7(Av_clip("mux_own.mkv", "-f ffmetadata -i """ & meta & """ -map 0 -map 1 -map_chapters 2"))
+        Assert.Equal(1, Ui.Get(Function() My.Forms.Form7.chp_found))
+        Ui.Run(Sub() My.Forms.Form7.Button1.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Chapters_form.Visible)
+        Ui.Run(Sub() My.Forms.Chapters_form.Button8.PerformClick())
+        Assert.Equal("E", chapters_type)
+        Assert.Equal("Inner" & vbLf, Mux("-show_entries chapter_tags=title"))
+    End Sub
+
+    <Fact>
+    Public Sub Attaches_an_image_and_a_font()
+        Dim png As String = Ui.Make_clip("att.png", "-f lavfi -i testsrc=size=64x64 -frames:v 1")
+        Dim ttf As String = Path.Combine(Ui.Work, "att.ttf")
+        File.Copy("/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf", ttf, True)
+        Open_form7(Av_clip("mux_att.mkv"))
+        Ui.Post(Sub() My.Forms.Form7.Button2.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Mux_att.Visible)
+        Ui.Run(Sub()
+                   For Each fn In {png, ttf}
+                       Dim e As New DragEventArgs(New DataObject(DataFormats.FileDrop, {fn}), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)
+                       GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(My.Forms.Mux_att, {e})
+                   Next
+                   My.Forms.Mux_att.Button1.PerformClick()
+               End Sub)
+        Assert.Equal("Image && Font", Ui.Get(Function() My.Forms.Form7.Label19.Text))
+        ' Matroska gives an image attachment back as a picture stream.
+        Assert.Equal("mpeg4" & vbLf & "ac3" & vbLf & "png,att.png" & vbLf & "ttf,att.ttf" & vbLf,
+                     Mux("-show_entries stream=codec_name:stream_tags=filename"))
+    End Sub
+
+    <Fact>
+    Public Sub Chapters_preview_starts_ffplay_at_the_chosen_time()
+        Open_form7(Av_clip("mux_pvw.mkv", "-f lavfi -i sine=frequency=880:duration=3 -map 0 -map 1 -map 2"))
+        Ui.Run(Sub() My.Forms.Form7.Button1.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Chapters_form.Visible)
+        Ui.Dialogs = Sub(f)
+                         If TypeOf f Is Pvw_start Then
+                             DirectCast(f, Pvw_start).MaskedTextBox1.Text = "000002"
+                             DirectCast(f, Pvw_start).DomainUpDown1.SelectedItem = "2"
+                             DirectCast(f, Pvw_start).Button1.PerformClick()
+                         End If
+                     End Sub
+        Try
+            Ui.Post(Sub() My.Forms.Chapters_form.Button6.PerformClick())
+            Ui.WaitFor(Function() ProcessId1 <> 0)
+        Finally
+            Ui.Dialogs = Nothing
+        End Try
+        Dim args As String = Ui.Get(Function() Fpl_proc.StartInfo.Arguments)
+        Ui.Run(Sub() Open_Processes_check())
+        Assert.True(Ui.Get(Function() My.Forms.Chapters_form.Enabled))
+        Assert.StartsWith("-ss 00:00:02 -vst 0 -ast 2 ", args)
+    End Sub
+End Class
