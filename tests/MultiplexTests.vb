@@ -3,29 +3,38 @@
 ''' Chapters_form and the attachments of Mux_att into one .mkv.
 ''' </summary>
 Public Class MultiplexTests
+    Implements IDisposable
+
     Public Sub New()
         Ui.Start()
     End Sub
 
-    ''' <summary>Source (video + audio), chapter state cleared, Form7 opened from Form1.</summary>
-    Private Function Open_form7(clip As String) As String
-        Ui.Select_source(clip)
+    ' Each job ends on the main screen; the next test starts with no screen open.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() Dispose_open_forms(""))
+    End Sub
+
+    ''' <summary>Chapter state cleared, Form7 opened from Form1 (after Select_source).</summary>
+    Private Sub Open_form7()
         Ui.Run(Sub()
-                   ' ffmpeg on Linux takes "\" as part of a name: outputs and chapter files go
-                   ' to a folder written with "/".
-                   destination_folder = Ui.Work & "/"
                    chapters_type = ""
                    chapters_activated = 0
                    Chapters_Source = ""
                    My.Forms.Form1.Button7.PerformClick()
                End Sub)
         Ui.WaitFor(Function() My.Forms.Form7.Visible)
-        Return clip
-    End Function
+    End Sub
+
+    ''' <summary>A video + audio clip made the source, with no files waiting.</summary>
+    Private Sub Open_form7(clip As String)
+        Ui.Select_source(clip)
+        Ui.Run(Sub() Streams_wf_obj.Clear())
+        Open_form7()
+    End Sub
 
     ''' <summary>Clicks Multiplex and waits for Form1; returns ffprobe's answer on the output.</summary>
     Private Function Mux(entries As String) As String
-        Dim out As String = Ui.Get(Function() Path.Combine(destination_folder, Path.GetFileNameWithoutExtension(InputVideo) & "_muxed.mkv"))
+        Dim out As String = Ui.Get(Function() Path.Combine(destination_folder, Path.GetFileNameWithoutExtension(InputVideo) & "_muxed.mkv")).Replace("\", "/")
         Ui.Run(Sub() My.Forms.Form7.Button4.PerformClick())
         Ui.WaitFor(Function() My.Forms.Form1.Visible)
         Dim p = Process.Start(New ProcessStartInfo("ffprobe", "-v error " & entries & " -of csv=p=0 """ & out & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
@@ -39,16 +48,21 @@ Public Class MultiplexTests
     End Function
 
     <Fact>
-    Public Sub Muxes_the_video_and_two_audio_streams_one_of_them_extracted_before()
+    Public Sub Muxes_the_video_and_two_audio_streams_one_of_them_extracted_by_Form40()
         Dim clip As String = Av_clip("mux_av.mkv")
         Ui.Select_source(clip)
-        ' The extracted audio reaches Form7 as Form40.Zero_file hands it on: probed (flag 1), kind P.
-        Dim ac3 As String = Ui.Make_clip("mux_av_1.ac3", "-i """ & clip & """ -map 0:1 -c copy")
-        Ui.Run(Sub() Streams_wf_obj.Add(ac3 & "??0?P?1"))
-        Open_form7(clip)
+        ' Form40 extracts the audio stream only and hands the file on to the next screen.
+        Ui.Run(Sub()
+                   Streams_wf_obj.Clear()
+                   My.Forms.Form1.Button40.PerformClick()
+                   My.Forms.Form40.DataGridView1(0, 0).Value = False
+               End Sub)
+        Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Open_form7()
         Assert.Equal(3, Ui.Get(Function() My.Forms.Form7.DataGridView1.Rows.Count))
         Assert.Equal("video,audio,audio,", Mux("-show_entries stream=codec_type").Replace(vbLf, ","))
-        Assert.DoesNotContain(Streams_wf_obj, Function(wf) wf.StartsWith(ac3))
+        Assert.Empty(Streams_wf_obj)
     End Sub
 
     <Fact>
