@@ -372,7 +372,6 @@ Public Module Module1
     Public Sub App_stop()
         Open_Processes_check()
         My.Settings.Save()
-        Application.Exit()
         End
     End Sub
 

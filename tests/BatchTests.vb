@@ -43,24 +43,6 @@ Public Class BatchTests
                End Sub)
     End Sub
 
-    ''' <summary>
-    ''' Runs a, which asks Yes/No, and clicks Yes: Mono's box buttons carry no DialogResult, so
-    ''' Ui's answer would close the box (No).
-    ''' </summary>
-    Private Shared Sub Say_yes(a As Action)
-        Ui.Post(a)
-        Dim until = Now.AddSeconds(30)
-        Do Until Ui.Get(Function()
-                            Dim yes = Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name.Contains("MessageBox")).
-                                SelectMany(Function(f) f.Controls.OfType(Of Button)()).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                            If yes IsNot Nothing Then yes.PerformClick()
-                            Return yes IsNot Nothing
-                        End Function)
-            If Now > until Then Throw New TimeoutException("No Yes/No box")
-            Threading.Thread.Sleep(100)
-        Loop
-    End Sub
-
     Private Shared Sub Execute()
         Ui.Run(Sub() My.Forms.Form38.Button4.PerformClick())
     End Sub
@@ -80,7 +62,7 @@ Public Class BatchTests
         ' The records rebuilt from the grid are the ones added, every field in its place.
         Assert.Equal({remux, audio}, Ui.Get(Function() BT_open_obj.ToArray()))
         Ui.Run(Sub() My.Forms.Form38.DataGridView1(0, 1).Value = False)
-        Say_yes(Sub() My.Forms.Form38.Button18.PerformClick())
+        Ui.Post(Sub() My.Forms.Form38.Button18.PerformClick())
         Ui.WaitFor(Function() My.Forms.Form38.DataGridView1.Rows.Count = 1)
         Assert.Equal({audio}, Ui.Get(Function() BT_open_obj.ToArray()))
         Execute()

@@ -84,8 +84,9 @@ Public Module Ui
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(f.Text & ": " & If(fi Is Nothing, "", CStr(fi.GetValue(f))))
                 Dim buttons = f.Controls.OfType(Of Button)().ToList()
-                Dim b = buttons.FirstOrDefault(Function(x) x.DialogResult = Answer)
-                If b Is Nothing Then b = buttons.FirstOrDefault(Function(x) x.DialogResult = DialogResult.OK)
+                ' Mono's box buttons carry no DialogResult: they are found by their text.
+                Dim b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = Answer.ToString())
+                If b Is Nothing Then b = buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK")
                 If b Is Nothing Then f.Close() Else b.PerformClick()
             ElseIf Dialogs IsNot Nothing Then
                 Dialogs(f)
