@@ -39,7 +39,7 @@ Public Class Form0
 
     Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Pos_sichern()   'Save position to settings    
-        Application.Exit()
+        App_stop()
     End Sub
 
     ''' <summary>

@@ -77,7 +77,7 @@ Public Class Form8
         Open_Processes_check()
         Pos_sichern()
         ' Closing this dialog ends the whole application.
-        Windows.Forms.Application.Exit()
+        App_stop()
     End Sub
     Private Sub Pos_sichern()
         My.Settings.spos_x = Left

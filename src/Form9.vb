@@ -90,7 +90,7 @@ Public Class Form9
         Open_Processes_check()
         Pos_sichern()
         ' Closing this form ends the whole application.
-        System.Windows.Forms.Application.Exit()
+        App_stop()
     End Sub
 
     Private Sub Pos_sichern()

@@ -366,13 +366,19 @@ Public Module Module1
         End Select
     End Function
 
+    Private stopping As Boolean = False
+
     ''' <summary>
-    ''' Ends the program: running processes are ended and the settings saved.
+    ''' Ends the program: running processes are ended, the settings saved and every screen closed.
+    ''' Closing the screens runs their FormClosing again, which calls back here: only the first
+    ''' call acts.
     ''' </summary>
     Public Sub App_stop()
+        If stopping Then Exit Sub
+        stopping = True
         Open_Processes_check()
         My.Settings.Save()
-        End
+        Application.Exit()
     End Sub
 
     ''' <summary>
