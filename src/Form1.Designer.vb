@@ -29,6 +29,12 @@ Partial Class Form1
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
+        Me.Button38 = New System.Windows.Forms.Button()
+        Me.Button39 = New System.Windows.Forms.Button()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.Button40 = New System.Windows.Forms.Button()
+        Me.Button7 = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -101,6 +107,12 @@ Partial Class Form1
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button4)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button38)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button39)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button7)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -118,6 +130,48 @@ Partial Class Form1
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(115, 30)
         Me.Button4.Text = "Audio"
+        '
+        'Button38
+        '
+        Me.Button38.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button38.Name = "Button38"
+        Me.Button38.Size = New System.Drawing.Size(115, 30)
+        Me.Button38.Text = "Batch Tasks"
+        '
+        'Button39
+        '
+        Me.Button39.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button39.Name = "Button39"
+        Me.Button39.Size = New System.Drawing.Size(115, 30)
+        Me.Button39.Text = "Scan for Errors"
+        '
+        'Button8
+        '
+        Me.Button8.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(115, 30)
+        Me.Button8.Text = "Video Cut"
+        '
+        'Button9
+        '
+        Me.Button9.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(115, 30)
+        Me.Button9.Text = "Join Videos"
+        '
+        'Button40
+        '
+        Me.Button40.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button40.Name = "Button40"
+        Me.Button40.Size = New System.Drawing.Size(115, 30)
+        Me.Button40.Text = "Extract Streams"
+        '
+        'Button7
+        '
+        Me.Button7.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(115, 30)
+        Me.Button7.Text = "Multiplex"
         '
         'Form1
         '
@@ -149,5 +203,11 @@ Partial Class Form1
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Button1 As Button
     Friend WithEvents Button4 As Button
+    Friend WithEvents Button38 As Button
+    Friend WithEvents Button39 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button40 As Button
+    Friend WithEvents Button7 As Button
 End Class
 End Namespace
