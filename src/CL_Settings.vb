@@ -147,7 +147,7 @@ Public Class CL_Settings
         Try
             Dim local_release As String = Me.ProductVersion
             Dim client As New HttpClient()
-            Using rsp_lst As HttpResponseMessage = Await client.GetAsync("https://updates.example/clever_version.txt")
+            Using rsp_lst As HttpResponseMessage = Await client.GetAsync(My.Settings.update_server & "clever_version.txt")
                 rsp_lst.EnsureSuccessStatusCode()
                 Me.last_release = Await rsp_lst.Content.ReadAsStringAsync
             End Using

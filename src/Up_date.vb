@@ -26,7 +26,7 @@ Public Class Up_date
     End Sub
 
     Private Sub Start_controls()
-        Label2.Text = "v" + CL_Settings.newest_version         'Version of the latest version available
+        Label2.Text = "v" + CL_Settings.last_release         'Version of the latest version available
 
         my_OS = My.Computer.Info.OSFullName                    'Which OS is the user on
         Select Case True
@@ -93,15 +93,15 @@ Public Class Up_date
     End Sub
 
     Private Async Function DL_file() As Task                    'Both DL_fn and the actual filename
-        DL_fn = "clever_ffmpeg_gui_" + CL_Settings.newest_version.Split(".")(0) +
-                                       CL_Settings.newest_version.Split(".")(1) +
-                                       CL_Settings.newest_version.Split(".")(2) + ".zip"
+        DL_fn = "clever_ffmpeg_gui_" + CL_Settings.last_release.Split(".")(0) +
+                                       CL_Settings.last_release.Split(".")(1) +
+                                       CL_Settings.last_release.Split(".")(2) + ".zip"
 
-        If CL_Settings.newest_version.Contains("Beta") Then DL_fn = "clever_ffmpeg_gui_newest_beta.zip"
+        If CL_Settings.last_release.Contains("Beta") Then DL_fn = "clever_ffmpeg_gui_newest_beta.zip"
 
         DL_fn = New String(DL_fn.Where(Function(c) Char.IsLetterOrDigit(c) OrElse c = "_"c OrElse c = "."c OrElse c = "-"c).ToArray())
 
-        Dim URL_n_fn = "https://files.example/u/000000/" + DL_fn + "?" + Path.Combine(appPath, DL_fn)
+        Dim URL_n_fn = My.Settings.update_server + DL_fn + "?" + Path.Combine(appPath, DL_fn)
         Dim url = URL_n_fn.Split("?")(0)                                        'URL
         Dim fn = URL_n_fn.Split("?")(1)                                         'Filename
 

@@ -43,7 +43,8 @@ Public Class Update_me
     End Sub
     Private Sub How_to()
         Select Case True
-            Case my_OS.Contains("10"), my_OS.Contains("11"), my_OS.Contains("12")
+            ' Mono names the OS "Unix"; tar is there as well, so the automatic update is done.
+            Case my_OS.Contains("10"), my_OS.Contains("11"), my_OS.Contains("12"), my_OS = "Unix"
                 Label3.Text = "An automatic update will be done."
                 OS_aut = 1
             Case Else
@@ -95,7 +96,7 @@ Public Class Update_me
             DL_fn = "clever_ffmpeg_gui_newest_beta.zip"
         End If
         Try
-            Dim url_str As String = "https://files.example/u/100000/" & DL_fn & "?" & Path.Combine(appPath, DL_fn)
+            Dim url_str As String = My.Settings.update_server & DL_fn & "?" & Path.Combine(appPath, DL_fn)
             Dim urlP As String = url_str.Split("?"c)(0)
             Dim savePath As String = url_str.Split("?"c)(1)
             Dim client As HttpClient = New HttpClient()
