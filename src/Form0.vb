@@ -18,6 +18,8 @@ Public Class Form0
         target_folder = My.Settings.t_folder
         source_folder = target_folder
         ff_path = My.Settings.ffmpeg_path
+        show_cmd = My.Settings.show_cmd                       'Settings page 2 (CL_Settings2)
+        change_destination = My.Settings.change_destination
 
         Label1.Hide()
         Label2.Hide()

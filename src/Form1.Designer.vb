@@ -28,6 +28,7 @@ Partial Class Form1
         Me.Label44 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button9 = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -99,6 +100,7 @@ Partial Class Form1
         'FlowLayoutPanel1
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -109,6 +111,13 @@ Partial Class Form1
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(115, 30)
         Me.Button1.Text = "New Source"
+        '
+        'Button9
+        '
+        Me.Button9.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(115, 30)
+        Me.Button9.Text = "Settings"
         '
         'Form1
         '
@@ -139,5 +148,6 @@ Partial Class Form1
     Friend WithEvents Label44 As Label
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Button1 As Button
+    Friend WithEvents Button9 As Button
 End Class
 End Namespace

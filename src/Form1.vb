@@ -53,5 +53,10 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Open_screen(Form2)
     End Sub
+
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+        ' CL_Settings is a dialog: it returns here when closed.
+        CL_Settings.ShowDialog(Me)
+    End Sub
 End Class
 End Namespace

@@ -81,6 +81,36 @@ Namespace My
                 Me("luc") = Value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("0")>
+        Public Property show_cmd() As Integer
+            Get
+                Return CType(Me("show_cmd"), Integer)
+            End Get
+            Set
+                Me("show_cmd") = Value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("0")>
+        Public Property change_destination() As Integer
+            Get
+                Return CType(Me("change_destination"), Integer)
+            End Get
+            Set
+                Me("change_destination") = Value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/")>
+        Public Property update_server() As String
+            Get
+                Return CType(Me("update_server"), String)
+            End Get
+            Set
+                Me("update_server") = Value
+            End Set
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
