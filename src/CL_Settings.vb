@@ -75,6 +75,7 @@ Public Class CL_Settings
         Bkup_use.ShowDialog(Me)
         Do While Bkup_use.Visible = True
         Loop
+        Me.Enabled = True
         ' 0 discards the backup; any other value restores it through Updater.bat.
         If bckup_use = 0 Then
             If File.Exists(bckup) Then
@@ -106,6 +107,7 @@ Public Class CL_Settings
         CL_Settings2.ShowDialog(Me)
         Do While CL_Settings2.Visible = True
         Loop
+        Me.Enabled = True                    'Mono leaves the owner of a dialog that disposes itself disabled.
     End Sub
     Private Sub Backup_check()
         Label7.ForeColor = Color.White

@@ -21,6 +21,7 @@ Public Class CL_Settings2
         If CheckBox1.Checked = True Then show_cmd = 1 Else show_cmd = 0
         If RadioButton2.Checked = True Then
             change_destination = 1
+            ' As CL_Settings.Button3 expects: destination_folder = source_folder means beside the source.
             destination_folder = source_folder
         Else
             change_destination = 0

@@ -57,6 +57,8 @@ Public Class Form1
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         ' CL_Settings is a dialog: it returns here when closed.
         CL_Settings.ShowDialog(Me)
+        ' CL_Settings disposes itself, and Mono then leaves this owner disabled.
+        Me.Enabled = True
     End Sub
 End Class
 End Namespace
