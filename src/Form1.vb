@@ -59,6 +59,20 @@ Public Class Form1
         CL_Settings.ShowDialog(Me)
         ' CL_Settings disposes itself, and Mono then leaves this owner disabled.
         Me.Enabled = True
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
+        Open_screen(Form8)
+    End Sub
+
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+        Open_screen(Form9)
+    End Sub
+
+    Private Sub Button40_Click(sender As Object, e As EventArgs) Handles Button40.Click
+        Open_screen(Form40)
+    End Sub
+
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        Open_screen(Form7)
     End Sub
 End Class
 End Namespace
