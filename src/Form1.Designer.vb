@@ -28,11 +28,11 @@ Partial Class Form1
         Me.Label44 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button9 = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button_Settings = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -104,11 +104,11 @@ Partial Class Form1
         'FlowLayoutPanel1
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
-        Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button7)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button_Settings)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -132,7 +132,6 @@ Partial Class Form1
         Me.Button9.BackColor = System.Drawing.Color.LightSteelBlue
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(115, 30)
-        Me.Button9.Text = "Settings"
         Me.Button9.Text = "Join Videos"
         '
         'Button40
@@ -148,6 +147,13 @@ Partial Class Form1
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(115, 30)
         Me.Button7.Text = "Multiplex"
+        '
+        'Button_Settings
+        '
+        Me.Button_Settings.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button_Settings.Name = "Button_Settings"
+        Me.Button_Settings.Size = New System.Drawing.Size(115, 30)
+        Me.Button_Settings.Text = "Settings"
         '
         'Form1
         '
@@ -178,10 +184,10 @@ Partial Class Form1
     Friend WithEvents Label44 As Label
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Button1 As Button
-    Friend WithEvents Button9 As Button
     Friend WithEvents Button8 As Button
     Friend WithEvents Button9 As Button
     Friend WithEvents Button40 As Button
     Friend WithEvents Button7 As Button
+    Friend WithEvents Button_Settings As Button
 End Class
 End Namespace

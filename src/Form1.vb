@@ -54,11 +54,6 @@ Public Class Form1
         Open_screen(Form2)
     End Sub
 
-    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        ' CL_Settings is a dialog: it returns here when closed.
-        CL_Settings.ShowDialog(Me)
-        ' CL_Settings disposes itself, and Mono then leaves this owner disabled.
-        Me.Enabled = True
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Open_screen(Form8)
     End Sub
@@ -73,6 +68,13 @@ Public Class Form1
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         Open_screen(Form7)
+    End Sub
+
+    Private Sub Button_Settings_Click(sender As Object, e As EventArgs) Handles Button_Settings.Click
+        ' CL_Settings is a dialog: it returns here when closed.
+        CL_Settings.ShowDialog(Me)
+        ' CL_Settings disposes itself, and Mono then leaves this owner disabled.
+        Me.Enabled = True
     End Sub
 End Class
 End Namespace

@@ -33,7 +33,7 @@ Public Class SettingsTests
     ''' <summary>Opens CL_Settings with Form1's button, as a user does, and waits for the version check.</summary>
     Private Shared Sub Open_settings()
         Ui.Run(Sub() My.Forms.Form1.Show())
-        Ui.Post(Sub() My.Forms.Form1.Button9.PerformClick())
+        Ui.Post(Sub() My.Forms.Form1.Button_Settings.PerformClick())
         Ui.WaitFor(Function() My.Forms.CL_Settings.Visible AndAlso My.Forms.CL_Settings.Button5.Visible)
     End Sub
 
