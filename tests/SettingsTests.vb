@@ -5,6 +5,13 @@ Imports System.Net
 ''' update server stand-in (stubs/update_server).
 ''' </summary>
 Public Class SettingsTests
+    Implements IDisposable
+
+    ' The next test starts with no screen open.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub() Dispose_open_forms(""))
+    End Sub
+
     ''' <summary>Starts the stand-in on a free port serving a folder with the version file; points the setting at it.</summary>
     Private Shared Function Serve(version As String, Optional zip As Byte() = Nothing) As Process
         Dim dir As String = Directory.CreateDirectory(Path.Combine(Ui.Work, "server")).FullName
@@ -178,8 +185,8 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub Page_2_options_are_saved_and_used_at_the_next_start()
-        Ui.Start()
+    Public Sub Page_2_options_are_saved_and_show_cmd_shows_a_later_command_line()
+        Dim clip = Ui.Make_clip("p2.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
         Ui.Dialogs = Sub(f)
                          If Not TypeOf f Is CL_Settings2 Then Exit Sub
                          Dim p = DirectCast(f, CL_Settings2)
@@ -191,9 +198,8 @@ Public Class SettingsTests
             Open_settings()
             Ui.Post(Sub() My.Forms.CL_Settings.Button6.PerformClick())
             Ui.WaitFor(Function() show_cmd = 1)
-            Assert.Equal(source_folder, destination_folder)
             Close_settings()
-            ' The next start.
+            ' The next start reads them again.
             Ui.Run(Sub()
                        My.Settings.Reload()
                        show_cmd = 0
@@ -202,9 +208,22 @@ Public Class SettingsTests
                    End Sub)
             Ui.WaitFor(Function() My.Forms.Form2.Visible)
             Assert.Equal({1, 1}, Ui.Get(Function() {show_cmd, change_destination}))
+            ' A later job, the keyframe search of the cut, shows its command line first.
+            Ui.Select_source(clip)
+            Assert.Equal(Path.GetDirectoryName(clip) & "\", destination_folder)
+            Dim n As Integer = Ui.Messages.Count
+            Ui.Run(Sub()
+                       My.Forms.Form1.Button8.PerformClick()
+                       My.Forms.Form8.MaskedTextBox1.Text = "00:00:00.500"
+                       My.Forms.Form8.MaskedTextBox2.Text = "00:00:01.000"
+                   End Sub)
+            Ui.Post(Sub() My.Forms.Form8.Button3.PerformClick())
+            Ui.WaitFor(Function() Ui.Messages.Count > n)
+            Assert.StartsWith("ffprobe Command Line: ffprobe.exe -loglevel error", Ui.Messages(n))
         Finally
             Ui.Dialogs = Nothing
             Ui.Run(Sub()
+                       Dispose_open_forms("")
                        My.Forms.Form0.Dispose()
                        show_cmd = 0
                        change_destination = 0
