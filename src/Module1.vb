@@ -369,7 +369,11 @@ Public Module Module1
     ''' <summary>
     ''' Ends the program: running processes are ended and the settings saved.
     ''' </summary>
+    Private app_stopping As Boolean
     Public Sub App_stop()
+        ' On Mono, Application.Exit raises FormClosing again, whose handlers call App_stop.
+        If app_stopping Then Exit Sub
+        app_stopping = True
         Open_Processes_check()
         My.Settings.Save()
         Application.Exit()
