@@ -150,7 +150,6 @@ Public Class SettingsTests
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(bin, "xunit.console.exe") & """ """ & Path.Combine(bin, "App.Tests.dll") & """ -noshadow -method SettingsTests.Update_in_child") With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         psi.EnvironmentVariables("FFGUI_UPDATE_SERVER") = Ui.Get(Function() My.Settings.update_server)
-        psi.EnvironmentVariables("MONO_DEBUG") = "no-gdb-backtrace"
         psi.EnvironmentVariables("XDG_DATA_HOME") = Directory.CreateDirectory(Path.Combine(Ui.Work, "child_settings")).FullName
         Dim dl As String = Path.Combine(bin, "clever_ffmpeg_gui_101.zip")
         Try
