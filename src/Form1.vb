@@ -54,6 +54,16 @@ Public Class Form1
         Open_screen(Form2)
     End Sub
 
+    Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button38.Click
+        batch_sfe = 0
+        Open_screen(Form38)
+    End Sub
+
+    Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
+        batch_sfe = 1
+        Open_screen(Form38)
+    End Sub
+
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Open_screen(Form8)
     End Sub

@@ -157,7 +157,7 @@ Public Class SettingsTests
             Dim err = child.StandardError.ReadToEndAsync()
             Dim log As String = child.StandardOutput.ReadToEnd()
             Assert.True(child.WaitForExit(120000), log)
-            Assert.DoesNotContain("[FAIL]", log)
+            Assert.Contains("Total: 1, Errors: 0, Failed: 0, Skipped: 0", log)
             Assert.Equal(zip, File.ReadAllBytes(dl))
             Assert.Contains("tar -xf """ & dl & """ ""clever FFmpeg GUI.exe""", File.ReadAllText(Path.Combine(bin, "Updater.bat")))
         Finally
@@ -172,15 +172,15 @@ Public Class SettingsTests
         Ui.Start()
         Ui.Run(Sub() My.Settings.update_server = Environment.GetEnvironmentVariable("FFGUI_UPDATE_SERVER"))
         Open_settings()
-        Dim clicked As Boolean = False
-        Ui.Dialogs = Sub(f)
-                         If clicked OrElse Not TypeOf f Is Update_me Then Exit Sub
-                         clicked = True
-                         DirectCast(f, Update_me).Button1.PerformClick()
-                     End Sub
         Ui.Post(Sub() My.Forms.CL_Settings.Button5.PerformClick())
-        ' App_stop ends this process once Updater.bat is written; waiting longer is a failure.
-        Ui.WaitFor(Function() False, 60)
+        Ui.WaitFor(Function() Application.OpenForms.OfType(Of Update_me).Any())
+        Ui.Post(Sub() My.Forms.Update_me.Button1.PerformClick())
+        ' App_stop closes every screen once Updater.bat is written.
+        Dim until As Date = Now.AddSeconds(60)
+        Do While Application.OpenForms.Count > 0 AndAlso Now < until
+            Threading.Thread.Sleep(100)
+        Loop
+        Assert.Equal(0, Application.OpenForms.Count)
     End Sub
 
     <Fact>
