@@ -35,6 +35,7 @@ Partial Class Form1
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button_Settings = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -113,6 +114,7 @@ Partial Class Form1
         Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button7)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button_Settings)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -173,6 +175,13 @@ Partial Class Form1
         Me.Button7.Size = New System.Drawing.Size(115, 30)
         Me.Button7.Text = "Multiplex"
         '
+        'Button_Settings
+        '
+        Me.Button_Settings.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button_Settings.Name = "Button_Settings"
+        Me.Button_Settings.Size = New System.Drawing.Size(115, 30)
+        Me.Button_Settings.Text = "Settings"
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -209,5 +218,6 @@ Partial Class Form1
     Friend WithEvents Button9 As Button
     Friend WithEvents Button40 As Button
     Friend WithEvents Button7 As Button
+    Friend WithEvents Button_Settings As Button
 End Class
 End Namespace

@@ -83,5 +83,12 @@ Public Class Form1
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         Open_screen(Form7)
     End Sub
+
+    Private Sub Button_Settings_Click(sender As Object, e As EventArgs) Handles Button_Settings.Click
+        ' CL_Settings is a dialog: it returns here when closed.
+        CL_Settings.ShowDialog(Me)
+        ' CL_Settings disposes itself, and Mono then leaves this owner disabled.
+        Me.Enabled = True
+    End Sub
 End Class
 End Namespace
