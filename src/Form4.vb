@@ -175,7 +175,7 @@ Public Class Form4
             Label23.Text = "First pass: the whole stream is scanned..."
             Label23.Show()
             zeile = inp & " -af " & Chr(34) & (flt & If(af3.Contains("cleverNorm"), "volumedetect", "")).TrimEnd(","c) & Chr(34) & " -f null -"
-            Await Myproc_Doit(ProgressBar1, Label1, Label3, dursecms, zeile, "AEVD?", Me)
+            Await Myproc_Doit(ProgressBar1, Label1, Label3, dursecms, zeile, If(af3.Contains("cleverNorm"), "AEVD?", "F4N1?"), Me)
             If aborted = 0 Then
                 If af3.Contains("cleverNorm") Then
                     flt &= "volume=" & (-Val(Json_val("max_volume:"))).ToString.Replace(",", ".") & "dB,"

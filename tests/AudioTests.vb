@@ -4,7 +4,15 @@
 ''' another header value than the rest.
 ''' </summary>
 Public Class AudioTests
+    Implements IDisposable
     Private Shared clip As String
+
+    ''' <summary>Each test leaves no screen open for the next.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Dialogs = Nothing
+        Ui.Answer = DialogResult.Yes
+        Ui.Run(Sub() Dispose_open_forms(""))
+    End Sub
 
     Private Shared Function Source() As String
         If clip Is Nothing Then
@@ -25,7 +33,6 @@ Public Class AudioTests
         ' ffmpeg runs outside Mono's IOMAP and would take a backslash as part of the file name
         Ui.Run(Sub() destination_folder = Ui.Work & "/")
         Ui.Messages.Clear()
-        Ui.Answer = DialogResult.Yes
         Ui.Run(Sub() My.Forms.Form1.Button4.PerformClick())
         Ui.WaitFor(Function() My.Forms.Form4.Visible)
         Ui.Run(Sub() My.Forms.Form4.DomainUpDown1.SelectedItem = stream)
