@@ -31,6 +31,7 @@ Partial Class Form1
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
+        Me.Button6 = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -105,6 +106,7 @@ Partial Class Form1
         Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button6)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -136,6 +138,13 @@ Partial Class Form1
         Me.Button40.Name = "Button40"
         Me.Button40.Size = New System.Drawing.Size(115, 30)
         Me.Button40.Text = "Extract Streams"
+        '
+        'Button6
+        '
+        Me.Button6.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(115, 30)
+        Me.Button6.Text = "Encode Video"
         '
         'Form1
         '
@@ -169,5 +178,6 @@ Partial Class Form1
     Friend WithEvents Button8 As Button
     Friend WithEvents Button9 As Button
     Friend WithEvents Button40 As Button
+    Friend WithEvents Button6 As Button
 End Class
 End Namespace

@@ -65,5 +65,9 @@ Public Class Form1
     Private Sub Button40_Click(sender As Object, e As EventArgs) Handles Button40.Click
         Open_screen(Form40)
     End Sub
+
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        Open_screen(Form6)
+    End Sub
 End Class
 End Namespace

@@ -62,5 +62,47 @@ Partial Class Form6
     Friend WithEvents Label38 As Label
     Friend WithEvents Label37 As Label
     Friend WithEvents Label45 As Label
+    Friend WithEvents Button9 As Button
+    Friend WithEvents CheckBox6 As CheckBox
+    Friend WithEvents DomainUpDown10 As DomainUpDown
+    Friend WithEvents DomainUpDown11 As DomainUpDown
+    Friend WithEvents DomainUpDown12 As DomainUpDown
+    Friend WithEvents DomainUpDown7 As DomainUpDown
+    Friend WithEvents DomainUpDown9 As DomainUpDown
+    Friend WithEvents GroupBox10 As GroupBox
+    Friend WithEvents GroupBox23 As GroupBox
+    Friend WithEvents GroupBox24 As GroupBox
+    Friend WithEvents Groupbox22 As GroupBox
+    Friend WithEvents Label44 As Label
+    Friend WithEvents Label46 As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label51 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents Label54 As Label
+    Friend WithEvents Label55 As Label
+    Friend WithEvents Label56 As Label
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents NumericUpDown10 As NumericUpDown
+    Friend WithEvents NumericUpDown11 As NumericUpDown
+    Friend WithEvents NumericUpDown12 As NumericUpDown
+    Friend WithEvents NumericUpDown13 As NumericUpDown
+    Friend WithEvents NumericUpDown14 As NumericUpDown
+    Friend WithEvents NumericUpDown16 As NumericUpDown
+    Friend WithEvents NumericUpDown2 As NumericUpDown
+    Friend WithEvents RadioButton10 As RadioButton
+    Friend WithEvents RadioButton14 As RadioButton
+    Friend WithEvents RadioButton15 As RadioButton
+    Friend WithEvents RadioButton16 As RadioButton
+    Friend WithEvents RadioButton17 As RadioButton
+    Friend WithEvents RadioButton20 As RadioButton
+    Friend WithEvents RadioButton23 As RadioButton
+    Friend WithEvents TextBox14 As TextBox
 End Class
 End Namespace

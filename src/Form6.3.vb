@@ -7,6 +7,8 @@ Partial Public Class Form6
         Button2.Hide()
         GroupBox14.Hide()
         Call Prepare_commandline()
+        output1 = output & "_" & proc_video_codec & out_ext
+        Out_file_check(output1)
         Call Open_Processes_check()
         ' Quotes keep an output path containing spaces as one argument.
         saveas = Chr(34) + output1 + Chr(34)

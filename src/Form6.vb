@@ -41,7 +41,7 @@ Partial Public Class Form6
     ''' Read once when the form is constructed, before InitializeComponent runs; later changes to
     ''' dursec do not reach this field.
     ''' </summary>
-    Private New_time As String = dursec
+    Public New_time As String = dursec
     Private DNx_profile As String = ""
     Private DNx_scale As String = ""
     Private DNx_continue As Integer = 0
@@ -49,13 +49,15 @@ Partial Public Class Form6
     Private dud10_changed As Integer = 0
     Private DUD8_populate_list As String = ""
     Private zeile As String = ""
-    Private hardsubtitle As String = ""
+    Public hardsubtitle As String = ""
     ''' <summary>
     ''' Public so other forms can read and set these values directly.
     ''' </summary>
     Public hard_ST_info As String = ""
     Public hard_ST_codec As String = ""
     Public deint_options As String = ""
+    Public hard_ST_marginv As String = ""
+    Public hard_ST_fontsize As String = ""
     Private DVD_BR As String = ""
     Private hdr_support As String = ""
     Private hdr_parse_success As Integer = 0
@@ -75,9 +77,474 @@ Partial Public Class Form6
     ''' lifetime.
     ''' </summary>
     Private ReadOnly Vtd_proc As New Process()
+    Public pad_top As Integer = 0
+    Public tl_speed As Decimal = 1
 
     Public Sub New()
         InitializeComponent()
+        OpenFileDialog1 = New OpenFileDialog()
+        SaveFileDialog1 = New SaveFileDialog()
+    End Sub
+
+    Private Sub Form6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Title_text = String.Format("{0, -160}{1}", "clever FFmpeg-GUI" & " v" & Me.ProductVersion, "© by CaldaLia")
+        Me.Text = Title_text
+        Me.Location = New System.Drawing.Point(My.Settings.spos_x, My.Settings.spos_y)
+        msbx_cf = Me
+        Button3.Hide()
+        Button4.Hide()
+        Button5.Hide()
+        Label4.Hide()
+        Label6.Hide()
+        Label9.Hide()
+        Label17.Hide()
+        Label27.Hide()
+        Label36.Hide()
+        Label44.Hide()
+        ProgressBar1.Hide()
+        GroupBox12.Hide()
+        GroupBox19.Hide()
+        Label20.Text = String.Format("{0, -15}{1}", "Source file:", IO.Path.GetFileName(InputVideo))
+        Label40.Text = time_lab
+        Label41.Text = ""
+        If source_fps <> "" Then Label41.Text = source_fps & " fps"
+        Label42.Text = source_res
+        Select Case scan_type
+            Case 0
+                Label43.Text = "Progressive"
+            Case 1
+                Label43.Text = "Interlaced, " & scan_order
+            Case Else
+                Label43.Text = ""
+        End Select
+        If video_offset = "" Then
+            Label45.Text = ""
+        Else
+            Label45.Text = "Offset " & video_offset
+        End If
+        F_Info()
+        FP_Info()
+        Vtd_proc.StartInfo.UseShellExecute = False
+        Dim res() As String = source_res.Split("x")
+        source_w = res(0)
+        If res.Length > 1 Then source_h = res(1)
+        TextBox3.Text = source_fps
+        TextBox4.Text = source_w
+        TextBox6.Text = source_h
+        ' Label38 holds the id of the encoded video stream; its TextChanged sets stream_v.
+        Label38.Text = "0"
+        For Each i In source_elements_obj
+            If i.GetType() = GetType(Video) Then
+                Label38.Text = i.Id
+                Exit For
+            End If
+        Next
+        Source_info()
+        DomainUpDown2.SelectedItem = "medium"
+        DomainUpDown3.SelectedItem = "no tune"
+        DomainUpDown4.SelectedItem = "good"
+        DomainUpDown5.SelectedItem = "no tune"
+        DomainUpDown6.SelectedItem = "auto"
+        DomainUpDown7.SelectedItem = "AV1"
+        DomainUpDown9.SelectedItem = "Not changed"
+        DomainUpDown10.SelectedItem = "Not changed"
+        DomainUpDown11.SelectedItem = "Not changed"
+        DomainUpDown12.SelectedItem = "4"
+        RadioButton20.Checked = True
+        TextBox14.Text = "2000"
+        DomainUpDown1.SelectedItem = "x264 (avc)"
+    End Sub
+
+    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Open_Processes_check()
+        Temp_file_delete()
+        Pos_sichern()
+        ' Closing this screen ends the whole application.
+        Windows.Forms.Application.Exit()
+    End Sub
+
+    Private Sub Pos_sichern()
+        My.Settings.spos_x = Left
+        My.Settings.spos_y = Top
+        My.Settings.Save()
+    End Sub
+
+    ' Encoding finished or aborted: report it and return to the main screen.
+    Private Sub P_closed()
+        Button4.Hide()
+        Label9.Hide()
+        Label5.Text = String.Format("{0, -16}{1}", "Target file:", IO.Path.GetFileName(output1))
+        Open_Processes_check()
+        Pos_sichern()
+        If aborted = 0 Then
+            MessageBox.Show("Done!", "Video Encoding")
+        Else
+            Aborted_check(output1)
+        End If
+        Temp_file_delete()
+        Form1.Show()
+        ' P_closed is the last step of the encoding, and the form is disposed here.
+        Me.Dispose()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Temp_file_delete()
+        Pos_sichern()
+        Form1.Show()
+        Me.Dispose()
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        aborted_text = "Video encoding aborted."
+        ' Only sets the flag. The read loop in Button1_ClickAsync acts on it.
+        aborted = 1
+    End Sub
+
+    ''' <summary>
+    ''' Reads pixel format, color space, color range and display aspect ratio of the encoded
+    ''' video stream with ffprobe.
+    ''' </summary>
+    Private Sub Source_info()
+        source_bitdepth = "8"
+        Ffp_proc.StartInfo.Arguments = "-v error -select_streams " & Label38.Text & " -show_entries stream=pix_fmt,color_space,color_range,display_aspect_ratio -of default=nw=1 " & Chr(34) & InputVideo & Chr(34)
+        Ffp_proc.Start()
+        Dim probe As String = Ffp_proc.StandardOutput.ReadToEnd()
+        Ffp_proc.WaitForExit()
+        Ffp_proc.Close()
+        For Each ln As String In probe.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim kv() As String = ln.Split("=")
+            If kv.Length < 2 Then Continue For
+            Select Case kv(0)
+                Case "pix_fmt"
+                    If kv(1).Contains("10") Then source_bitdepth = "10"
+                    If kv(1).Contains("12") Then source_bitdepth = "12"
+                Case "color_space"
+                    source_colorspace = kv(1)
+                Case "color_range"
+                    source_colorrange = kv(1)
+                Case "display_aspect_ratio"
+                    Label52.Text = "Source DAR " & kv(1)
+            End Select
+        Next
+        Label46.Text = source_colorspace
+        Label50.Text = source_colorrange
+        Label51.Text = source_bitdepth & " Bits"
+    End Sub
+
+    ''' <summary>
+    ''' Shows the settings box of the chosen encoder; the boxes lie on top of each other.
+    ''' </summary>
+    Private Sub DomainUpDown1_SelectedItemChanged(sender As Object, e As EventArgs) Handles DomainUpDown1.SelectedItemChanged
+        For Each gb As GroupBox In {GroupBox7, GroupBox15, GroupBox16, GroupBox17, GroupBox20, GroupBox21, Groupbox22, GroupBox24}
+            gb.Hide()
+        Next
+        Select Case DomainUpDown1.SelectedItem
+            Case "x264 (avc)", "x265 (hevc)"
+                Dim hevc As Boolean = DomainUpDown1.SelectedItem = "x265 (hevc)"
+                DomainUpDown3.Visible = Not hevc
+                DomainUpDown5.Visible = hevc
+                DomainUpDown6.Visible = Not hevc
+                Label35.Visible = Not hevc
+                Button9.Visible = hevc
+                GroupBox15.Show()
+            Case "mpeg 1/2"
+                GroupBox7.Show()
+            Case "divx", "xvid", "Theora", "wmv"
+                RadioButton14.Visible = DomainUpDown1.SelectedItem = "wmv"
+                RadioButton15.Visible = RadioButton14.Visible
+                GroupBox16.Show()
+            Case "vp8"
+                GroupBox21.Show()
+            Case "vp9"
+                GroupBox17.Show()
+            Case "av1"
+                Groupbox22.Show()
+            Case "ffv1"
+                GroupBox24.Show()
+            Case "DNxHD", "DNxHR"
+                ' DNxHD takes a bitrate in Mb/s, DNxHR a profile; DomainUpDown8 lists them.
+                If DomainUpDown1.SelectedItem = "DNxHD" Then
+                    Label30.Text = "Bitrate (Mb/s)"
+                    DUD8_populate_list = "36,45,60,75,90,115,120,145,175,185,220"
+                Else
+                    Label30.Text = "Profile"
+                    DUD8_populate_list = "LB,SQ,HQ,HQX,444"
+                End If
+                DomainUpDown8.Items.Clear()
+                For Each it As String In DUD8_populate_list.Split(",")
+                    DomainUpDown8.Items.Add(it)
+                Next
+                DomainUpDown8.SelectedIndex = 0
+                GroupBox20.Show()
+        End Select
+        Enc_settings()
+    End Sub
+
+    ''' <summary>
+    ''' Sets the preset, tune, profile, aspect, color and bit depth arguments from their controls.
+    ''' </summary>
+    Private Sub Enc_settings() Handles DomainUpDown2.SelectedItemChanged, DomainUpDown3.SelectedItemChanged, DomainUpDown5.SelectedItemChanged,
+        DomainUpDown6.SelectedItemChanged, DomainUpDown8.SelectedItemChanged, DomainUpDown9.SelectedItemChanged, DomainUpDown10.SelectedItemChanged,
+        DomainUpDown11.SelectedItemChanged, TextBox5.TextChanged
+        preset = ""
+        tune = ""
+        profile = ""
+        If DomainUpDown1.SelectedItem = "x264 (avc)" Or DomainUpDown1.SelectedItem = "x265 (hevc)" Then
+            If DomainUpDown2.SelectedIndex > 0 Then preset = "-preset " & DomainUpDown2.SelectedItem & " "
+            Dim tune_dud As DomainUpDown = If(DomainUpDown1.SelectedItem = "x264 (avc)", DomainUpDown3, DomainUpDown5)
+            If tune_dud.SelectedIndex > 0 Then tune = "-tune " & tune_dud.SelectedItem & " "
+            If DomainUpDown1.SelectedItem = "x264 (avc)" And DomainUpDown6.SelectedIndex > 0 Then profile = "-profile:v " & DomainUpDown6.SelectedItem & " "
+        End If
+        DNx_profile = ""
+        If DomainUpDown1.SelectedItem = "DNxHR" Then DNx_profile = "-profile:v dnxhr_" & LCase(DomainUpDown8.SelectedItem) & " "
+        ar = ""
+        If RadioButton11.Checked Then ar = "-aspect 4:3 "
+        If RadioButton12.Checked Then ar = "-aspect 16:9 "
+        If RadioButton9.Checked And TextBox5.Text <> "" Then ar = "-aspect " & TextBox5.Text.Replace(",", ".") & " "
+        Select Case DomainUpDown9.SelectedItem
+            Case "BT.470BG"
+                colorspace = "-colorspace bt470bg "
+            Case "SMPTE-170M"
+                colorspace = "-colorspace smpte170m "
+            Case "BT.709"
+                colorspace = "-colorspace bt709 "
+            Case "BT.2020"
+                colorspace = "-colorspace bt2020nc "
+            Case Else
+                colorspace = ""
+        End Select
+        Select Case DomainUpDown11.SelectedItem
+            Case "Full"
+                colorrange = "-color_range pc "
+            Case "Limited"
+                colorrange = "-color_range tv "
+            Case Else
+                colorrange = ""
+        End Select
+        Select Case DomainUpDown10.SelectedItem
+            Case "10 Bits"
+                bitdepth = " -pix_fmt yuv420p10le "
+            Case "8 Bits"
+                bitdepth = " -pix_fmt yuv420p "
+            Case Else
+                bitdepth = ""
+        End Select
+    End Sub
+
+    Private Sub RadioButton9_11_12_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton9.CheckedChanged, RadioButton11.CheckedChanged, RadioButton12.CheckedChanged
+        TextBox5.Enabled = RadioButton9.Checked
+        Enc_settings()
+    End Sub
+
+    ''' <summary>
+    ''' Writes a rate such as 25, 29.97 or 30000/1001 as num/den; the NTSC rates (23.976, 29.97,
+    ''' 59.94) become n*1000/1001.
+    ''' </summary>
+    Private Function Fps_fraction(rate As String) As String
+        If rate.Contains("/") Then Return rate.Trim()
+        Dim v As Double = Val(rate.Replace(",", "."))
+        If v <= 0 Then Return ""
+        If v = Math.Round(v) Then Return v.ToString & "/1"
+        Dim ntsc As Double = Math.Round(v * 1.001)
+        If Math.Abs(v * 1.001 - ntsc) < 0.01 Then Return (ntsc * 1000).ToString & "/1001"
+        Return Math.Round(v * 1000).ToString & "/1000"
+    End Function
+
+    ''' <summary>
+    ''' Target fps as num/den. With "Change length" the source is read at the target rate (fps1),
+    ''' so every frame is kept and the duration changes. Sets the fade-out start in seconds.
+    ''' </summary>
+    Private Sub Fps_control()
+        fps = Fps_fraction(TextBox3.Text)
+        s_fps = Fps_fraction(source_fps)
+        fps1 = ""
+        If CheckBox8.Checked And fps <> "" And s_fps <> "" Then
+            Dim f() As String = fps.Split("/"), sf() As String = s_fps.Split("/")
+            If fps <> s_fps Then fps1 = " -r " + fps
+            New_time = Math.Round(Val(dursec) * (Val(sf(0)) / Val(sf(1))) / (Val(f(0)) / Val(f(1))) / tl_speed).ToString
+        End If
+        ' NumericUpDown3 counts back from the end; without it the fade out ends with the video.
+        Dim fade_start As Double = Val(New_time) / 1000 + NumericUpDown3.Value
+        If NumericUpDown3.Value = 0 Then fade_start -= NumericUpDown6.Value
+        starttime = fade_start.ToString(Globalization.CultureInfo.InvariantCulture)
+    End Sub
+
+    Public Sub Nt_show()
+        Label44.Text = "New duration: " & TimeSpan.FromMilliseconds(Val(New_time)).ToString("hh\:mm\:ss\.fff")
+        Label44.Show()
+    End Sub
+
+    Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
+        If CheckBox8.Checked Then
+            Fps_control()
+            Nt_show()
+        End If
+    End Sub
+
+    Private Sub CheckBox8_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox8.CheckedChanged
+        tl_speed = 1
+        New_time = dursec
+        If CheckBox8.Checked Then
+            Fps_control()
+            Nt_show()
+        Else
+            Label44.Hide()
+        End If
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
+        ' IVTC always gives 24000/1001 fps (see Prepare_commandline).
+        If CheckBox1.Checked Then
+            CheckBox3.Checked = False
+            CheckBox8.Checked = False
+            TextBox3.Text = "23.976"
+        Else
+            TextBox3.Text = source_fps
+        End If
+        TextBox3.Enabled = Not CheckBox1.Checked
+        CheckBox8.Enabled = Not CheckBox1.Checked
+    End Sub
+
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
+        If CheckBox3.Checked Then
+            CheckBox9.Checked = False
+            CheckBox1.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Shows an option dialog. The dialogs dispose themselves, which on Mono leaves the other
+    ''' screens disabled after the modal loop, so they are enabled again.
+    ''' </summary>
+    Private Sub Show_dialog(d As Form)
+        d.ShowDialog(Me)
+        For Each f As Form In Application.OpenForms
+            f.Enabled = True
+        Next
+    End Sub
+
+    Private Sub CheckBox9_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox9.CheckedChanged
+        If CheckBox9.Checked Then
+            CheckBox3.Checked = False
+            Show_dialog(Deint_sel)
+            ' An empty choice leaves nothing to deinterlace with.
+            If deint_options = "" Then CheckBox9.Checked = False
+        End If
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
+        If CheckBox2.Checked Then
+            hard_ST_info = ""
+            Show_dialog(Sel_sub_s)
+            If hard_ST_info = "C" Or hard_ST_info = "" Then CheckBox2.Checked = False
+        Else
+            hard_ST_info = ""
+            Label36.Hide()
+        End If
+    End Sub
+
+    Private Sub CheckBox6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox6.CheckedChanged
+        ' The 3D LUT file is chosen when the box is ticked.
+        If CheckBox6.Checked Then
+            OpenFileDialog1.Title = "Select a 3D LUT"
+            OpenFileDialog1.Filter = "3D LUT|*.cube;*.3dl|All Files|*.*"
+            If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+                selected_LUT = OpenFileDialog1.FileName
+                Label6.Text = "Selected LUT: " & IO.Path.GetFileName(selected_LUT)
+                Label6.Show()
+            Else
+                CheckBox6.Checked = False
+            End If
+        Else
+            selected_LUT = ""
+            Label6.Hide()
+        End If
+    End Sub
+
+    Private Sub CheckBox12_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox12.CheckedChanged
+        If CheckBox12.Checked Then
+            GroupBox14.Hide()
+            GroupBox12.Show()
+        End If
+    End Sub
+
+    ' Creates the Avisynth script in the target folder; it becomes the source of the encoding.
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        source = IO.Path.Combine(target_folder, "My_Movie.avs")
+        IO.File.WriteAllText(source, "LWLibavVideoSource(" & Chr(34) & InputVideo & Chr(34) & ")" & vbCrLf)
+        Label20.Text = String.Format("{0, -15}{1}", "Source file:", IO.Path.GetFileName(source))
+        Button3.Show()
+        Button5.Show()
+    End Sub
+
+    ' Return without Avisynth support.
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        Temp_file_delete()
+        source = ""
+        Button3.Hide()
+        Button5.Hide()
+        Label20.Text = String.Format("{0, -15}{1}", "Source file:", IO.Path.GetFileName(InputVideo))
+        GroupBox12.Hide()
+        GroupBox14.Show()
+        CheckBox12.Checked = False
+    End Sub
+
+    Private Sub Label38_TextChanged(sender As Object, e As EventArgs) Handles Label38.TextChanged
+        stream_v = " -map 0:" & Label38.Text & " "
+    End Sub
+
+    Private Sub RadioButton1_2_3_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged, RadioButton2.CheckedChanged, RadioButton3.CheckedChanged
+        ' vp9: CRF for constant and constrained quality, bitrate for constrained quality and CBR.
+        NumericUpDown8.Enabled = Not RadioButton3.Checked
+        TextBox12.Enabled = Not RadioButton1.Checked
+    End Sub
+
+    Private Sub RadioButton6_7_8_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton6.CheckedChanged, RadioButton7.CheckedChanged, RadioButton8.CheckedChanged
+        NumericUpDown9.Enabled = RadioButton7.Checked
+    End Sub
+
+    Private Sub RadioButton4_5_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged, RadioButton5.CheckedChanged
+        ' mpeg: TextBox7 holds the bitrate in kb/s, or with "Target Size" the size in MB.
+        If RadioButton5.Checked Then
+            Label24.Text = "Target Size"
+            Label23.Text = "MB"
+        Else
+            Label24.Text = "Average Bitrate"
+            Label23.Text = "kbs"
+            Label22.Text = ""
+        End If
+        TextBox7_TextChanged(sender, e)
+    End Sub
+
+    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.TextChanged
+        If RadioButton5.Checked And Val(New_time) > 0 Then
+            DVD_BR = Int(Val(TextBox7.Text) * 8192 / (Val(New_time) / 1000)).ToString
+            Label22.Text = DVD_BR & " kbs"
+        End If
+    End Sub
+
+    Private Sub TextBox13_TextChanged(sender As Object, e As EventArgs) Handles TextBox13.TextChanged
+        ' vp8: the expected file size from the bitrate and the duration.
+        Label34.Text = "File Size ~" & Math.Round(Val(TextBox13.Text) * Val(New_time) / 1000 / 8192).ToString & " MB"
+    End Sub
+
+    Private Sub TextBox4_6_10_11_TextChanged(sender As Object, e As EventArgs) Handles TextBox4.TextChanged, TextBox6.TextChanged, TextBox10.TextChanged, TextBox11.TextChanged
+        ' DNxHR always gets a scale step; pad_top is the height of the black bar above the picture.
+        DNx_scale = "scale=" & TextBox4.Text & ":" & TextBox6.Text
+        pad_top = 0
+        If Val(TextBox11.Text) > Val(TextBox6.Text) Then pad_top = Int((Val(TextBox11.Text) - Val(TextBox6.Text)) / 4) * 2
+    End Sub
+
+    ''' <summary>
+    ''' The filter steps built so far take the video stream as input and hand it to the overlay
+    ''' that Prepare_commandline appends.
+    ''' </summary>
+    Private Sub Filter_complex()
+        If video_filter = "" Then
+            video_filter = "[0:" & Label38.Text & "]"
+        Else
+            video_filter = "[0:" & Label38.Text & "]" & video_filter.Substring(0, video_filter.Length - 1) & "[vf];[vf]"
+        End If
     End Sub
 
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
