@@ -373,12 +373,12 @@ Partial Public Class Form6
             End Select
         End If
         If CheckBox2.Checked Then
-            ' hard_ST_info is read by position. Character 0 is "F" for a separate subtitle file,
-            ' character 1 is the stream number (one digit only), and character 2 is "T" to draw
-            ' with the subtitles filter. Any other value at character 2 overlays the subtitle
-            ' stream instead.
-            If hard_ST_info.Substring(0, 1) = "F" Then
-                If hard_ST_info.Substring(2, 1) = "T" Then
+            ' hard_ST_info holds "?"-separated fields (Sel_sub_s). Field 0 is "E" for a separate
+            ' subtitle file, field 1 is the stream number, and field 2 is "T" to draw with the
+            ' subtitles filter. Any other value in field 2 overlays the subtitle stream instead.
+            Dim st_info() As String = hard_ST_info.Split("?")
+            If st_info(0) = "E" Then
+                If st_info(2) = "T" Then
                     hardsubtitle = hardsubtitle.Replace("\", "/\")
                     hardsubtitle = hardsubtitle.Replace(":", "\\:")
                     video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + ","
@@ -391,16 +391,15 @@ Partial Public Class Form6
                     stream_v = ""
                 End If
             Else
-                If hard_ST_info.Substring(2, 1) = "T" Then
+                If st_info(2) = "T" Then
                     hardsubtitle = filename
                     hardsubtitle = hardsubtitle.Replace("\", "/\")
                     hardsubtitle = hardsubtitle.Replace(":", "\\:")
-                    ' si is counted among the subtitle streams, so the absolute stream number is
-                    ' reduced by fst_s_track.
-                    video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + ":si=" + (Val(hard_ST_info.Substring(1, 1)) - fst_s_track).ToString + ","
+                    ' si is counted among the subtitle streams, as Sel_sub_s gives it.
+                    video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + ":si=" + st_info(1) + ","
                 Else
                     Filter_complex()
-                    additional += " -filter_complex " + video_filter + "[0:" + hard_ST_info.Substring(1, 1) + "]overlay[v] -map [v] "
+                    additional += " -filter_complex " + video_filter + "[0:" + st_info(1) + "]overlay[v] -map [v] "
                     video_filter = ""
                     stream_v = ""
                 End If

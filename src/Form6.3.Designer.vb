@@ -104,5 +104,7 @@ Partial Class Form6
     Friend WithEvents RadioButton20 As RadioButton
     Friend WithEvents RadioButton23 As RadioButton
     Friend WithEvents TextBox14 As TextBox
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label70 As Label
 End Class
 End Namespace

@@ -171,6 +171,8 @@ Partial Class Form6
         Me.Label55 = New System.Windows.Forms.Label()
         Me.Label54 = New System.Windows.Forms.Label()
         Me.Label53 = New System.Windows.Forms.Label()
+        Me.Label64 = New System.Windows.Forms.Label()
+        Me.Label70 = New System.Windows.Forms.Label()
         Me.GroupBox15.SuspendLayout()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox21.SuspendLayout()
@@ -237,6 +239,7 @@ Partial Class Form6
         Me.GroupBox15.Controls.Add(Me.Label19)
         Me.GroupBox15.Controls.Add(Me.NumericUpDown1)
         Me.GroupBox15.Controls.Add(Me.Label27)
+        Me.GroupBox15.Controls.Add(Me.Label64)
         Me.GroupBox15.ForeColor = System.Drawing.SystemColors.Menu
         Me.GroupBox15.Location = New System.Drawing.Point(251, 194)
         Me.GroupBox15.Name = "GroupBox15"
@@ -377,6 +380,25 @@ Partial Class Form6
         Me.Label27.Size = New System.Drawing.Size(45, 13)
         Me.Label27.TabIndex = 121
         Me.Label27.Text = "Label27"
+        '
+        'Label64
+        '
+        Me.Label64.AutoSize = True
+        Me.Label64.Location = New System.Drawing.Point(19, 220)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(45, 13)
+        Me.Label64.Text = "Label64"
+        Me.Label64.Visible = False
+        '
+        'Label70
+        '
+        Me.Label70.AutoSize = True
+        Me.Label70.ForeColor = System.Drawing.SystemColors.Menu
+        Me.Label70.Location = New System.Drawing.Point(128, 48)
+        Me.Label70.Name = "Label70"
+        Me.Label70.Size = New System.Drawing.Size(45, 13)
+        Me.Label70.Text = "Label70"
+        Me.Label70.Visible = False
         '
         'GroupBox21
         '
@@ -1622,6 +1644,7 @@ Partial Class Form6
         Me.GroupBox18.Controls.Add(Me.Label41)
         Me.GroupBox18.Controls.Add(Me.Label40)
         Me.GroupBox18.Controls.Add(Me.Label43)
+        Me.GroupBox18.Controls.Add(Me.Label70)
         Me.GroupBox18.ForeColor = System.Drawing.SystemColors.Menu
         Me.GroupBox18.Location = New System.Drawing.Point(611, 20)
         Me.GroupBox18.Name = "GroupBox18"

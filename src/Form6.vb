@@ -79,6 +79,12 @@ Partial Public Class Form6
     Private ReadOnly Vtd_proc As New Process()
     Public pad_top As Integer = 0
     Public tl_speed As Decimal = 1
+    Public HDR10 As Integer = 0
+    Public HDR_encoder As Integer = 0
+    Public level_tire As String = ""
+    Public itra_mx As String = ""
+    Public iter_mx As String = ""
+    Public sample_dur As Integer = 0
 
     Public Sub New()
         InitializeComponent()
@@ -385,6 +391,8 @@ Partial Public Class Form6
         tl_speed = 1
         New_time = dursec
         If CheckBox8.Checked Then
+            ' At the source rate the length changes by the time lapse speed.
+            If Fps_fraction(TextBox3.Text) = Fps_fraction(source_fps) Then Show_dialog(Time_lapse)
             Fps_control()
             Nt_show()
         Else
@@ -488,6 +496,96 @@ Partial Public Class Form6
         GroupBox14.Show()
         CheckBox12.Checked = False
     End Sub
+
+    Private Sub RadioButton17_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton17.CheckedChanged
+        If RadioButton17.Checked And Visible Then Show_dialog(Mpeg2_mx)
+    End Sub
+
+    Private Sub DomainUpDown6_SelectedItemChanged(sender As Object, e As EventArgs) Handles DomainUpDown6.SelectedItemChanged
+        ' A chosen profile gets its level (and for hevc the tier).
+        If DomainUpDown6.SelectedIndex > 0 And Visible Then
+            Show_dialog(Add_pfl_set)
+            Label27.Text = "Level " & level_tire.Split("?")(0) & If(level_tire.EndsWith("?1"), " High Tier", "")
+            Label27.Show()
+        Else
+            Label27.Hide()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' HDR10 analysis: ffprobe reads the transfer of the video stream and the mastering display
+    ''' and content light data of its first frame; HDR_set0 and HDR_set2 choose what is made of
+    ''' it, and hdr_support carries it to the encoder.
+    ''' </summary>
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
+        Dim v As New Dictionary(Of String, String)
+        Ffp_proc.StartInfo.Arguments = "-v error -select_streams " & Label38.Text & " -read_intervals %+#1 -show_entries stream=color_transfer:frame_side_data_list -of default=nw=1 " & Chr(34) & InputVideo & Chr(34)
+        Ffp_proc.Start()
+        For Each ln As String In Ffp_proc.StandardOutput.ReadToEnd().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim kv() As String = ln.Split("=")
+            ' Chromaticities come as n/50000 and luminances as n/10000: x265 takes the numerators.
+            If kv.Length = 2 AndAlso Not v.ContainsKey(kv(0)) Then v.Add(kv(0), kv(1).Split("/")(0))
+        Next
+        Ffp_proc.WaitForExit()
+        Ffp_proc.Close()
+        Dim n = Function(key As String) If(v.ContainsKey(key), v(key), "")
+        hdr_parse_success = 0
+        If n("red_x") <> "" And n("max_luminance") <> "" Then
+            r = "R(" & n("red_x") & "," & n("red_y") & ")"
+            g = "G(" & n("green_x") & "," & n("green_y") & ")"
+            b = "B(" & n("blue_x") & "," & n("blue_y") & ")"
+            wp = "WP(" & n("white_point_x") & "," & n("white_point_y") & ")"
+            l = "L(" & n("max_luminance") & "," & n("min_luminance") & ")"
+            hdr_parse_success = 1
+        End If
+        cll = ""
+        If n("max_content") <> "" Then cll = n("max_content") & "," & n("max_average")
+        Select Case n("color_transfer")
+            Case "smpte2084"
+                HDR10 = If(hdr_parse_success = 1, 1, 9)
+                Label70.Text = If(HDR_type = "", "HDR10", HDR_type)
+            Case "arib-std-b67"
+                HDR10 = 2
+                Label70.Text = "HLG"
+            Case Else
+                HDR10 = 0
+                Label70.Text = "SDR"
+        End Select
+        Label70.Show()
+        Show_dialog(HDR_set0)
+        HDR_encoder = 0
+        hdr_support = ""
+        ' Kept HDR10 or HLG (choices 1 and 2) is written into the stream; x265 or SVT-AV1 encode it.
+        If HDR10 = 1 Or HDR10 = 2 Then
+            Show_dialog(HDR_set2)
+            Dim trc As String = If(HDR10 = 1, "smpte2084", "arib-std-b67")
+            If HDR_encoder = 1 Then
+                DomainUpDown1.SelectedItem = "av1"
+                DomainUpDown7.SelectedItem = "SVT-AV1"
+                hdr_support = "-svtav1-params enable-hdr=1:color-primaries=bt2020:transfer-characteristics=" & If(HDR10 = 1, "smpte2084", "hlg") & ":matrix-coefficients=bt2020-ncl"
+                If HDR10 = 1 And hdr_parse_success = 1 Then hdr_support &= ":mastering-display=" & Svt_md()
+                If HDR10 = 1 And cll <> "" Then hdr_support &= ":content-light=" & cll
+            Else
+                hdr_support = "-x265-params hdr10-opt=1:repeat-headers=1:colorprim=bt2020:transfer=" & trc & ":colormatrix=bt2020nc"
+                If HDR10 = 1 And hdr_parse_success = 1 Then hdr_support &= ":hdr10=1:master-display=" & g & b & r & wp & l
+                If HDR10 = 1 And cll <> "" Then hdr_support &= ":max-cll=" & cll
+            End If
+            hdr_support &= " -pix_fmt yuv420p10le "
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The mastering display for SVT-AV1, which takes the values as decimals.
+    ''' </summary>
+    Private Function Svt_md() As String
+        Dim d = Function(s As String, div As Double) (Val(s) / div).ToString(Globalization.CultureInfo.InvariantCulture)
+        Dim xy = Function(s As String, tag As String)
+                     Dim p() As String = s.Substring(tag.Length + 1).TrimEnd(")").Split(",")
+                     Return tag & "(" & d(p(0), 50000) & "," & d(p(1), 50000) & ")"
+                 End Function
+        Dim lum() As String = l.Substring(2).TrimEnd(")").Split(",")
+        Return xy(g, "G") & xy(b, "B") & xy(r, "R") & xy(wp, "WP") & "L(" & d(lum(0), 10000) & "," & d(lum(1), 10000) & ")"
+    End Function
 
     Private Sub Label38_TextChanged(sender As Object, e As EventArgs) Handles Label38.TextChanged
         stream_v = " -map 0:" & Label38.Text & " "

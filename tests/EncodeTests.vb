@@ -12,7 +12,7 @@ Public Class EncodeTests
         Ui.Run(Sub() Dispose_open_forms(""))
     End Sub
 
-    Private Shared Function Open_form6(clip As String) As Form6
+    Friend Shared Function Open_form6(clip As String) As Form6
         Ui.Select_source(clip)
         Ui.Run(Sub() My.Forms.Form1.Button6.PerformClick())
         Ui.WaitFor(Function() My.Forms.Form6.Visible)
