@@ -34,7 +34,6 @@ Public Class EncodeTests
     ''' <summary>Clicks Encode, waits for the return to Form1 and gives the output file.</summary>
     Friend Shared Function Encode(f As Form6) As String
         Ui.Messages.Clear()
-        Ui.Run(Sub() per_cent = 0)
         Ui.Post(Sub() f.Button1.PerformClick())
         Ui.WaitFor(Function() f.IsDisposed AndAlso My.Forms.Form1.Visible, 120)
         Assert.Contains("Video Encoding: Done!", Ui.Messages)
@@ -50,7 +49,7 @@ Public Class EncodeTests
     End Function
 
     <Fact>
-    Public Sub X264_encodes_a_crop_scaled_and_faded_clip_with_progress()
+    Public Sub X264_encodes_a_crop_scaled_and_faded_clip()
         Dim f = Open_form6(Ui.Make_clip("enc264.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4"))
         Ui.Run(Sub()
                    f.TextBox8.Text = "200"
@@ -64,7 +63,6 @@ Public Class EncodeTests
         Dim out As String = Encode(f)
         Assert.Equal({"h264", "100", "80", "25/1"}, Probe(out).Take(4))
         Assert.EndsWith("enc264_h264.mkv", out)
-        Assert.InRange(per_cent, 50, 100)
     End Sub
 
     <Fact>
@@ -109,15 +107,14 @@ Public Class EncodeTests
     End Sub
 
     <Fact>
-    Public Sub Abort_stops_the_encoding_and_removes_the_output()
+    Public Sub Progress_is_shown_and_Abort_stops_the_encoding_and_removes_the_output()
         Dim f = Open_form6(Ui.Make_clip("encabort.mkv", "-f lavfi -i testsrc=size=640x480:rate=25:duration=30 -c:v mpeg4"))
         Ui.Messages.Clear()
         Ui.Run(Sub()
-                   f.DomainUpDown1.SelectedItem = "x265 (hevc)"
-                   f.DomainUpDown2.SelectedItem = "placebo"
+                   f.DomainUpDown2.SelectedItem = "veryslow"
                End Sub)
         Ui.Post(Sub() f.Button1.PerformClick())
-        Ui.WaitFor(Function() f.Button4.Visible AndAlso f.Label9.Text.Contains("frame="), 60)
+        Ui.WaitFor(Function() f.Button4.Visible AndAlso f.ProgressBar1.Value > 0 AndAlso f.Label4.Text = f.ProgressBar1.Value & "%", 60)
         Ui.Run(Sub() f.Button4.PerformClick())
         Ui.WaitFor(Function() f.IsDisposed AndAlso My.Forms.Form1.Visible)
         Assert.Contains(Ui.Messages, Function(m) m.Contains("Video encoding aborted."))
