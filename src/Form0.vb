@@ -18,6 +18,8 @@ Public Class Form0
         target_folder = My.Settings.t_folder
         source_folder = target_folder
         ff_path = My.Settings.ffmpeg_path
+        show_cmd = My.Settings.show_cmd                       'Settings page 2 (CL_Settings2)
+        change_destination = My.Settings.change_destination
 
         Label1.Hide()
         Label2.Hide()
@@ -39,7 +41,7 @@ Public Class Form0
 
     Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Pos_sichern()   'Save position to settings    
-        Application.Exit()
+        App_stop()
     End Sub
 
     ''' <summary>

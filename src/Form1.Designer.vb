@@ -28,10 +28,14 @@ Partial Class Form1
         Me.Label44 = New System.Windows.Forms.Label()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button38 = New System.Windows.Forms.Button()
+        Me.Button39 = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button_Settings = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -103,10 +107,14 @@ Partial Class Form1
         'FlowLayoutPanel1
         '
         Me.FlowLayoutPanel1.Controls.Add(Me.Button1)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button38)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button39)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button6)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button7)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button_Settings)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
         Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
@@ -117,6 +125,20 @@ Partial Class Form1
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(115, 30)
         Me.Button1.Text = "New Source"
+        '
+        'Button38
+        '
+        Me.Button38.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button38.Name = "Button38"
+        Me.Button38.Size = New System.Drawing.Size(115, 30)
+        Me.Button38.Text = "Batch Tasks"
+        '
+        'Button39
+        '
+        Me.Button39.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button39.Name = "Button39"
+        Me.Button39.Size = New System.Drawing.Size(115, 30)
+        Me.Button39.Text = "Scan for Errors"
         '
         'Button8
         '
@@ -145,6 +167,19 @@ Partial Class Form1
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(115, 30)
         Me.Button6.Text = "Encode Video"
+        'Button7
+        '
+        Me.Button7.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(115, 30)
+        Me.Button7.Text = "Multiplex"
+        '
+        'Button_Settings
+        '
+        Me.Button_Settings.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button_Settings.Name = "Button_Settings"
+        Me.Button_Settings.Size = New System.Drawing.Size(115, 30)
+        Me.Button_Settings.Text = "Settings"
         '
         'Form1
         '
@@ -175,9 +210,13 @@ Partial Class Form1
     Friend WithEvents Label44 As Label
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents Button1 As Button
+    Friend WithEvents Button38 As Button
+    Friend WithEvents Button39 As Button
     Friend WithEvents Button8 As Button
     Friend WithEvents Button9 As Button
     Friend WithEvents Button40 As Button
     Friend WithEvents Button6 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Button_Settings As Button
 End Class
 End Namespace

@@ -54,6 +54,16 @@ Public Class Form1
         Open_screen(Form2)
     End Sub
 
+    Private Sub Button38_Click(sender As Object, e As EventArgs) Handles Button38.Click
+        batch_sfe = 0
+        Open_screen(Form38)
+    End Sub
+
+    Private Sub Button39_Click(sender As Object, e As EventArgs) Handles Button39.Click
+        batch_sfe = 1
+        Open_screen(Form38)
+    End Sub
+
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Open_screen(Form8)
     End Sub
@@ -68,6 +78,15 @@ Public Class Form1
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Open_screen(Form6)
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        Open_screen(Form7)
+    End Sub
+
+    Private Sub Button_Settings_Click(sender As Object, e As EventArgs) Handles Button_Settings.Click
+        ' CL_Settings is a dialog: it returns here when closed.
+        CL_Settings.ShowDialog(Me)
+        ' CL_Settings disposes itself, and Mono then leaves this owner disabled.
+        Me.Enabled = True
     End Sub
 End Class
 End Namespace
