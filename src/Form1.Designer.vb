@@ -167,6 +167,7 @@ Partial Class Form1
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New System.Drawing.Size(115, 30)
         Me.Button6.Text = "Encode Video"
+        '
         'Button7
         '
         Me.Button7.BackColor = System.Drawing.Color.LightSteelBlue
