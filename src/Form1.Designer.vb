@@ -34,6 +34,7 @@ Partial Class Form1
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
+        Me.Button6 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button_Settings = New System.Windows.Forms.Button()
         Me.GroupBox10.SuspendLayout()
@@ -113,11 +114,12 @@ Partial Class Form1
         Me.FlowLayoutPanel1.Controls.Add(Me.Button8)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button9)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button40)
+        Me.FlowLayoutPanel1.Controls.Add(Me.Button6)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button7)
         Me.FlowLayoutPanel1.Controls.Add(Me.Button_Settings)
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(12, 130)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
-        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 100)
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(500, 120)
         '
         'Button1
         '
@@ -168,6 +170,13 @@ Partial Class Form1
         Me.Button40.Size = New System.Drawing.Size(115, 30)
         Me.Button40.Text = "Extract Streams"
         '
+        'Button6
+        '
+        Me.Button6.BackColor = System.Drawing.Color.LightSteelBlue
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(115, 30)
+        Me.Button6.Text = "Encode Video"
+        '
         'Button7
         '
         Me.Button7.BackColor = System.Drawing.Color.LightSteelBlue
@@ -186,7 +195,7 @@ Partial Class Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(524, 242)
+        Me.ClientSize = New System.Drawing.Size(524, 262)
         Me.Controls.Add(Me.Label20)
         Me.Controls.Add(Me.GroupBox10)
         Me.Controls.Add(Me.FlowLayoutPanel1)
@@ -217,6 +226,7 @@ Partial Class Form1
     Friend WithEvents Button8 As Button
     Friend WithEvents Button9 As Button
     Friend WithEvents Button40 As Button
+    Friend WithEvents Button6 As Button
     Friend WithEvents Button7 As Button
     Friend WithEvents Button_Settings As Button
 End Class

@@ -80,6 +80,10 @@ Public Class Form1
         Open_screen(Form40)
     End Sub
 
+    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
+        Open_screen(Form6)
+    End Sub
+
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         Open_screen(Form7)
     End Sub
