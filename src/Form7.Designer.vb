@@ -129,6 +129,7 @@ Partial Class Form7
         'Label5
         '
         Me.Label5.Location = New System.Drawing.Point(25, 330)
+        Me.Label5.ForeColor = System.Drawing.Color.White
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(200, 13)
         Me.Label5.Text = "Label5"
@@ -136,6 +137,7 @@ Partial Class Form7
         'Label17
         '
         Me.Label17.Location = New System.Drawing.Point(290, 365)
+        Me.Label17.ForeColor = System.Drawing.Color.White
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(250, 13)
         Me.Label17.Text = "Chapters: None"
@@ -143,6 +145,7 @@ Partial Class Form7
         'Label19
         '
         Me.Label19.Location = New System.Drawing.Point(560, 365)
+        Me.Label19.ForeColor = System.Drawing.Color.White
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(150, 13)
         Me.Label19.Text = "Label19"
@@ -159,6 +162,7 @@ Partial Class Form7
         'Label1
         '
         Me.Label1.Location = New System.Drawing.Point(589, 470)
+        Me.Label1.ForeColor = System.Drawing.Color.White
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(44, 13)
         Me.Label1.Text = "Percent"
@@ -167,6 +171,7 @@ Partial Class Form7
         'Label3
         '
         Me.Label3.Location = New System.Drawing.Point(25, 500)
+        Me.Label3.ForeColor = System.Drawing.Color.White
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(664, 13)
         Me.Label3.Text = "FFmpeg"
@@ -175,6 +180,7 @@ Partial Class Form7
         'Label8
         '
         Me.Label8.Location = New System.Drawing.Point(25, 530)
+        Me.Label8.ForeColor = System.Drawing.Color.White
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(664, 13)
         Me.Label8.Text = "Label8"
@@ -183,6 +189,7 @@ Partial Class Form7
         'Label20
         '
         Me.Label20.Location = New System.Drawing.Point(25, 550)
+        Me.Label20.ForeColor = System.Drawing.Color.White
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(664, 13)
         Me.Label20.Text = "Label 20"
@@ -191,6 +198,7 @@ Partial Class Form7
         'Label26
         '
         Me.Label26.Location = New System.Drawing.Point(708, 540)
+        Me.Label26.ForeColor = System.Drawing.Color.White
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(109, 13)
         Me.Label26.Text = "Output"

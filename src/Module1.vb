@@ -279,6 +279,9 @@ Public Module Module1
 
     Public Sub Play_it(args As String)
         FL_Info()
+        ' Mono splits the arguments as a shell does, dropping single quotes and backslashes that
+        ' ffplay's filter options need as they get them on Windows: there they are handed on escaped.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then args = args.Replace("\", "\\").Replace("'", "\'")
         Fpl_proc.StartInfo.Arguments = args
         Fpl_proc.Start()
         ProcessId1 = Fpl_proc.Id
