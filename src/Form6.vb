@@ -166,7 +166,7 @@ Partial Public Class Form6
         Temp_file_delete()
         Pos_sichern()
         ' Closing this screen ends the whole application.
-        Windows.Forms.Application.Exit()
+        App_stop()
     End Sub
 
     Private Sub Pos_sichern()
