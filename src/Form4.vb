@@ -30,7 +30,6 @@ Public Class Form4
         Label23.Hide()
         F_Info()
         FP_Info()
-        output = Path.GetFileNameWithoutExtension(InputVideo)
         Label5.Text = String.Format("{0, -15}{1}", "Source file:", Path.GetFileName(InputVideo))
         ' The audio streams of the source, "1,2," in A_streams
         For Each a_id In A_streams.Split({","c}, StringSplitOptions.RemoveEmptyEntries)

@@ -73,7 +73,7 @@ Public Class AudioTests
     End Function
 
     Private Shared Function Probe(file As String, args As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("ffmpeg", "-hide_banner -i """ & file & """ " & args & " -f null -") With {
+        Dim p = Process.Start(New ProcessStartInfo("ffmpeg", "-hide_banner -i """ & file.Replace("\", "/") & """ " & args & " -f null -") With {
                               .UseShellExecute = False, .RedirectStandardError = True})
         Dim log As String = p.StandardError.ReadToEnd()
         p.WaitForExit()
