@@ -82,9 +82,9 @@ Public Class BatchTests
         Execute()
         Ui.WaitFor(Function() My.Forms.Form38.Button7.Visible AndAlso ProcessId <> 0)
         Ui.Run(Sub() My.Forms.Form38.Button7.PerformClick())
-        Ui.WaitFor(Function() My.Forms.Form38.Button4.Visible)
+        ' The output goes once the abort box is answered, after Execute shows again.
+        Ui.WaitFor(Function() My.Forms.Form38.Button4.Visible AndAlso Not File.Exists(Path.Combine(Ui.Work, "abort_remux.mkv")))
         Assert.Contains(Ui.Messages, Function(m) m.Contains("Batch processing aborted."))
-        Assert.False(File.Exists(Path.Combine(Ui.Work, "abort_remux.mkv")))
         Assert.Equal({slow}, Ui.Get(Function() BT_open_obj.ToArray()))
         Assert.Equal(1, Ui.Get(Function() My.Forms.Form38.DataGridView1.Rows.Count))
     End Sub
