@@ -109,7 +109,10 @@ Public Class CutJoinExtractTests
                          End If
                      End Sub
         Try
-            Ui.Run(Sub() My.Forms.Form1.Button40.PerformClick())
+            Ui.Run(Sub()
+                       Streams_wf_obj.Clear()
+                       My.Forms.Form1.Button40.PerformClick()
+                   End Sub)
             Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
             Ui.WaitFor(Function() My.Forms.Form1.Visible)
         Finally
