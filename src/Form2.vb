@@ -98,14 +98,7 @@ Public Class Form2
     ''' stream, read with ffprobe; a missing value is "".
     ''' </summary>
     Private Function Probe_facts(file As String) As String()
-        FP_Info()
-        Ffp_proc.StartInfo.Arguments = "-v error -show_entries format=duration,start_time:stream=field_order,color_transfer,start_time -select_streams v:0 -of default=nw=1 """ & file & """"
-        Ffp_proc.Start()
-        ProcessId1 = Ffp_proc.Id
-        Dim probe As String = Ffp_proc.StandardOutput.ReadToEnd()
-        Ffp_proc.WaitForExit()
-        Ffp_proc.Close()
-        ProcessId1 = 0
+        Dim probe As String = FP_Run("-v error -show_entries format=duration,start_time:stream=field_order,color_transfer,start_time -select_streams v:0 -of default=nw=1 """ & file & """")
         Dim facts() As String = {"", "", "", "", ""}
         Dim start_seen As Integer = 0
         For Each ln As String In probe.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)

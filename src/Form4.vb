@@ -48,7 +48,7 @@ Public Class Form4
         For Each s In source_elements_obj
             If s.Id = Label6.Text Then audio_codec = s.Codec
         Next
-        audio_channels = Probe("-v error -select_streams " & Label6.Text & " -show_entries stream=channels -of csv=p=0 " & Chr(34) & InputVideo & Chr(34)).Trim
+        audio_channels = FP_Run("-v error -select_streams " & Label6.Text & " -show_entries stream=channels -of csv=p=0 " & Chr(34) & InputVideo & Chr(34)).Trim
         Select Case audio_codec
             Case "ac3", "eac3", "aac", "mp2", "mp3", "flac", "dts"
                 ext_select = "." & audio_codec
@@ -57,7 +57,7 @@ Public Class Form4
         End Select
         ' The stream keeps its codec, so filters need an encoder for it
         not_allwd = 1
-        For Each ln In Probe("-v error -codecs").Split(vbLf)
+        For Each ln In FP_Run("-v error -codecs").Split(vbLf)
             If ln.Length > 8 AndAlso ln.Substring(8).StartsWith(audio_codec & " ") AndAlso ln.Substring(2, 1) = "E" Then not_allwd = 0
         Next
         Button1.Visible = (not_allwd = 0)
@@ -68,15 +68,6 @@ Public Class Form4
         DomainUpDown3.SelectedItem = audio_channels
         Ch_count()
     End Sub
-    Private Function Probe(args As String) As String
-        Ffp_proc.StartInfo.Arguments = args
-        Ffp_proc.Start()
-        ProcessId1 = Ffp_proc.Id
-        Dim result As String = Ffp_proc.StandardOutput.ReadToEnd()
-        Ffp_proc.WaitForExit()
-        Ffp_proc.Close()
-        Return result
-    End Function
     Private Sub DomainUpDown3_SelectedItemChanged(sender As Object, e As EventArgs) Handles DomainUpDown3.SelectedItemChanged
         ' Another channel count drops an earlier remap
         channels_remapped = 0

@@ -212,11 +212,7 @@ Partial Public Class Form6
     ''' </summary>
     Private Sub Source_info()
         source_bitdepth = "8"
-        Ffp_proc.StartInfo.Arguments = "-v error -select_streams " & Label38.Text & " -show_entries stream=pix_fmt,color_space,color_range,display_aspect_ratio -of default=nw=1 " & Chr(34) & InputVideo & Chr(34)
-        Ffp_proc.Start()
-        Dim probe As String = Ffp_proc.StandardOutput.ReadToEnd()
-        Ffp_proc.WaitForExit()
-        Ffp_proc.Close()
+        Dim probe As String = FP_Run("-v error -select_streams " & Label38.Text & " -show_entries stream=pix_fmt,color_space,color_range,display_aspect_ratio -of default=nw=1 " & Chr(34) & InputVideo & Chr(34))
         For Each ln As String In probe.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim kv() As String = ln.Split("=")
             If kv.Length < 2 Then Continue For
@@ -519,15 +515,11 @@ Partial Public Class Form6
     ''' </summary>
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         Dim v As New Dictionary(Of String, String)
-        Ffp_proc.StartInfo.Arguments = "-v error -select_streams " & Label38.Text & " -read_intervals %+#1 -show_entries stream=color_transfer:frame_side_data_list -of default=nw=1 " & Chr(34) & InputVideo & Chr(34)
-        Ffp_proc.Start()
-        For Each ln As String In Ffp_proc.StandardOutput.ReadToEnd().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        For Each ln As String In FP_Run("-v error -select_streams " & Label38.Text & " -read_intervals %+#1 -show_entries stream=color_transfer:frame_side_data_list -of default=nw=1 " & Chr(34) & InputVideo & Chr(34)).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim kv() As String = ln.Split("=")
             ' Chromaticities come as n/50000 and luminances as n/10000: x265 takes the numerators.
             If kv.Length = 2 AndAlso Not v.ContainsKey(kv(0)) Then v.Add(kv(0), kv(1).Split("/")(0))
         Next
-        Ffp_proc.WaitForExit()
-        Ffp_proc.Close()
         Dim n = Function(key As String) If(v.ContainsKey(key), v(key), "")
         hdr_parse_success = 0
         If n("red_x") <> "" And n("max_luminance") <> "" Then

@@ -172,6 +172,21 @@ Public Module Module1
         Proc_Info(Ffp_proc, "ffprobe.exe", True)
     End Sub
 
+    ''' <summary>
+    ''' Runs ffprobe with args and returns what it writes.
+    ''' </summary>
+    Public Function FP_Run(args As String) As String
+        FP_Info()
+        Ffp_proc.StartInfo.Arguments = args
+        Ffp_proc.Start()
+        ProcessId1 = Ffp_proc.Id
+        Dim out As String = Ffp_proc.StandardOutput.ReadToEnd()
+        Ffp_proc.WaitForExit()
+        Ffp_proc.Close()
+        ProcessId1 = 0
+        Return out
+    End Function
+
     Public Sub FL_Info()
         Fpl_proc.StartInfo.FileName = IO.Path.Combine(My.Settings.ffmpeg_path, "ffplay.exe")
         Fpl_proc.StartInfo.UseShellExecute = False
@@ -197,14 +212,7 @@ Public Module Module1
     ''' </summary>
     Public Function Analyze_new_source(f As Form) As List(Of Stream)
         Dim result As New List(Of Stream)
-        FP_Info()
-        Ffp_proc.StartInfo.Arguments = "-v error -show_streams -show_chapters -show_format -of flat=h=0 """ & Analyze_ns_input & """"
-        Ffp_proc.Start()
-        ProcessId1 = Ffp_proc.Id
-        Dim probe As String = Ffp_proc.StandardOutput.ReadToEnd()
-        Ffp_proc.WaitForExit()
-        Ffp_proc.Close()
-        ProcessId1 = 0
+        Dim probe As String = FP_Run("-v error -show_streams -show_chapters -show_format -of flat=h=0 """ & Analyze_ns_input & """")
         Dim values As New Dictionary(Of String, String)
         For Each ln As String In probe.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim eq As Integer = ln.IndexOf("="c)
