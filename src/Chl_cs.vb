@@ -34,13 +34,17 @@ Public Class Chl_cs
     Private Sub CH_info()
         Dim a As String = ""
         Select Case Form4.DomainUpDown3.SelectedItem
+            Case "1"
+                a = "FC"
+            Case "2"
+                a = "FL?FR"
             Case "3"
                 a = "FL?FR?FC"
             Case "4"
                 a = "FL?FR?FC?BC"
             Case "5"
                 a = "FL?FR?FC?BL?BR"
-            Case "6"
+            Case "6", "8 to 6"
                 a = "FL?FR?FC?LFE?BL?BR"
             Case "7"
                 a = "FL?FR?FC?BL?BR?SL?SR"

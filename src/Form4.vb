@@ -74,8 +74,8 @@ Public Class Form4
         Label21.Hide()
         Ch_count()
     End Sub
-    ' Channels that reach the filters
-    Private Sub Ch_count()
+    ' Channels that reach the filters, counted again whenever the downmix shown changes
+    Private Sub Ch_count() Handles Label17.TextChanged
         proc_audio_channels = Val(DomainUpDown3.Text.Split(" ").Last)
         If Label17.Text <> "" And Label17.Text <> "No downmix" Then proc_audio_channels = 2
     End Sub

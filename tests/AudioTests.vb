@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The audio screen Form4, opened from Form1, with its dialogs (filters, downmix, remap, extras),
-''' on a clip with a stereo AAC stream (1) and a 5.1 AC3 stream (2) whose first ten frames carry
+''' on a clip with a stereo AAC stream (1), loud on the left, and a 5.1 AC3 stream (2) whose first ten frames carry
 ''' another header value than the rest.
 ''' </summary>
 Public Class AudioTests
@@ -21,7 +21,7 @@ Public Class AudioTests
             Dim a As String = Ui.Make_clip("a.ac3", "-f lavfi -i sine=d=0.32:r=48000 -af aformat=channel_layouts=5.1 -b:a 384k -audio_service_type ma")
             Dim b As String = Ui.Make_clip("b.ac3", "-f lavfi -i sine=d=1.7:r=48000 -af aformat=channel_layouts=5.1 -b:a 384k -audio_service_type ef")
             File.WriteAllBytes(Path.Combine(Ui.Work, "c.ac3"), File.ReadAllBytes(a).Concat(File.ReadAllBytes(b)).ToArray())
-            clip = Ui.Make_clip("audio_src.mkv", "-f lavfi -i testsrc=size=160x120:rate=10:duration=2 -f lavfi -i sine=d=2 -i """ &
+            clip = Ui.Make_clip("audio_src.mkv", "-f lavfi -i testsrc=size=160x120:rate=10:duration=2 -f lavfi -i aevalsrc=0.5*sin(440*2*PI*t)|0.05*sin(1000*2*PI*t):d=2 -i """ &
                                 Path.Combine(Ui.Work, "c.ac3") & """ -map 0 -map 1 -map 2 -c:v mpeg4 -c:a:0 aac -ac:a:0 2 -c:a:1 copy")
         End If
         Return clip
@@ -80,8 +80,8 @@ Public Class AudioTests
         Return log
     End Function
 
-    Private Shared Function Max_volume(file As String, map As String) As Double
-        Dim log As String = Probe(file, "-map " & map & " -af volumedetect")
+    Private Shared Function Max_volume(file As String, map As String, Optional pan As String = "") As Double
+        Dim log As String = Probe(file, "-map " & map & " -af " & pan & "volumedetect")
         Return Val(log.Substring(log.IndexOf("max_volume:") + 11))
     End Function
 
@@ -106,14 +106,15 @@ Public Class AudioTests
     End Sub
 
     <Theory>
-    <InlineData(1, "DAN_set", "", "Button3", "dynaudnorm=f=150:g=21:m=5:c=1,")>
-    <InlineData(2, "LN_set", "RadioButton1", "Button1", "loudnorm=I=-24.0:LRA=7.0:TP=-2.0,")>
-    <InlineData(2, "LN_set", "RadioButton2", "Button1", "loudnorm=I=-24.0:LRA=7.0:TP=-2.0:print_format=json,")>
-    <InlineData(3, "Sn_set", "RadioButton2", "Button3", "speechnorm=e=6.25:r=0.00001:l=1,")>
-    <InlineData(4, "Comp_set", "RadioButton2", "Button3", "compand=attacks=0:decays=0.1:points=-80/-80|-6/-6|20/-6:gain=0,")>
-    <InlineData(5, "CLN_set", "", "Button1", "cleverNorm")>
-    Public Sub Each_filter_is_chosen_in_its_dialog_and_the_stream_encoded_with_it(box As Integer, dialog As String, radio As String, ok As String, af As String)
-        Open_audio("1")
+    <InlineData("1", 1, "DAN_set", "", "Button3", "dynaudnorm=f=150:g=21:m=5:c=1,")>
+    <InlineData("1", 2, "LN_set", "RadioButton1", "Button1", "loudnorm=I=-24.0:LRA=7.0:TP=-2.0,")>
+    <InlineData("1", 2, "LN_set", "RadioButton2", "Button1", "loudnorm=I=-24.0:LRA=7.0:TP=-2.0:print_format=json,")>
+    <InlineData("1", 3, "Sn_set", "RadioButton2", "Button3", "speechnorm=e=6.25:r=0.00001:l=1,")>
+    <InlineData("1", 4, "Comp_set", "RadioButton2", "Button3", "compand=attacks=0:decays=0.1:points=-80/-80|-6/-6|20/-6:gain=0,")>
+    <InlineData("1", 5, "CLN_set", "", "Button1", "cleverNorm")>
+    <InlineData("2", 2, "LN_set", "RadioButton1", "Button1", "loudnorm=I=-24.0:LRA=7.0:TP=-2.0,")>
+    Public Sub Each_filter_is_chosen_in_its_dialog_and_the_stream_encoded_with_it(stream As String, box As Integer, dialog As String, radio As String, ok As String, af As String)
+        Open_audio(stream)
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
                    {"A_flt", Sub(f) Ctl(Of CheckBox)(f, "CheckBox" & box).Checked = True},
                    {dialog, Sub(f)
@@ -122,6 +123,8 @@ Public Class AudioTests
                             End Sub}})
         Dialog_from_form4("Button7", "A_flt")
         Assert.Equal(af, Ui.Get(Function() My.Forms.Form4.af3))
+        ' The filter dialog shows the 5.1 stream's downmix as "Simple"
+        If stream = "2" Then Assert.Equal("Simple", Ui.Get(Function() My.Forms.Form4.Label17.Text))
         Dim out As String = Encode()
         Assert.Equal("stereo", Channels(out))
         ' cleverNorm raises the peak to 0 dB through its first pass
@@ -143,16 +146,19 @@ Public Class AudioTests
         Assert.Equal("stereo", Channels(out))
     End Sub
 
-    <Fact>
-    Public Sub Channels_are_remapped_one_by_one()
-        Open_audio("2")
+    <Theory>
+    <InlineData("2", "3", "c2?c1?0.5*c3+0.5*c4", "c1?c0?0.5*c2+0.5*c3?", "3.0")>
+    <InlineData("2", "8 to 6", "c1?c2?c3?c4?c5?c6", "c0?c1?c2?c3?c4?c5?", "5.1(side)")>
+    <InlineData("1", "2", "c2?c1", "c1?c0?", "stereo")>
+    Public Sub Channels_are_remapped_one_by_one(stream As String, layout As String, formulas As String, customs As String, channels_out As String)
+        Open_audio(stream)
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
                    {"Downmix", Sub(f)
                                    Ctl(Of RadioButton)(f, "RadioButton6").Checked = True
                                    Ctl(Of Button)(f, "Button3").PerformClick()
                                End Sub},
                    {"Chl_cs", Sub(f)
-                                  Ctl(Of TextBox)(f, "TextBox1").Text = {"c2", "c1", "0.5*c3+0.5*c4"}(My.Forms.Ch_remap.active_ch - 1)
+                                  Ctl(Of TextBox)(f, "TextBox1").Text = formulas.Split("?"c)(My.Forms.Ch_remap.active_ch - 1)
                                   Ctl(Of Button)(f, "Button1").PerformClick()
                               End Sub},
                    {"Ch_remap", Sub(f)
@@ -160,11 +166,14 @@ Public Class AudioTests
                                     If Ctl(Of Label)(f, "Label1").Text = "" Then done.Remove(f) Else Ctl(Of Button)(f, "Button1").PerformClick()
                                 End Sub}})
         Dialog_from_form4("Button3", "Downmix")
-        Ui.Run(Sub() My.Forms.Form4.DomainUpDown3.SelectedItem = "3")
+        Ui.Run(Sub() My.Forms.Form4.DomainUpDown3.SelectedItem = layout)
         Dialog_from_form4("Button13", "Ch_remap")
-        Assert.Equal("c1?c0?0.5*c2+0.5*c3?", Ui.Get(Function() My.Forms.Ch_remap.customs))
+        Assert.Equal(customs, Ui.Get(Function() My.Forms.Ch_remap.customs))
         Assert.True(Ui.Get(Function() My.Forms.Form4.Label21.Visible))
-        Assert.Equal("3.0", Channels(Encode()))
+        Dim out As String = Encode()
+        Assert.Equal(channels_out, Channels(out))
+        ' The loud left channel of the stereo source is now on the right
+        If stream = "1" Then Assert.InRange(Max_volume(out, "0:a", "pan=mono|c0=c1,") - Max_volume(out, "0:a", "pan=mono|c0=c0,"), 15, 30)
     End Sub
 
     <Fact>
