@@ -429,9 +429,7 @@ Public Class Form8
         Pos_sichern()
         Form13.Show()
         Form13.Refresh()
-        Fpl_proc.StartInfo.Arguments = dummy
-        Fpl_proc.Start()
-        ProcessId1 = Fpl_proc.Id
+        Play_it(dummy)
         ' Blocks the UI thread until ffplay closes.
         Do
         Loop While Not Fpl_proc.HasExited
@@ -469,7 +467,7 @@ Public Class Form8
     End Sub
 
     Private Async Sub Button2_ClickAsync(sender As Object, e As EventArgs) Handles Button2.Click 'cutting
-        Dim cutting_timing2, cutting_timing3 As Double
+        Dim cutting_timing3 As Double
         Dim lb1 As Integer
         Dim brrright As StreamReader
         Button3.Hide()
@@ -496,7 +494,6 @@ Public Class Form8
         Label9.Show()
         ProgressBar1.Show()
         Ffm_proc.StartInfo.Arguments = JAR
-        cutting_timing2 = Val(sta_sec) * 1000
         Ffm_proc.Start()
         ProcessId = Ffm_proc.Id
         Do
@@ -512,7 +509,7 @@ Public Class Form8
                         ' InStr is 1-based, so lb1 + 4 is the 0-based index just past "time=".
                         ' "time=00:01:23.45" parses to 83450 ms. Values that cannot be parsed,
                         ' such as N/A, fall into the empty Catch.
-                        time1 = TimeSpan.Parse(brrrightstring.Substring(lb1 + 4, 11)).TotalMilliseconds + cutting_timing2
+                        time1 = TimeSpan.Parse(brrrightstring.Substring(lb1 + 4, 11)).TotalMilliseconds
                         ' ProgressBar.Value throws outside 0 to 100, so the percentage is clamped.
                         per_cent = Math.Min(Math.Max(Math.Round((time1 / cutting_timing3) * 100), 0), 100)
                         ProgressBar1.Value = per_cent
