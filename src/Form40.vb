@@ -4,7 +4,6 @@ Public Class Form40
     Dim extract_maps As String = ""
     Public video_stream_export As Integer = 1
     Public svs As Integer = 0
-    Dim att_fn As String = ""
     Dim fmt As String
     Dim attachment_al As New ArrayList
     Dim files_generated As New List(Of String)
@@ -211,7 +210,6 @@ Public Class Form40
                                     ext2 = ".png"
                             End Select
                         End If
-                        att_fn = IO.Path.Combine(destination_folder, fn_name)
                 End Select
                 'CHAPTERS
                 If DataGridView1(2, i).Value = "Chapters" Then
@@ -252,7 +250,7 @@ Public Class Form40
                                 Case "ttf"
                                     ' Fonts are not mapped. They are collected here and written by
                                     ' separate -dump_attachment runs after the main extraction.
-                                    attachment_al.Add(" -dump_attachment:" & DataGridView1(1, i).Value.ToString.Trim & " " & Chr(34) & att_fn & Chr(34))
+                                    attachment_al.Add(" -dump_attachment:" & DataGridView1(1, i).Value.ToString.Trim & " " & Chr(34) & fn_lang & Chr(34))
                             End Select
                     End Select
                 End If

@@ -126,6 +126,22 @@ Public Class CutJoinExtractTests
     End Sub
 
     <Fact>
+    Public Sub A_second_extract_writes_the_font_under_the_name_it_hands_on()
+        Dim ttf As String = "/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf"
+        Ui.Select_source(Ui.Make_clip("ex_font.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=1 -attach " & ttf & " -metadata:s:t mimetype=application/x-truetype-font -c:v mpeg4"))
+        For Each n In {"DejaVuSans.ttf", "DejaVuSans_1.ttf"}
+            Ui.Run(Sub()
+                       Streams_wf_obj.Clear()
+                       My.Forms.Form1.Button40.PerformClick()
+                   End Sub)
+            Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
+            Ui.WaitFor(Function() My.Forms.Form1.Visible)
+            Assert.Equal(New FileInfo(ttf).Length, New FileInfo(Path.Combine(Ui.Work, n)).Length)
+            Assert.Contains(Streams_wf_obj, Function(wf) Path.GetFileName(wf.Split("?"c)(0)) = n)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Abort_of_the_extraction_removes_its_files_and_hands_none_on()
         Dim clip = Ui.Make_clip("ex_ab.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -f lavfi -i sine=duration=2 -c:v mpeg4 -c:a ac3")
         Ui.Select_source(clip)
