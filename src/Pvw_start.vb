@@ -20,6 +20,8 @@ Public Class Pvw_start
         Me.Close()
     End Sub
     Private Sub Start_controls()
+        ' Mono's DomainUpDown keeps its SelectedIndex through Items.Clear(), and the next setting throws.
+        DomainUpDown1.SelectedIndex = -1
         DomainUpDown1.Items.Clear()
         For Each a In A_streams.Split(",")
             If a <> "" Then DomainUpDown1.Items.Add(a)
