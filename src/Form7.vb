@@ -133,7 +133,7 @@ Public Class Form7
     Private Sub Add_rows(streams As List(Of Stream), inp As Integer, fn As String)
         For Each stream In streams
             If stream.StreamType = "Chapters" Then
-                chp_found += 1
+                chp_found = 1
                 Continue For
             End If
             Dim ix As Integer = DataGridView1.Rows.Add(1)
