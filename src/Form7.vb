@@ -188,7 +188,8 @@ Public Class Form7
                     attach &= Att_args(DataGridView1(7, i).Value, att_cntr)
                 Else
                     maps &= " -map " & DataGridView1(1, i).Value & ":" & DataGridView1(2, i).Value
-                    If DataGridView1(5, i).Value = "Attachment" Then att_cntr += 1
+                    ' Attached pictures (png, mjpeg, bmp) are video streams in the output, not attachments.
+                    If DataGridView1(5, i).Value = "Attachment" And Not {"png", "mjpeg", "bmp"}.Contains(DataGridView1(3, i).Value) Then att_cntr += 1
                 End If
             End If
         Next

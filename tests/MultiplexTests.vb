@@ -145,7 +145,8 @@ Public Class MultiplexTests
         Dim png As String = Ui.Make_clip("att.png", "-f lavfi -i testsrc=size=64x64 -frames:v 1")
         Dim ttf As String = Path.Combine(Ui.Work, "att.ttf")
         File.Copy("/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf", ttf, True)
-        Open_form7(Av_clip("mux_att.mkv"))
+        ' The source carries a picture too, which is mapped as a stream and counts among no attachments.
+        Open_form7(Av_clip("mux_att.mkv", "-attach """ & png & """ -metadata:s:t mimetype=image/png"))
         Ui.Post(Sub() My.Forms.Form7.Button2.PerformClick())
         Ui.WaitFor(Function() My.Forms.Mux_att.Visible)
         Ui.Run(Sub()
@@ -157,8 +158,8 @@ Public Class MultiplexTests
                End Sub)
         Assert.Equal("Image && Font", Ui.Get(Function() My.Forms.Form7.Label19.Text))
         ' Matroska gives an image attachment back as a picture stream.
-        Assert.Equal("mpeg4" & vbLf & "ac3" & vbLf & "png,att.png" & vbLf & "ttf,att.ttf" & vbLf,
-                     Mux("-show_entries stream=codec_name:stream_tags=filename"))
+        Assert.Equal("mpeg4" & vbLf & "ac3" & vbLf & "png,att.png,image/png" & vbLf & "png,att.png,image/png" & vbLf & "ttf,att.ttf,application/x-truetype-font" & vbLf,
+                     Mux("-show_entries stream=codec_name:stream_tags=filename,mimetype"))
     End Sub
 
     <Fact>
