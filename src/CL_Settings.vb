@@ -55,6 +55,7 @@ Public Class CL_Settings
                 Update_me.ShowDialog(Me)
                 Do While Update_me.Visible = True
                 Loop
+                Me.Enabled = True
                 If no_update = 1 Then
                     updt = 0
                     Label7.Hide()
@@ -100,6 +101,8 @@ Public Class CL_Settings
             upstream.WriteLine("start """" /b " & target_file)
             upstream.WriteLine("exit")
             upstream.Close()
+            ' Started hidden, as Up_date starts it; Mono runs no .bat, so there it is only written.
+            If Environment.OSVersion.Platform <> PlatformID.Unix Then Process.Start(New ProcessStartInfo("Updater.bat") With {.WindowStyle = ProcessWindowStyle.Hidden})
             App_stop()
         End If
     End Sub

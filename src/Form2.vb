@@ -48,7 +48,7 @@ Public Class Form2
         source_folder = IO.Path.GetDirectoryName(file)
         ext = IO.Path.GetExtension(file)
         output = IO.Path.Combine(target_folder, IO.Path.GetFileNameWithoutExtension(file))
-        destination_folder = If(change_destination = 0, target_folder, source_folder & "\")
+        destination_folder = If(change_destination = 0, target_folder, source_folder)
         A_streams = ""
         S_streams = ""
         selected_stream = ""

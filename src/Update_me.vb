@@ -39,6 +39,8 @@ Public Class Update_me
         WTxt.WriteLine("start """" /b " & ap_path)
         WTxt.WriteLine("exit")
         WTxt.Close()
+        ' Started hidden, as Up_date starts it; Mono runs no .bat, so there it is only written.
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then Process.Start(New ProcessStartInfo("Updater.bat") With {.WindowStyle = ProcessWindowStyle.Hidden})
         App_stop()
     End Sub
     Private Sub How_to()
@@ -112,6 +114,8 @@ Public Class Update_me
                             "The update can't be done." & vbLf &
                             "Retry later." & "~Server not reachable!~1"
             Show_msbx(msbx_cf)
+            ' Ends the settings dialog's own loop first: on Mono a dispose from this nested dialog does not.
+            CL_Settings.DialogResult = DialogResult.Cancel
             CL_Settings.Dispose()
             Me.Dispose()
         End Try

@@ -186,7 +186,13 @@ Public Class SettingsTests
     <Fact>
     Public Sub Page_2_options_are_saved_and_show_cmd_shows_a_later_command_line()
         Dim clip = Ui.Make_clip("p2.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
+        Dim t3 As String = Directory.CreateDirectory(Path.Combine(Ui.Work, "t3")).FullName
         Ui.Dialogs = Sub(f)
+                         Dim dlg = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                         If dlg IsNot Nothing AndAlso TypeOf dlg.GetValue(f) Is FolderBrowserDialog Then
+                             CType(dlg.GetValue(f), FolderBrowserDialog).SelectedPath = t3
+                             f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                         End If
                          If Not TypeOf f Is CL_Settings2 Then Exit Sub
                          Dim p = DirectCast(f, CL_Settings2)
                          p.CheckBox1.Checked = True
@@ -207,9 +213,20 @@ Public Class SettingsTests
                    End Sub)
             Ui.WaitFor(Function() My.Forms.Form2.Visible)
             Assert.Equal({1, 1}, Ui.Get(Function() {show_cmd, change_destination}))
-            ' A later job, the keyframe search of the cut, shows its command line first.
             Ui.Select_source(clip)
-            Assert.Equal(Path.GetDirectoryName(clip) & "\", destination_folder)
+            ' A new target folder leaves the outputs beside the source: the extracted video is written there.
+            Open_settings()
+            Ui.Post(Sub() My.Forms.CL_Settings.Button3.PerformClick())
+            Ui.WaitFor(Function() My.Forms.CL_Settings.Label4.Text = t3 & "\")
+            Close_settings()
+            Ui.Run(Sub()
+                       Streams_wf_obj.Clear()
+                       My.Forms.Form1.Button40.PerformClick()
+                   End Sub)
+            Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
+            Ui.WaitFor(Function() My.Forms.Form1.Visible AndAlso Streams_wf_obj.Count > 0)
+            Assert.Equal(Path.GetDirectoryName(clip), Path.GetDirectoryName(Streams_wf_obj(0).Split("?"c)(0)))
+            ' A later job, the keyframe search of the cut, shows its command line first.
             Dim n As Integer = Ui.Messages.Count
             Ui.Run(Sub()
                        My.Forms.Form1.Button8.PerformClick()
@@ -226,7 +243,9 @@ Public Class SettingsTests
                        My.Forms.Form0.Dispose()
                        show_cmd = 0
                        change_destination = 0
+                       target_folder = Ui.Work & "\"
                        destination_folder = target_folder
+                       My.Settings.t_folder = target_folder
                        My.Settings.show_cmd = 0
                        My.Settings.change_destination = 0
                        My.Settings.Save()
