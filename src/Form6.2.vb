@@ -91,6 +91,8 @@ Partial Public Class Form6
             End If
         End If
         Fps_control()
+        ' Time lapse: the picture is sped up before the fps filter drops the frames in between.
+        If tl_speed <> 1 Then video_filter += "setpts=PTS/" + tl_speed.ToString + ","
         If fps1 = "" Then
             ' This chain removes telecine and outputs 24000/1001 fps.
             If CheckBox1.Checked Then
@@ -157,7 +159,7 @@ Partial Public Class Form6
                 End If
             End If
 
-            If TextBox10.Text <> "" Or TextBox11.Text <> "" Then
+            If TextBox10.Text <> "" And TextBox11.Text <> "" Then
                 ' The pad offset is half the difference, rounded down to an even number. Example:
                 ' pad width 1920 and width 1280 give Int(640/4)*2 = 320. Both pad boxes must then
                 ' hold numbers, because the text is subtracted as numbers.
@@ -169,6 +171,7 @@ Partial Public Class Form6
             Button3.Hide()
             Button5.Hide()
         End If
+        video_filter += hdr_filter
         If DomainUpDown10.SelectedItem = "Not changed" Then bitdepth = Nothing
         Dim filename As String = InputVideo
         If source IsNot "" Then
@@ -246,6 +249,7 @@ Partial Public Class Form6
                     crf = " -b:v " + TextBox7.Text + "k "
                 End If
                 preset = " -bufsize 1835k -maxrate 8000k -g " + gop.ToString + " -bf 2 -b_strategy 1 "
+                If RadioButton17.Checked Then preset += itra_mx + iter_mx + " "
             Case "Theora"
                 proc_video_codec = "theora"
                 crf = "-q:v " + NumericUpDown7.Value.ToString + " "
@@ -294,6 +298,8 @@ Partial Public Class Form6
                 crf = "-crf " + NumericUpDown1.Value.ToString + " "
                 enc = "-c:v libx264 "
                 preset += profile
+                ' The level chosen with the profile (Add_pfl_set); "auto" gives none.
+                If profile <> "" And Val(level_tire) > 0 Then preset += "-level " + level_tire.Split("?")(0) + " "
                 out_ext = ".mkv"
             Case "x265 (hevc)"
                 proc_video_codec = "hevc"
@@ -377,11 +383,15 @@ Partial Public Class Form6
             ' subtitle file, field 1 is the stream number, and field 2 is "T" to draw with the
             ' subtitles filter. Any other value in field 2 overlays the subtitle stream instead.
             Dim st_info() As String = hard_ST_info.Split("?")
+            ' Field 3 is "Y" where the style is chosen in Sel_sub_s: margin, font size and, from the
+            ' background code of field 4, no box, a black box or a semitransparent black box.
+            Dim st_style As String = ""
+            If st_info(3) = "Y" Then st_style = ":force_style='MarginV=" + hard_ST_marginv + ",FontSize=" + hard_ST_fontsize + {"", ",BorderStyle=3", ",BorderStyle=3,OutlineColour=&H80000000"}(Val(st_info(4))) + "'"
             If st_info(0) = "E" Then
                 If st_info(2) = "T" Then
                     hardsubtitle = hardsubtitle.Replace("\", "/\")
                     hardsubtitle = hardsubtitle.Replace(":", "\\:")
-                    video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + ","
+                    video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + st_style + ","
                 Else
                     Filter_complex()
                     ' The overlay needs -filter_complex, so the filter chain is moved there and
@@ -396,7 +406,7 @@ Partial Public Class Form6
                     hardsubtitle = hardsubtitle.Replace("\", "/\")
                     hardsubtitle = hardsubtitle.Replace(":", "\\:")
                     ' si is counted among the subtitle streams, as Sel_sub_s gives it.
-                    video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + ":si=" + st_info(1) + ","
+                    video_filter += "subtitles=" + Chr(34) + hardsubtitle + Chr(34) + ":si=" + st_info(1) + st_style + ","
                 Else
                     Filter_complex()
                     additional += " -filter_complex " + video_filter + "[0:" + st_info(1) + "]overlay[v] -map [v] "

@@ -14,7 +14,8 @@ Partial Public Class Form6
         saveas = Chr(34) + output1 + Chr(34)
         zeile &= saveas
 
-        Ffm_proc.StartInfo.Arguments = zeile
+        ' As in Play_it: on Mono the quotes of force_style and the backslashes reach ffmpeg escaped.
+        Ffm_proc.StartInfo.Arguments = If(Environment.OSVersion.Platform = PlatformID.Unix, zeile.Replace("\", "\\").Replace("'", "\'"), zeile)
         If show_cmd = 1 Then
             MessageBox.Show("ffmpeg.exe " & zeile, "ffmpeg Command Line")
         End If

@@ -60,6 +60,7 @@ Partial Public Class Form6
     Public hard_ST_fontsize As String = ""
     Private DVD_BR As String = ""
     Private hdr_support As String = ""
+    Private hdr_filter As String = ""
     Private hdr_parse_success As Integer = 0
     Private hw_accel As String = ""
     Private virtual_dub As Integer = 0
@@ -547,14 +548,21 @@ Partial Public Class Form6
         Show_dialog(HDR_set0)
         HDR_encoder = 0
         hdr_support = ""
-        ' Kept HDR10 or HLG (choices 1 and 2) is written into the stream; x265 or SVT-AV1 encode it.
-        If HDR10 = 1 Or HDR10 = 2 Then
+        ' The transfer of each choice: 1 keep HDR10, 2 keep HLG, 3 HDR10 to SDR, 4 HLG to SDR,
+        ' 5 HDR10 to HLG, 6 HLG to HDR10, 7 SDR to HDR10, 8 SDR to HLG.
+        Dim trc As String = {"", "smpte2084", "arib-std-b67", "bt709", "bt709", "arib-std-b67", "smpte2084", "smpte2084", "arib-std-b67"}(HDR10)
+        ' Choices 3 to 8 convert with zscale: to SDR through linear light and tonemap, to HDR in one
+        ' step, where an SDR source is taken as BT.709.
+        hdr_filter = If(HDR10 < 3, "", If(trc = "bt709", "zscale=t=linear:npl=100,format=gbrpf32le,zscale=p=bt709,tonemap=tonemap=hable:desat=0,zscale=t=bt709:m=bt709:r=tv,format=yuv420p,", "zscale=" & If(HDR10 > 6, "pin=709:tin=709:min=709:", "") & "p=2020:t=" & trc & ":m=2020_ncl,format=yuv420p10le,"))
+        If trc = "bt709" Then hdr_support = "-color_primaries bt709 -color_trc bt709 -colorspace bt709 "
+        ' HDR10 or HLG kept or made (choices 1, 2, 5 to 8) is written into the stream; x265 or
+        ' SVT-AV1 encode it.
+        If trc <> "" And trc <> "bt709" Then
             Show_dialog(HDR_set2)
-            Dim trc As String = If(HDR10 = 1, "smpte2084", "arib-std-b67")
             If HDR_encoder = 1 Then
                 DomainUpDown1.SelectedItem = "av1"
                 DomainUpDown7.SelectedItem = "SVT-AV1"
-                hdr_support = "-svtav1-params enable-hdr=1:color-primaries=bt2020:transfer-characteristics=" & If(HDR10 = 1, "smpte2084", "hlg") & ":matrix-coefficients=bt2020-ncl"
+                hdr_support = "-svtav1-params enable-hdr=1:color-primaries=bt2020:transfer-characteristics=" & If(trc = "smpte2084", "smpte2084", "hlg") & ":matrix-coefficients=bt2020-ncl"
                 If HDR10 = 1 And hdr_parse_success = 1 Then hdr_support &= ":mastering-display=" & Svt_md()
                 If HDR10 = 1 And cll <> "" Then hdr_support &= ":content-light=" & cll
             Else
@@ -562,7 +570,7 @@ Partial Public Class Form6
                 If HDR10 = 1 And hdr_parse_success = 1 Then hdr_support &= ":hdr10=1:master-display=" & g & b & r & wp & l
                 If HDR10 = 1 And cll <> "" Then hdr_support &= ":max-cll=" & cll
             End If
-            hdr_support &= " -pix_fmt yuv420p10le "
+            hdr_support &= " -pix_fmt yuv420p10le -color_primaries bt2020 -color_trc " & trc & " -colorspace bt2020nc "
         End If
     End Sub
 
