@@ -92,7 +92,7 @@ Partial Public Class Form6
         End If
         Fps_control()
         ' Time lapse: the picture is sped up before the fps filter drops the frames in between.
-        If tl_speed <> 1 Then video_filter += "setpts=PTS/" + tl_speed.ToString + ","
+        If tl_speed <> 1 Then video_filter += "setpts=PTS/" + tl_speed.ToString.Replace(",", ".") + ","
         If fps1 = "" Then
             ' This chain removes telecine and outputs 24000/1001 fps.
             If CheckBox1.Checked Then
