@@ -14,8 +14,8 @@ Partial Public Class Form6
         saveas = Chr(34) + output1 + Chr(34)
         zeile &= saveas
 
-        ' As in Play_it: on Mono the quotes of force_style and the backslashes reach ffmpeg escaped.
-        Ffm_proc.StartInfo.Arguments = If(Environment.OSVersion.Platform = PlatformID.Unix, zeile.Replace("\", "\\").Replace("'", "\'"), zeile)
+        ' The quotes of force_style and the filters' backslashes reach ffmpeg on Mono as well.
+        Ffm_proc.StartInfo.Arguments = Mono_args(zeile)
         If show_cmd = 1 Then
             MessageBox.Show("ffmpeg.exe " & zeile, "ffmpeg Command Line")
         End If

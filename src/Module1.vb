@@ -287,13 +287,19 @@ Public Module Module1
 
     Public Sub Play_it(args As String)
         FL_Info()
-        ' Mono splits the arguments as a shell does, dropping single quotes and backslashes that
-        ' ffplay's filter options need as they get them on Windows: there they are handed on escaped.
-        If Environment.OSVersion.Platform = PlatformID.Unix Then args = args.Replace("\", "\\").Replace("'", "\'")
-        Fpl_proc.StartInfo.Arguments = args
+        Fpl_proc.StartInfo.Arguments = Mono_args(args)
         Fpl_proc.Start()
         ProcessId1 = Fpl_proc.Id
     End Sub
+
+    ''' <summary>
+    ''' Mono splits the arguments as a shell does, dropping single quotes and backslashes that
+    ''' filter options need as they get them on Windows: there they are handed on escaped.
+    ''' </summary>
+    Public Function Mono_args(args As String) As String
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Return args.Replace("\", "\\").Replace("'", "\'")
+        Return args
+    End Function
 
     ''' <summary>
     ''' str_result in seconds ("83.5") becomes time_lab "00:01:23.500".
