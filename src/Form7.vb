@@ -1,7 +1,7 @@
 Namespace clever_FFmpeg_GUI
 ''' <summary>
 ''' Multiplex screen. Each grid row is one stream: column 1 is the input index (0 = source, then
-''' the files of Streams_wf_obj in order), 2 the stream index inside that input, 7 the file.
+''' the files of Streams_wf_obj in order, -1 a font or picture for -attach), 2 the stream index inside that input, 7 the file.
 ''' Chapters_form reads the row DGV_idx (s_v > 0: a video row) and columns 3, 4, 13, 16, 18, 25.
 ''' </summary>
 Public Class Form7
@@ -117,13 +117,18 @@ Public Class Form7
         For Each wf In Streams_wf_obj
             Dim fld() As String = wf.Split("?")
             If (fld(3) = "P" Or fld(3) = "B") And IO.Path.GetExtension(fld(0)).ToLower <> ".txt" Then
+                Dim raw As New Stream With {.Id = "0", .Codec = IO.Path.GetExtension(fld(0)).TrimStart("."), .StreamType = "Video"}
+                If fld(4) <> "1" And ".jpg.bmp.png.ttf".Contains(IO.Path.GetExtension(fld(0)).ToLower) Then
+                    ' ffmpeg reads no font as an input: these go in with -attach alone, and take no input number.
+                    raw.StreamType = "Attachment"
+                    Add_rows(New List(Of Stream) From {raw}, -1, fld(0))
+                    Continue For
+                End If
                 mux_inputs.Add(fld(0))
                 If fld(4) = "1" Then
                     Analyze_ns_input = fld(0)
                     Add_rows(Analyze_new_source(Me), mux_inputs.Count - 1, fld(0))
                 Else
-                    Dim raw As New Stream With {.Id = "0", .Codec = IO.Path.GetExtension(fld(0)).TrimStart("."), .StreamType = "Video"}
-                    If ".jpg.bmp.png.ttf".Contains(IO.Path.GetExtension(fld(0)).ToLower) Then raw.StreamType = "Attachment"
                     Add_rows(New List(Of Stream) From {raw}, mux_inputs.Count - 1, fld(0))
                 End If
             End If
@@ -138,7 +143,7 @@ Public Class Form7
             End If
             Dim ix As Integer = DataGridView1.Rows.Add(1)
             ' Attachments taken as they are go in with -attach and are ticked by hand.
-            DataGridView1(0, ix).Value = Not (stream.StreamType = "Attachment" And inp > 0)
+            DataGridView1(0, ix).Value = inp >= 0
             DataGridView1(1, ix).Value = inp
             DataGridView1(2, ix).Value = stream.Id
             DataGridView1(3, ix).Value = stream.Codec
@@ -184,7 +189,7 @@ Public Class Form7
         Next
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1(0, i).Value = True Then
-                If DataGridView1(5, i).Value = "Attachment" And DataGridView1(1, i).Value > 0 Then
+                If DataGridView1(1, i).Value < 0 Then
                     attach &= Att_args(DataGridView1(7, i).Value, att_cntr)
                 Else
                     maps &= " -map " & DataGridView1(1, i).Value & ":" & DataGridView1(2, i).Value
@@ -242,7 +247,7 @@ Public Class Form7
         Button6.Show()
         If aborted = 0 Then
             ' The muxed files have found their place: they leave the waiting list.
-            Streams_wf_obj.RemoveAll(Function(wf) mux_inputs.Contains(wf.Split("?")(0)))
+            Streams_wf_obj.RemoveAll(Function(wf) DataGridView1.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells(7).Value = wf.Split("?")(0)))
         Else
             Aborted_check(output1, msbx_cf)
         End If

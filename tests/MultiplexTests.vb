@@ -59,10 +59,20 @@ Public Class MultiplexTests
                End Sub)
         Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
         Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        ' A font first in the waiting list, as Form40 hands one on: left unticked, it must not be an -i input.
+        Dim ttf As String = Path.Combine(Ui.Work, "wait.ttf")
+        File.Copy("/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf", ttf, True)
+        Ui.Run(Sub() Streams_wf_obj.Insert(0, ttf & "??0?P?0"))
         Open_form7()
-        Assert.Equal(3, Ui.Get(Function() My.Forms.Form7.DataGridView1.Rows.Count))
+        Assert.Equal(4, Ui.Get(Function() My.Forms.Form7.DataGridView1.Rows.Count))
         Assert.Equal("video,audio,audio,", Mux("-show_entries stream=codec_type").Replace(vbLf, ","))
         Assert.Empty(Streams_wf_obj)
+        ' Ticked, it is attached with its mimetype.
+        File.Delete(Path.Combine(Ui.Work, "mux_av_muxed.mkv"))
+        Ui.Run(Sub() Streams_wf_obj.Add(ttf & "??0?P?0"))
+        Open_form7()
+        Ui.Run(Sub() My.Forms.Form7.DataGridView1(0, 2).Value = True)
+        Assert.Equal("video,audio,attachment,application/x-truetype-font,", Mux("-show_entries stream=codec_type:stream_tags=mimetype").Replace(vbLf, ","))
     End Sub
 
     <Fact>
