@@ -308,7 +308,12 @@ Public Class A_extra
         Form4.Label23.Text = ""
         If File.Exists(outstr) Then
             ' Waits for the viewer to close before offering to delete.
-            Process.Start("xdg-open", Chr(34) & outstr & Chr(34)).WaitForExit()
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                ' Mono: the desktop's viewer, given the path with "/" (t_folder ends in "\").
+                Process.Start("xdg-open", Chr(34) & outstr.Replace("\", "/") & Chr(34)).WaitForExit()
+            Else
+                Process.Start(outstr).WaitForExit()
+            End If
             ' Check for existing spectrograms and delete if wished
             If Directory.GetFiles(destination_folder, "*_spectrogram.jpg").Length > 0 Then
                 msbx_info = "There are audio spectrograms in the target folder." & vbLf & "Do you want to delete them?~Audio spectrogram pics found!~2"

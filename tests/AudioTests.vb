@@ -207,10 +207,16 @@ Public Class AudioTests
         Ui.Answer = DialogResult.No
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
                    {"A_extra", Sub(f) Ctl(Of Button)(f, "Button1").PerformClick()}})
+        ' The target folder as the program keeps it, ending in "\"; the viewer stand-in logs a file that exists.
+        Dim log As String = Path.Combine(Ui.Work, "stubs.log")
+        Environment.SetEnvironmentVariable("STUB_LOG", log)
+        File.Delete(log)
+        Ui.Run(Sub() destination_folder = target_folder)
         Ui.Post(Sub() My.Forms.Form4.Button8.PerformClick())
         ' ffmpeg 5.1 takes about a minute for a 1280x720 spectrum picture
         Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.Contains("spectrogram")) AndAlso My.Forms.Form4.Button8.Visible, 400)
         Assert.True(File.Exists(Path.Combine(Ui.Work, "audio_src_spectrogram.jpg")))
+        Assert.Equal("xdg-open " & Path.Combine(Ui.Work, "audio_src_spectrogram.jpg") & vbLf, File.ReadAllText(log))
     End Sub
 
     <Fact>
