@@ -498,7 +498,14 @@ Partial Public Class Form6
         If RadioButton17.Checked And Visible Then Show_dialog(Mpeg2_mx)
     End Sub
 
-    Private Sub DomainUpDown6_SelectedItemChanged(sender As Object, e As EventArgs) Handles DomainUpDown6.SelectedItemChanged
+    Private Async Sub DomainUpDown6_SelectedItemChanged(sender As Object, e As EventArgs) Handles DomainUpDown6.SelectedItemChanged
+        ' The dialog opens once the arrow's mouse press is over, as it would take the mouse-up and leave the
+        ' spinner turning: a held press opens it once, for the profile it stops at.
+        Dim pick As Object = DomainUpDown6.SelectedItem
+        Do While Control.MouseButtons <> MouseButtons.None
+            Await Task.Delay(50)
+        Loop
+        If pick <> DomainUpDown6.SelectedItem Then Exit Sub
         ' A chosen profile gets its level (and for hevc the tier).
         If DomainUpDown6.SelectedIndex > 0 And Visible Then
             Show_dialog(Add_pfl_set)

@@ -117,6 +117,30 @@ Public Class EncodeDialogTests
     End Sub
 
     <Fact>
+    Public Sub A_mouse_click_on_the_profile_arrow_is_one_step_and_one_level_dialog()
+        Dim f = EncodeTests.Open_form6(Clip("dlg_mouse.mkv"))
+        Dim shown As Integer = 0
+        Ui.Dialogs = Sub(d)
+                         If TypeOf d Is Add_pfl_set AndAlso d.Visible Then
+                             shown += 1
+                             DirectCast(d, Add_pfl_set).DomainUpDown1.SelectedItem = "4.1"
+                             DirectCast(d, Add_pfl_set).Button1.PerformClick()
+                         End If
+                     End Sub
+        ' xdotool clicks the down arrow through the X server, as the mouse does, then moves over it.
+        Dim pt = Ui.Get(Function() f.DomainUpDown6.PointToScreen(New Drawing.Point(f.DomainUpDown6.Width - 12, f.DomainUpDown6.Height * 3 \ 4)))
+        For n = 1 To 2
+            Process.Start(New ProcessStartInfo("xdotool", "mousemove " & pt.X & " " & pt.Y & " click 1") With {.UseShellExecute = False}).WaitForExit()
+            Ui.WaitFor(Function() shown = n AndAlso f.Enabled)
+            Process.Start(New ProcessStartInfo("xdotool", "sleep 0.3 mousemove_relative 0 1 sleep 0.3 mousemove_relative 0 -1 sleep 0.3") With {.UseShellExecute = False}).WaitForExit()
+            Ui.WaitFor(Function() True)
+            Assert.Equal({"baseline", "main"}(n - 1), Ui.Get(Function() f.DomainUpDown6.SelectedItem))
+        Next
+        Assert.Equal(2, shown)
+        Assert.Contains("-profile:v main -level 4.1 ", EncodeTests.Command_line(f))
+    End Sub
+
+    <Fact>
     Public Sub HDR_choices_give_the_transfer_they_name()
         Const md As String = "G(13250,34500)B(7500,3000)R(34000,16000)WP(15635,16450)L(10000000,50)"
         Const x265 As String = "-f lavfi -i testsrc=size=160x120:rate=25:duration=1 -pix_fmt yuv420p10le -c:v libx265 -color_primaries bt2020 -colorspace bt2020nc -x265-params log-level=error"
