@@ -1,7 +1,8 @@
 Namespace clever_FFmpeg_GUI
 ''' <summary>
 ''' Multiplex screen. Each grid row is one stream: column 1 is the input index (0 = source, then
-''' the files of Streams_wf_obj in order, -1 a font or picture for -attach), 2 the stream index inside that input, 7 the file.
+''' the files of Streams_wf_obj in order; empty for a font or picture that goes in with -attach),
+''' 2 the stream index inside that input, 7 the file.
 ''' Chapters_form reads the row DGV_idx (s_v > 0: a video row) and columns 3, 4, 13, 16, 18, 25.
 ''' </summary>
 Public Class Form7
@@ -144,7 +145,7 @@ Public Class Form7
             Dim ix As Integer = DataGridView1.Rows.Add(1)
             ' Attachments taken as they are go in with -attach and are ticked by hand.
             DataGridView1(0, ix).Value = inp >= 0
-            DataGridView1(1, ix).Value = inp
+            If inp >= 0 Then DataGridView1(1, ix).Value = inp
             DataGridView1(2, ix).Value = stream.Id
             DataGridView1(3, ix).Value = stream.Codec
             If stream.Bitrate <> "" Then DataGridView1(4, ix).Value = stream.Bitrate & " kb/s"
@@ -189,7 +190,7 @@ Public Class Form7
         Next
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1(0, i).Value = True Then
-                If DataGridView1(1, i).Value < 0 Then
+                If DataGridView1(1, i).Value Is Nothing Then
                     attach &= Att_args(DataGridView1(7, i).Value, att_cntr)
                 Else
                     maps &= " -map " & DataGridView1(1, i).Value & ":" & DataGridView1(2, i).Value
