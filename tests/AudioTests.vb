@@ -208,9 +208,8 @@ Public Class AudioTests
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
                    {"A_extra", Sub(f) Ctl(Of Button)(f, "Button1").PerformClick()}})
         ' The target folder as the program keeps it, ending in "\"; the viewer stand-in logs a file that exists.
-        Dim log As String = Path.Combine(Ui.Work, "stubs.log")
+        Dim log As String = Path.Combine(Ui.Work, "viewer.log")
         Environment.SetEnvironmentVariable("STUB_LOG", log)
-        File.Delete(log)
         Ui.Run(Sub() destination_folder = target_folder)
         Ui.Post(Sub() My.Forms.Form4.Button8.PerformClick())
         ' ffmpeg 5.1 takes about a minute for a 1280x720 spectrum picture
