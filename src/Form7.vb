@@ -248,7 +248,8 @@ Public Class Form7
         Button6.Show()
         If aborted = 0 Then
             ' The muxed files have found their place: they leave the waiting list.
-            Streams_wf_obj.RemoveAll(Function(wf) DataGridView1.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Cells(7).Value = wf.Split("?")(0)))
+            Dim listed = DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(7).Value)).ToList()
+            Streams_wf_obj.RemoveAll(Function(wf) listed.Contains(wf.Split("?")(0)))
         Else
             Aborted_check(output1, msbx_cf)
         End If
