@@ -191,6 +191,16 @@ Public Class A_extra
         ' The stream is first copied into output1, so only that copy is patched and the input file
         ' is never changed.
         Await Myproc_Doit(Form4.ProgressBar1, Form4.Label1, Form4.Label3, dursecms, zeile, "?", msbx_cf)
+        If aborted = 1 Then
+            Aborted_check(output1, msbx_cf)
+            End_controls()
+            Exit Sub
+        End If
+        ' FFmpeg wrote no copy: nothing is patched, as Patch_closed tells.
+        If Not File.Exists(output1) Then
+            Patch_closed()
+            Exit Sub
+        End If
         '+++++++++++++++++
         ' Batch processing for AC3 header change
         '   Find all frames
@@ -307,12 +317,13 @@ Public Class A_extra
         f4_lb23 = 1
         Form4.Label23.Text = ""
         If File.Exists(outstr) Then
-            ' Waits for the viewer to close before offering to delete.
+            ' Waits for the viewer to close before offering to delete, off the UI thread. A viewer
+            ' the shell hands the file to starts no process of its own.
             If Environment.OSVersion.Platform = PlatformID.Unix Then
                 ' Mono: the desktop's viewer, given the path with "/" (t_folder ends in "\").
-                Process.Start("xdg-open", Chr(34) & outstr.Replace("\", "/") & Chr(34)).WaitForExit()
+                Await Task.Run(Sub() Process.Start("xdg-open", Chr(34) & outstr.Replace("\", "/") & Chr(34)).WaitForExit())
             Else
-                Process.Start(outstr).WaitForExit()
+                Await Task.Run(Sub() Process.Start(outstr)?.WaitForExit())
             End If
             ' Check for existing spectrograms and delete if wished
             If Directory.GetFiles(destination_folder, "*_spectrogram.jpg").Length > 0 Then

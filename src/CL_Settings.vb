@@ -95,7 +95,10 @@ Public Class CL_Settings
             upstream.WriteLine("")
             ' Ends the running app first, so its exe is not locked when del removes it.
             upstream.WriteLine("taskkill /im " & exec_file)
+            ' The app may still be exiting: del is repeated until its exe is gone.
+            upstream.WriteLine(":del")
             upstream.WriteLine("del " & target_file)
+            upstream.WriteLine("if exist " & target_file & " goto del")
             ' ren takes a bare new name, which is why exec_file carries no folder.
             upstream.WriteLine("ren " & bckp_file & " " & exec_file)
             upstream.WriteLine("start """" /b " & target_file)
@@ -151,12 +154,14 @@ Public Class CL_Settings
         ' handling.
         Try
             Dim local_release As String = Me.ProductVersion
-            Dim client As New HttpClient()
-            Using rsp_lst As HttpResponseMessage = Await client.GetAsync(My.Settings.update_server & "clever_version.txt")
+            Using client As New HttpClient(), rsp_lst As HttpResponseMessage = Await client.GetAsync(My.Settings.update_server & "clever_version.txt")
                 rsp_lst.EnsureSuccessStatusCode()
-                Me.last_release = Await rsp_lst.Content.ReadAsStringAsync
+                Me.last_release = (Await rsp_lst.Content.ReadAsStringAsync).Trim
             End Using
-            If Me.last_release <> "" And Me.last_release > local_release Then
+            ' Compared as versions, part by part, so 1.0.10 is newer than 1.0.9; a text that is no
+            ' version (a beta) is compared as text.
+            Dim rv As Version = Nothing
+            If Me.last_release <> "" And If(Version.TryParse(Me.last_release, rv), rv > New Version(local_release), Me.last_release > local_release) Then
                 Label7.ForeColor = Color.Yellow
                 Label7.Show()
                 Label8.Text = Me.last_release

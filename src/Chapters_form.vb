@@ -107,7 +107,8 @@ Public Class Chapters_form
         ' If either marker is missing, IndexOf returns -1 and Substring throws.
         Dim pos_start As Integer = Text.IndexOf(";FFMETADATA1")
         Dim pos_end As Integer = Text.IndexOf("[CHAPTER]")
-        Text = Text.Substring(0, pos_start + 11) & vbCrLf & vbCrLf & Text.Substring(pos_end)
+        ' ";FFMETADATA1" has 12 characters and is kept whole.
+        Text = Text.Substring(0, pos_start + 12) & vbCrLf & vbCrLf & Text.Substring(pos_end)
 
         System.IO.File.WriteAllText(new_output, Text)
 
@@ -172,6 +173,8 @@ Public Class Chapters_form
                 GroupBox1.Show()
 
                 If GroupBox1.Visible = True Then
+                    ' The entries start anew with the list shown.
+                    chapters_obj.Clear()
                     RichTextBox1.Text = ""
                     MaskedTextBox1.Text = "000000"
                     Chapter_last_start = MaskedTextBox1.Text

@@ -71,9 +71,9 @@ Public Class Chl_cs
             a = (Val(a) - 1).ToString
         Else
             For b = 0 To a.Length - 1
-                If UCase(a.Substring(b, 1)) = "C" Then
+                If UCase(a.Substring(b, 1)) = "C" AndAlso b + 1 < a.Length AndAlso Char.IsDigit(a(b + 1)) Then
                     ' Shifts the single digit after each C down by one, so "0.4*c1+0.6*c2" becomes
-                    ' "0.4*c0+0.6*c1".
+                    ' "0.4*c0+0.6*c1". A C with no digit after it, as in "FC", stays.
                     a = a.Substring(0, b) & "c" & (Val(a.Substring(b + 1, 1)) - 1).ToString & a.Substring(b + 2)
                 End If
             Next

@@ -38,8 +38,9 @@ Public Class DAN_set
         NumericUpDown1.Value = 0 ' r 
         NumericUpDown3.Value = 0 ' s
         ' A NumericUpDown raises no ValueChanged when it is set to the value it already holds, so
-        ' dan_p and dan_r are filled in directly here.
+        ' dan_p, dan_r and dan_s are filled in directly here.
         dan_r = "0"
+        dan_s = "0"
         DomainUpDown1.SelectedItem = "on" ' c
         DomainUpDown2.SelectedItem = "on" ' n
         DomainUpDown3.SelectedItem = "off" ' b
@@ -140,15 +141,17 @@ Public Class DAN_set
     Private Sub TextBox3_leave(sender As Object, e As EventArgs) Handles TextBox3.Leave
         ' An empty box skips all checks and leaves dan_h empty.
         If TextBox3.Text = "" Then Exit Sub
-        Dim chnl_list_char As String = "FL+FR+FC+LFE+BL+BR+FLC+FRC+BC+SL+SR+TC+TFL+TFC+TFR+TBL+TBC+TBR+LFE2+TSL+TSR+BFC+BFL+BF"
+        Dim chnl_list_char As String = "FL+FR+FC+LFE+BL+BR+FLC+FRC+BC+SL+SR+TC+TFL+TFC+TFR+TBL+TBC+TBR+LFE2+TSL+TSR+BFC+BFL+BFR"
         Dim check_true As Boolean = True
         If check_true = TextBox3.Text.Contains(".") OrElse check_true = TextBox3.Text.Contains(";") OrElse check_true = TextBox3.Text.Contains(",") Then
             msbx_info = "Wrong separator entered. Use +.~Error~1"
             Show_msbx(msbx_cf)
             TextBox3.Text = ""
+            Exit Sub
         End If
+        ' Each name must be one of the list, not only a part of it.
         For i = 0 To TextBox3.Text.Split("+").Length - 1
-            If chnl_list_char.Contains(TextBox3.Text.Split("+")(i)) = False Then
+            If chnl_list_char.Split("+"c).Contains(TextBox3.Text.Split("+")(i)) = False Then
                 msbx_info = "Wrong channel entered. Please repeat.~Error~1"
                 Show_msbx(msbx_cf)
                 TextBox3.Text = ""

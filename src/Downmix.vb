@@ -58,7 +58,7 @@ Public Class Downmix
                     Form4.downmix_formula = ("c0<c2+0.30*c0+0.30*c4" & "|" & "c1<c2+0.30*c1+0.30*c5")
                     Flt_vol0 = "1.0"
                 Case 8
-                    Form4.downmix_formula = ("c0<c2+0.30*c0+0.30*c4" & "|" & "c1<c2+0.30*c1+0.30*c5")
+                    Form4.downmix_formula = ("c0<c2+0.30*c0+0.30*c4+0.30*c6" & "|" & "c1<c2+0.30*c1+0.30*c5+0.30*c7")
                     Flt_vol0 = "1.0"
             End Select
             downmix_type = ("Alan Brook's formula")
@@ -90,7 +90,7 @@ Public Class Downmix
                 Form4.downmix_formula = ("c0<" & "0.5*c2+0.707*c0+0.707*c4+0.5*c3" & "|" & "c1<" & "0.5*c2+0.707*c1+0.707*c5+0.5*c3")
                     Flt_vol0 = "3.0"
                 Case 8
-                Form4.downmix_formula = ("c0<" & "0.5*c2+0.707*c0+0.707*c4+0.5*c3" & "|" & "c1<" & "0.5*c2+0.707*c1+0.707*c5+0.5*c3")
+                Form4.downmix_formula = ("c0<" & "0.5*c2+0.707*c0+0.707*c4+0.707*c6+0.5*c3" & "|" & "c1<" & "0.5*c2+0.707*c1+0.707*c5+0.707*c7+0.5*c3")
                     Flt_vol0 = "3.0"
             End Select
             downmix_type = "Sam_204's formula"

@@ -46,14 +46,20 @@ Public Class Form0
 
     ''' <summary>
     ''' Called before every exit and before opening Form2, so the next start restores this position.
+    ''' Once minimized (Go_further) the form stands off-screen, so the position saved before is kept.
     ''' </summary>
     Private Sub Pos_sichern()
-        My.Settings.spos_x = Left
-        My.Settings.spos_y = Top
+        If WindowState = FormWindowState.Normal Then
+            My.Settings.spos_x = Left
+            My.Settings.spos_y = Top
+        End If
         My.Settings.Save()
     End Sub
 
-    Private Sub Ffmpeg_test() 'Test if ffmpeg is present, if so: send to Target_check
+    ''' <summary>
+    ''' True when all three executables are found; the routines it calls then go on.
+    ''' </summary>
+    Private Function Ffmpeg_test() As Boolean 'Test if ffmpeg is present, if so: send to Target_check
         Dim counter As Integer = 0
 
         ' Reads the path from My.Settings rather than ff_path, so it also sees a path that
@@ -75,13 +81,13 @@ Public Class Form0
             If counter = 0 Then 'None of the three present
                 missing_folder = "F"                                'F for FFmpeg
                 FFmpeg_missing()  'Go to routine, telling the user that ffmpeg is missing
-                Exit Sub
+                Return False
             End If
         Else 'All three present
             Target_check()  'Go to that part
         End If
-
-    End Sub
+        Return counter = 3
+    End Function
 
     Private Sub FFmpeg_missing()  'Tell the user, that ffmpeg is missing
         Dim infostring As String
@@ -103,7 +109,9 @@ Public Class Form0
             LinkLabel1.Text = "https://www.videohelp.com/software/ffmpeg"
 
             ' Stores the address as link data, because LinkLabel1_LinkClicked opens
-            ' e.Link.LinkData rather than the label text.
+            ' e.Link.LinkData rather than the label text. The label's own link over the whole
+            ' text (or the one added by an earlier call) goes first: links may not overlap.
+            LinkLabel1.Links.Clear()
             LinkLabel1.Links.Add(0, LinkLabel1.Text.Length, "https://www.videohelp.com/software/ffmpeg")
 
             infostring = "Extract to any location you like." & Chr(13) & Chr(10) & Chr(13) & Chr(10) &
@@ -205,7 +213,8 @@ Public Class Form0
             F_Info()   'Collect file info
             FP_Info()  'Collect file info
 
-            Ffmpeg_test()
+            ' Not found there: Ffmpeg_test has shown the prompt again.
+            If Not Ffmpeg_test() Then Exit Sub
             Label1.Text = ""
             Label2.Text = ""
             LinkLabel1.Hide()
@@ -236,10 +245,11 @@ Public Class Form0
          .SelectedPath = "C:\" 'From where the Search starts
         }
         If target_folder_dialog.ShowDialog() = DialogResult.OK Then    'Target Folder is now found at the location indicated
-            ' Appends a trailing backslash. The Replace collapses the doubled one when
-            ' SelectedPath already ends in "\", e.g. "D:\" becomes "D:\\" and then "D:\".
+            ' Appends a trailing backslash. The doubled one at the end is made one again when
+            ' SelectedPath already ends in "\", e.g. "D:\" becomes "D:\\" and then "D:\"; the leading
+            ' "\\" of a network share stays.
             target_folder = target_folder_dialog.SelectedPath & "\"
-            target_folder = target_folder.Replace("\\", "\")
+            If target_folder.EndsWith("\\") Then target_folder = target_folder.Substring(0, target_folder.Length - 1)
 
             Dim Antwort As MsgBoxResult
 

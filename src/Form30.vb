@@ -193,9 +193,9 @@ Public Class Form30
                     End If
                 Else
                     Form4.af3 = ""
-                    Form4.array1(3) = ""
-                    Lb13_disp_check()
                 End If
+                Form4.array1(3) = ""
+                Lb13_disp_check()
             End If
         End If
         CB_check()
@@ -222,9 +222,9 @@ Public Class Form30
                     End If
                 Else
                     Form4.af3 = ""
-                    Form4.array1(4) = ""
-                    Lb13_disp_check()
                 End If
+                Form4.array1(4) = ""
+                Lb13_disp_check()
             End If
         End If
         CB_check()

@@ -851,7 +851,12 @@ Public Class Form38
                 End Select
                 If show_cmd = 1 Then
                     If MessageBox.Show("FFmpeg.exe " & command, "FFmpeg Command Line", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
+                        ' The batch stops here: the tasks not run are listed again, as after an abort.
+                        PowerSaveOn()
+                        OT_remove_rows()
+                        DataGridView1.Enabled = True
                         Button6.Show()
+                        Button8.Show()
                         Exit Sub
                     End If
                 End If

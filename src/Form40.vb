@@ -88,7 +88,7 @@ Public Class Form40
                 ' Each record is "path?type?codec?language?path", so field 4 is the output path.
                 fna = files_generated(i).Split("?")
                 fn = fna(4)
-                If ".h263.h264.h265.m2v.jpg.bmp.txt.ttf".Contains(IO.Path.GetExtension(fn)) Then
+                If ".h263.h264.h265.m1v.m2v.jpg.bmp.png.txt.ttf".Contains(IO.Path.GetExtension(fn)) Then
                     Streams_wf_obj.Add(fn & "??" & 0 & "?P?0")
                 Else
                     Streams_wf_obj.Add(fn & "??" & 0 & "?P?1")
@@ -174,9 +174,10 @@ Public Class Form40
         Dim fn_lang As String
         Dim nF As New Fn_list
         Dim lngf As String = ""
-        ext2 = IO.Path.GetExtension(InputVideo)
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1(0, i).Value = True Then
+                ' Each row starts from the source's extension, which a check below may change.
+                ext2 = IO.Path.GetExtension(InputVideo)
                 fn_name = System.IO.Path.GetFileNameWithoutExtension(InputVideo)
                 nF.Codec = DataGridView1(3, i).Value.ToString.Trim
                 Select Case DataGridView1(2, i).Value.ToString.Trim
@@ -203,6 +204,7 @@ Public Class Form40
                             lngf = ""
                             ext2 = ""
                         Else
+                            lngf = "_" & DataGridView1(1, i).Value.ToString
                             Select Case DataGridView1(3, i).Value.ToString.ToLower
                                 Case "mjpeg"
                                     ext2 = ".jpg"
@@ -444,6 +446,11 @@ Public Class Form40
 
         If show_cmd = 1 Then
             If MessageBox.Show("FFmpeg.exe " & ff_cmd, "FFmpeg Command Line", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
+                ' Nothing was written: the list is shown again as at the start.
+                files_generated.Clear()
+                attachment_al.Clear()
+                Extract_list_reader()
+                DataGridView1.Enabled = True
                 Button6.Show()
                 Button8.Show()
                 Exit Sub

@@ -57,10 +57,10 @@ Public Class Form42
             result = (Val(result) - 1).ToString
         Else
             For i = 0 To result.Length - 1
-                If UCase(result.Substring(i, 1)) = "C" Then
+                If UCase(result.Substring(i, 1)) = "C" AndAlso i + 1 < result.Length AndAlso Char.IsDigit(result(i + 1)) Then
                     ' Only the one character after each c is read and lowered by one, so
                     ' "0.4*c1+0.6*c2" becomes "0.4*c0+0.6*c1"; for digits 1-9 the length is
-                    ' unchanged.
+                    ' unchanged. A c with no digit after it, as in "FC", stays.
                     result = result.Substring(0, i) & "c" & (Val(result.Substring(i + 1, 1)) - 1).ToString & result.Substring(i + 2)
                 End If
             Next

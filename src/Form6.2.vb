@@ -85,7 +85,7 @@ Partial Public Class Form6
                 video_filter += deint_options + ","
                 ' The 7th character of deint_options decides whether fi_val is set. deint_options
                 ' must be at least 7 characters long. When fi_val is 1, no fps filter is added
-                ' below and fps is cleared.
+                ' below and fps becomes the field rate the filter sends, twice the source's.
                 deint_cond = deint_options.Substring(6, 1)
                 If deint_cond = "1" Or deint_cond = "3" Then fi_val = 1
             End If
@@ -104,7 +104,7 @@ Partial Public Class Form6
                 If fi_val = 0 Then
                     video_filter += "fps=fps=" + fps + ","
                 Else
-                    fps = ""
+                    fps = If(s_fps = "", "", (Val(s_fps.Split("/")(0)) * 2).ToString + "/" + s_fps.Split("/")(1))
                 End If
 
             End If

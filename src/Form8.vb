@@ -15,9 +15,9 @@ Public Class Form8
     Dim [switch] As Integer = 0
     ''' <summary>
     ''' Evaluated once when the form is created, so source_fps must be set before that. It is one
-    ''' frame interval in seconds: 25 fps gives 0.04.
+    ''' frame interval in seconds: 25 fps gives 0.04. An unknown rate (no video) gives 0.
     ''' </summary>
-    Dim frame_diff As Double = Math.Round(1000 / Val(source_fps) / 1000, 3)
+    Dim frame_diff As Double = If(Val(source_fps) > 0, Math.Round(1000 / Val(source_fps) / 1000, 3), 0)
 
     Private Sub Form8_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Title_text = String.Format("{0, -160}{1}", "clever FFmpeg-GUI" & " v" & Me.ProductVersion, "© by CaldaLia")
@@ -183,6 +183,8 @@ Public Class Form8
                         sbywalt = Ffp_proc.StandardOutput
                         sbystring += sbywalt.ReadLine & vbCrLf
                     Loop While Not Ffp_proc.HasExited
+                    ' Lines still in the pipe when ffprobe has exited.
+                    sbystring += sbywalt.ReadToEnd
                     ProcessId1 = 0
                     sbywalt.Close()
                     Ffp_proc.Close()
@@ -330,8 +332,8 @@ Public Class Form8
     End Sub
     Private Sub Times_check()
         Try
-            ' Both values are in milliseconds, like dursec. A text that TimeSpan cannot parse
-            ' lands in the empty Catch and leaves the previous values and switch unchanged.
+            ' Both values are in milliseconds, like dursec. A text that TimeSpan cannot parse,
+            ' such as minutes above 59, is refused in the Catch like the other wrong times.
             starttime = TimeSpan.Parse(MaskedTextBox1.Text).TotalMilliseconds.ToString
             endtime = TimeSpan.Parse(MaskedTextBox2.Text).TotalMilliseconds.ToString
             If Val(endtime) > Val(dursec) Then
@@ -399,6 +401,8 @@ Public Class Form8
             TextBox11.Refresh()
             TextBox13.Refresh()
         Catch ex As Exception
+            MessageBox.Show("Not a valid time.", "Selected Times Error!")
+            [switch] = 0
         End Try
     End Sub
     Private Sub maskedTextBox1_Enter(sender As Object, e As EventArgs) Handles MaskedTextBox1.Enter

@@ -278,7 +278,7 @@ Public Module Module1
             FP_Info()
             FL_Info()
         Else
-            target_folder = (dlg.SelectedPath & "\").Replace("\\", "\")
+            target_folder = dlg.SelectedPath.TrimEnd("\"c) & "\"
             If change_destination = 0 Then destination_folder = target_folder
             My.Settings.t_folder = target_folder
         End If

@@ -61,7 +61,6 @@ Public Class Sel_sub_s
     End Sub
 
     Private Sub New_input_file()
-        Form6.hardsubtitle = new_if
         Label3.Hide()
         Lb_hide()
         GroupBox4.Text = ""
@@ -93,6 +92,8 @@ Public Class Sel_sub_s
             Show_msbx(msbx_cf)
             Exit Sub
         End If
+        ' Only an admitted file becomes the subtitle; a refused one leaves the last one chosen.
+        Form6.hardsubtitle = new_if
         Button3.Text = "OK"
         Button3.Show()
         L4_define()   'Subtitle file name
@@ -229,7 +230,7 @@ Public Class Sel_sub_s
                 Show_msbx(msbx_cf)
             End If
             ' Every dropped file goes through New_input_file in order, so the last accepted one
-            ' stays in new_if and Form6.hardsubtitle.
+            ' stays in Form6.hardsubtitle.
             For i = 0 To MyFiles.Count - 1
                 new_if = MyFiles(i)
                 New_input_file()

@@ -61,7 +61,10 @@ Public Class Up_date
         Updatefile.WriteLine("@ clever FFmpeg Updater")
         Updatefile.WriteLine("")
         Updatefile.WriteLine("taskkill /im " + app_proc_name)
+        ' The app may still be exiting: del is repeated until its exe is gone.
+        Updatefile.WriteLine(":del")
         Updatefile.WriteLine("del " + Chr(34) + app_del_filename + Chr(34) + " /f /q")
+        Updatefile.WriteLine("if exist " + Chr(34) + app_del_filename + Chr(34) + " goto del")
         Updatefile.WriteLine("start /wait tar -xf " + Chr(34) + DL_fn + Chr(34) + " " + app_proc_name)
         Updatefile.WriteLine("del " + Chr(34) + zip_del_filename + Chr(34) + " /f /q")
         Updatefile.WriteLine("start " + Chr(34) + Chr(34) + " /b " + app_proc_name)
@@ -74,7 +77,7 @@ Public Class Up_date
     End Sub
 
     Private Sub Old_os()                                        'If the OS doesn't support tar.exe (for example Windows 7)
-        Shell("explorer " + appPath, AppWinStyle.NormalFocus)
+        Shell("explorer " + Chr(34) + appPath + Chr(34), AppWinStyle.NormalFocus)
         Button1.Text = "Quit"
         Me.TopMost = True
     End Sub
@@ -82,7 +85,14 @@ Public Class Up_date
     Private Async Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click       'Update file name in DL_fn (Also checks if have to download the beta version)
         End_controls()
 
-        Await DL_file()
+        Try
+            Await DL_file()
+        Catch ex As Exception
+            msbx_info = "The server is not reachable." + vbLf + "The update can't be done." + vbLf + "Retry later.~Server not reachable!~1"
+            Show_msbx(msbx_cf)
+            Me.Dispose()
+            Exit Sub
+        End Try
 
         Select Case True
             Case OS_aut = 1

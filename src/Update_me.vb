@@ -33,7 +33,10 @@ Public Class Update_me
         WTxt.WriteLine("@ clever FFmpeg Updater")
         WTxt.WriteLine("")
         WTxt.WriteLine("taskkill /im " & ap_name)
+        ' The app may still be exiting: del is repeated until its exe is gone.
+        WTxt.WriteLine(":del")
         WTxt.WriteLine("del " & ap_path)
+        WTxt.WriteLine("if exist " & ap_path & " goto del")
         WTxt.WriteLine("start /wait tar -xf " & """" & zip_path & """" & " " & ap_name)
         WTxt.WriteLine("del " & """" & Path.Combine(appPath, "*.zip") & """")
         WTxt.WriteLine("start """" /b " & ap_path)
@@ -61,7 +64,7 @@ Public Class Update_me
         End Select
     End Sub
     Private Sub Old_os()
-        Call Shell("explorer " & appPath, AppWinStyle.NormalFocus)
+        Call Shell("explorer " & Chr(34) & appPath & Chr(34), AppWinStyle.NormalFocus)
         App_stop()
     End Sub
     Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
@@ -101,8 +104,7 @@ Public Class Update_me
             Dim url_str As String = My.Settings.update_server & DL_fn & "?" & Path.Combine(appPath, DL_fn)
             Dim urlP As String = url_str.Split("?"c)(0)
             Dim savePath As String = url_str.Split("?"c)(1)
-            Dim client As HttpClient = New HttpClient()
-            Using httpresult As HttpResponseMessage = Await client.GetAsync(urlP, HttpCompletionOption.ResponseHeadersRead)
+            Using client As HttpClient = New HttpClient(), httpresult As HttpResponseMessage = Await client.GetAsync(urlP, HttpCompletionOption.ResponseHeadersRead)
                 httpresult.EnsureSuccessStatusCode()
                 Using contentStream = Await httpresult.Content.ReadAsStreamAsync(),
                                        fileStream = New FileStream(savePath, FileMode.Create, FileAccess.Write, FileShare.None)

@@ -27,9 +27,9 @@ Public Class AudioTests
         Return clip
     End Function
 
-    ''' <summary>Source through Form2, then Form1's audio button; stream "1" or "2".</summary>
-    Private Sub Open_audio(stream As String)
-        Ui.Select_source(Source())
+    ''' <summary>Source (or src) through Form2, then Form1's audio button; stream "1" or "2".</summary>
+    Private Sub Open_audio(stream As String, Optional src As String = Nothing)
+        Ui.Select_source(If(src, Source()))
         ' ffmpeg runs outside Mono's IOMAP and would take a backslash as part of the file name
         Ui.Run(Sub() destination_folder = Ui.Work & "/")
         Ui.Messages.Clear()
@@ -146,8 +146,28 @@ Public Class AudioTests
         Assert.Equal("stereo", Channels(out))
     End Sub
 
+    ''' <summary>A 7.1 stream with sound on the side channels alone (SL, SR: 6, 7).</summary>
+    <Theory>
+    <InlineData("RadioButton2", "Alan Brook's formula")>
+    <InlineData("RadioButton4", "Sam_204's formula")>
+    Public Sub The_side_channels_of_a_7_1_stream_reach_the_stereo_downmix(radio As String, name As String)
+        Open_audio("1", Ui.Make_clip("audio_71.mkv", "-f lavfi -i testsrc=size=160x120:rate=10:duration=1 -f lavfi -i aevalsrc=0|0|0|0|0|0|0.5*sin(440*2*PI*t)|0.5*sin(440*2*PI*t):c=7.1:d=1 -c:v mpeg4 -c:a flac"))
+        On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
+                   {"Downmix", Sub(f)
+                                   Ctl(Of RadioButton)(f, radio).Checked = True
+                                   Ctl(Of Button)(f, "Button3").PerformClick()
+                               End Sub}})
+        Dialog_from_form4("Button3", "Downmix")
+        Assert.Equal(name, Ui.Get(Function() My.Forms.Form4.Label17.Text))
+        Dim out As String = Encode()
+        Assert.Equal("stereo", Channels(out))
+        Assert.InRange(Max_volume(out, "0:a", "pan=mono|c0=c0,"), -30, 0)
+        Assert.InRange(Max_volume(out, "0:a", "pan=mono|c0=c1,"), -30, 0)
+    End Sub
+
     <Theory>
     <InlineData("2", "3", "c2?c1?0.5*c3+0.5*c4", "c1?c0?0.5*c2+0.5*c3?", "3.0")>
+    <InlineData("2", "3", "c2?c1?FC", "c1?c0?FC?", Nothing)>
     <InlineData("2", "8 to 6", "c1?c2?c3?c4?c5?c6", "c0?c1?c2?c3?c4?c5?", "5.1(side)")>
     <InlineData("1", "2", "c2?c1", "c1?c0?", "stereo")>
     Public Sub Channels_are_remapped_one_by_one(stream As String, layout As String, formulas As String, customs As String, channels_out As String)
@@ -170,6 +190,8 @@ Public Class AudioTests
         Dialog_from_form4("Button13", "Ch_remap")
         Assert.Equal(customs, Ui.Get(Function() My.Forms.Ch_remap.customs))
         Assert.True(Ui.Get(Function() My.Forms.Form4.Label21.Visible))
+        ' A c with no digit after it is taken as entered; FFmpeg's pan takes no such mix.
+        If channels_out Is Nothing Then Exit Sub
         Dim out As String = Encode()
         Assert.Equal(channels_out, Channels(out))
         ' The loud left channel of the stereo source is now on the right
@@ -190,6 +212,14 @@ Public Class AudioTests
 
     <Fact>
     Public Sub AC3_patch_writes_the_first_frames_with_the_later_header()
+        ' FFmpeg cannot write the copy when the target folder has gone: nothing is patched.
+        Open_audio("2")
+        Ui.Run(Sub() output = Path.Combine(Ui.Work, "no_folder", "audio_src"))
+        On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
+                   {"A_extra", Sub(f) Ctl(Of Button)(f, "Button3").PerformClick()}})
+        Ui.Post(Sub() My.Forms.Form4.Button8.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Assert.Contains(Ui.Messages, Function(m) m.Contains("Nothing was patched!"))
         Open_audio("2")
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
                    {"A_extra", Sub(f) Ctl(Of Button)(f, "Button3").PerformClick()}})

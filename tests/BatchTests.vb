@@ -90,6 +90,30 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub Cancel_on_the_command_line_lists_the_tasks_again()
+        Dim src = Path.Combine(Ui.Work, "batch_src.mkv")
+        Dim first = Task("Simple remux", src, "-i """ & src & """ -map 0 -c copy", "cancel_1.mkv", "0")
+        Dim second = Task("Simple remux", src, "-i """ & src & """ -map 0 -c copy", "cancel_2.mkv", "0")
+        Open_batch(False, first, second)
+        Ui.Run(Sub()
+                   show_cmd = 1
+                   My.Forms.Form38.DataGridView1(0, 1).Value = False
+               End Sub)
+        Ui.Messages.Clear()
+        Ui.Answer = DialogResult.Cancel
+        Try
+            Ui.Post(Sub() My.Forms.Form38.Button4.PerformClick())
+            Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.StartsWith("FFmpeg Command Line")) AndAlso My.Forms.Form38.Button4.Visible)
+        Finally
+            Ui.Answer = DialogResult.Yes
+            Ui.Run(Sub() show_cmd = 0)
+        End Try
+        Assert.True(Ui.Get(Function() My.Forms.Form38.DataGridView1.Enabled AndAlso My.Forms.Form38.DataGridView1.Rows.Cast(Of DataGridViewRow).All(Function(r) r.Visible)))
+        Assert.Equal({first, second}, Ui.Get(Function() BT_open_obj.ToArray()))
+        Assert.False(File.Exists(Path.Combine(Ui.Work, "cancel_1.mkv")))
+    End Sub
+
+    <Fact>
     Public Sub A_dropped_clip_copies_task_0_and_both_run_on_to_the_mux_screen()
         Dim src = Path.Combine(Ui.Work, "batch_src.mkv")
         Dim remux = Task("Simple remux", src, "-i """ & src & """ -map 0 -c copy", "batch_src_remux.mkv", "0")

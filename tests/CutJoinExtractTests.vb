@@ -59,8 +59,29 @@ Public Class CutJoinExtractTests
         Ui.WaitFor(Function() My.Forms.Form8.Button3.Visible)
         Assert.Contains("Selected Times Error!: Starttime >= Endtime.", Ui.Messages)
         Assert.False(Ui.Get(Function() My.Forms.Form8.Button2.Visible))
+        ' Times that are read, then a start TimeSpan cannot read (75 minutes): it is refused, and
+        ' the cut of the times read before is not offered.
+        Ui.Run(Sub() My.Forms.Form8.MaskedTextBox1.Text = "00:00:00.500")
+        Ui.Post(Sub() My.Forms.Form8.Button3.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form8.Button2.Visible)
+        Ui.Run(Sub() My.Forms.Form8.MaskedTextBox1.Text = "00:75:00.000")
+        Ui.Post(Sub() My.Forms.Form8.Button3.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form8.Button3.Visible)
+        Assert.Contains("Selected Times Error!: Not a valid time.", Ui.Messages)
+        Assert.False(Ui.Get(Function() My.Forms.Form8.Button2.Visible))
         Ui.Run(Sub() My.Forms.Form8.Button6.PerformClick())
         Assert.True(Ui.Get(Function() My.Forms.Form1.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub An_audio_source_with_no_frame_rate_is_cut()
+        Dim clip = Ui.Make_clip("cut_audio.mka", "-f lavfi -i sine=duration=3 -c:a pcm_s16le")
+        Open_cut(clip, "00:00:01.000", "00:00:02.000")
+        Ui.Post(Sub() My.Forms.Form8.Button3.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form8.Button2.Visible AndAlso My.Forms.Form8.Button3.Visible)
+        Ui.Post(Sub() My.Forms.Form8.Button2.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Assert.InRange(Duration(Path.Combine(Ui.Work, "cut_audio_cutted.mka")), 0.9, 1.1)
     End Sub
 
     <Fact>
@@ -123,6 +144,19 @@ Public Class CutJoinExtractTests
         Assert.Contains("title=One", File.ReadAllText(Path.Combine(Ui.Work, "ex_src_chapters.txt")))
         Assert.Equal(99, caller)
         Assert.Equal(4, Streams_wf_obj.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Each_extracted_stream_gets_the_extension_of_its_own_codec()
+        Ui.Select_source(Ui.Make_clip("ex_order.mkv", "-f lavfi -i sine=duration=1 -f lavfi -i testsrc=size=160x120:rate=25:duration=1 -map 0 -map 1 -c:a aac -c:v mpeg4"))
+        Ui.Run(Sub()
+                   Streams_wf_obj.Clear()
+                   My.Forms.Form1.Button40.PerformClick()
+               End Sub)
+        Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        ' The video after the audio is kept in the source's container, not in the audio's.
+        Assert.All({"ex_order_0.aac", "ex_order_1.mkv"}, Sub(n) Assert.True(New FileInfo(Path.Combine(Ui.Work, n)).Length > 0, n))
     End Sub
 
     <Fact>

@@ -30,7 +30,7 @@ Public Class EncodeDialogTests
 
     <Fact>
     Public Sub Deinterlace_uses_the_chosen_filter()
-        Dim f = EncodeTests.Open_form6(Ui.Make_clip("dlg_int.mkv", "-f lavfi -i testsrc=size=160x120:rate=25:duration=1 -vf setfield=tff -flags +ildct+ilme -c:v mpeg2video"))
+        Dim f = EncodeTests.Open_form6(Ui.Make_clip("dlg_int.mkv", "-f lavfi -i testsrc=size=160x120:rate=25:duration=2 -vf setfield=tff -flags +ildct+ilme -c:v mpeg2video"))
         With_dialogs(Sub(d)
                          If TypeOf d Is Deint_sel Then
                              DirectCast(d, Deint_sel).DomainUpDown1.SelectedItem = "yadif"
@@ -38,8 +38,10 @@ Public Class EncodeDialogTests
                              DirectCast(d, Deint_sel).Button3.PerformClick()
                          End If
                      End Sub, Sub() f.CheckBox9.Checked = True, Function() f.deint_options <> "" AndAlso f.Enabled)
-        ' yadif mode 1 sends one frame per field: no fps filter follows.
-        Assert.Contains(" -vf yadif=1:-1:0 ", EncodeTests.Command_line(f))
+        ' yadif mode 1 sends one frame per field: no fps filter follows, and the fade out of the
+        ' last second starts at the frame of 1 s at that rate, 50.
+        Ui.Run(Sub() f.NumericUpDown6.Value = 1)
+        Assert.Contains(" -vf yadif=1:-1:0,fade=t=out:s=50:d=1 ", EncodeTests.Command_line(f))
         Assert.Equal({"h264", "160", "120", "50/1"}, EncodeTests.Probe(EncodeTests.Encode(f)).Take(4))
     End Sub
 
@@ -47,12 +49,15 @@ Public Class EncodeDialogTests
     Public Sub Dropped_srt_file_is_burnt_in()
         Dim f = EncodeTests.Open_form6(Clip("dlg_nosub.mkv"))
         Dim srt_file As String = Srt()
+        Dim dropped As Boolean = False
+        ' Dropped with a file of a kind not admitted after it: refused, that one leaves the srt chosen.
         With_dialogs(Sub(d)
-                         If TypeOf d Is Sel_sub_s AndAlso DirectCast(d, Sel_sub_s).Button3.Text = "OK" Then
+                         If TypeOf d Is Sel_sub_s AndAlso DirectCast(d, Sel_sub_s).Button3.Text = "OK" AndAlso Ui.Messages.Any(Function(m) m.StartsWith("Wrong Subtitle file.")) Then
                              DirectCast(d, Sel_sub_s).Button3.PerformClick()
-                         ElseIf TypeOf d Is Sel_sub_s Then
-                             Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {srt_file}), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)
-                             GetType(Sel_sub_s).GetMethod("ThisForm_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {d, drop})
+                         ElseIf TypeOf d Is Sel_sub_s AndAlso Not dropped Then
+                             dropped = True
+                             Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {srt_file, Path.Combine(Ui.Work, "burn.txt")}), 0, 0, 0, DragDropEffects.All, DragDropEffects.All)
+                             d.BeginInvoke(Sub() GetType(Sel_sub_s).GetMethod("ThisForm_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {d, drop}))
                          End If
                      End Sub, Sub() f.CheckBox2.Checked = True, Function() f.Label36.Visible AndAlso f.Enabled)
         Assert.Equal("E?0?T?Y?0", f.hard_ST_info)

@@ -87,6 +87,15 @@ Public Class MultiplexTests
                               End Sub)
                       Ui.WaitFor(Function() True)
                   End Sub
+        ' A chapter added, then the file dialog cancelled: the list starts anew, without it.
+        add("000001")
+        Ui.Dialogs = Sub(f) Choose_file(f, Nothing)
+        Try
+            Ui.Post(Sub() My.Forms.Chapters_form.Button5.PerformClick())
+            Ui.WaitFor(Function() My.Forms.Chapters_form.RichTextBox1.Text = "")
+        Finally
+            Ui.Dialogs = Nothing
+        End Try
         Ui.Messages.Clear()
         For Each t In {"000009", "000001", "000001", "000002"}
             add(t)
@@ -120,7 +129,7 @@ Public Class MultiplexTests
         Assert.Equal("Outer" & vbLf, Mux("-show_entries chapter_tags=title"))
     End Sub
 
-    ''' <summary>Answers a file dialog of Mono: types the path in its name box and clicks Open.</summary>
+    ''' <summary>Answers a file dialog of Mono: types the path in its name box and clicks Open; with no path, clicks Cancel.</summary>
     Private Sub Choose_file(f As Form, file As String)
         Dim ctl As New List(Of Control)
         Dim walk As Action(Of Control) = Sub(c)
@@ -131,9 +140,9 @@ Public Class MultiplexTests
                                          End Sub
         walk(f)
         Dim box = ctl.OfType(Of ComboBox)().LastOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        Dim ok = ctl.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
+        Dim ok = ctl.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(file Is Nothing, "Cancel", "Open"))
         If box Is Nothing Or ok Is Nothing Then Exit Sub
-        box.Text = file
+        If file IsNot Nothing Then box.Text = file
         ok.PerformClick()
     End Sub
 

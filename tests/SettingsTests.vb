@@ -60,12 +60,7 @@ Public Class SettingsTests
         Next
         Dim t2 As String = Directory.CreateDirectory(Path.Combine(Ui.Work, "t2")).FullName
         Dim chosen As String = ff2
-        Ui.Dialogs = Sub(f)
-                         Dim dlg = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                         If dlg Is Nothing OrElse Not TypeOf dlg.GetValue(f) Is FolderBrowserDialog Then Exit Sub
-                         CType(dlg.GetValue(f), FolderBrowserDialog).SelectedPath = chosen
-                         f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                     End Sub
+        Ui.Dialogs = Sub(f) Ui.Choose_folder(f, chosen)
         Try
             Open_settings()
             Ui.Post(Sub() My.Forms.CL_Settings.Button2.PerformClick())
@@ -102,10 +97,14 @@ Public Class SettingsTests
             Open_settings()
             Assert.Equal({"Update", "1.0.1"}, Ui.Get(Function() {My.Forms.CL_Settings.Button5.Text, My.Forms.CL_Settings.Label8.Text}))
             Close_settings()
-            File.WriteAllText(Path.Combine(Ui.Work, "server", "clever_version.txt"), "1.0.0")
-            Open_settings()
-            Assert.Equal("Backup", Ui.Get(Function() My.Forms.CL_Settings.Button5.Text))
-            Close_settings()
+            ' Equal, also with the newline an editor leaves at the end of the file (Mono gives the
+            ' program's version with four parts).
+            For Each v In {"1.0.0", Ui.Get(Function() My.Forms.Form1.ProductVersion) & vbLf}
+                File.WriteAllText(Path.Combine(Ui.Work, "server", "clever_version.txt"), v)
+                Open_settings()
+                Assert.Equal("Backup", Ui.Get(Function() My.Forms.CL_Settings.Button5.Text))
+                Close_settings()
+            Next
         Finally
             server.Kill()
         End Try
@@ -188,11 +187,7 @@ Public Class SettingsTests
         Dim clip = Ui.Make_clip("p2.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=2 -c:v mpeg4")
         Dim t3 As String = Directory.CreateDirectory(Path.Combine(Ui.Work, "t3")).FullName
         Ui.Dialogs = Sub(f)
-                         Dim dlg = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                         If dlg IsNot Nothing AndAlso TypeOf dlg.GetValue(f) Is FolderBrowserDialog Then
-                             CType(dlg.GetValue(f), FolderBrowserDialog).SelectedPath = t3
-                             f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                         End If
+                         Ui.Choose_folder(f, t3)
                          If Not TypeOf f Is CL_Settings2 Then Exit Sub
                          Dim p = DirectCast(f, CL_Settings2)
                          p.CheckBox1.Checked = True

@@ -21,7 +21,16 @@ Public Class StartTests
         Try
             Assert.True(Ui.Get(Function() My.Forms.Form0.Button9.Visible AndAlso My.Forms.Form0.Label1.Text.StartsWith("Static builds")))
             Assert.Equal(0, Ui.Open_count(Of Form2)())
+            ' A folder chosen without them: the prompt comes again, and nothing goes on.
+            Ui.Messages.Clear()
+            Ui.Dialogs = Sub(f) Ui.Choose_folder(f, empty)
+            Ui.Post(Sub() My.Forms.Form0.Button9.PerformClick())
+            Ui.WaitFor(Function() Ui.Messages.Any(Function(m) m.StartsWith("Files missing")) AndAlso My.Forms.Form0.Button9.Visible)
+            Assert.True(Ui.Get(Function() My.Forms.Form0.Label1.Text.StartsWith("Static builds") AndAlso My.Forms.Form0.LinkLabel1.Visible))
+            Assert.DoesNotContain(Ui.Messages, Function(m) m.StartsWith("FFmpeg found."))
+            Assert.Equal(0, Ui.Open_count(Of Form2)())
         Finally
+            Ui.Dialogs = Nothing
             Ui.Run(Sub()
                        My.Forms.Form0.Dispose()
                        My.Settings.ffmpeg_path = Path.Combine(Ui.Repo, "stubs", "ffmpeg")

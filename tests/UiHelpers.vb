@@ -95,6 +95,14 @@ Public Module Ui
         Return True
     End Function
 
+    ''' <summary>Answers Mono's folder dialog, a form that keeps its FolderBrowserDialog in "owner", with folder.</summary>
+    Public Sub Choose_folder(f As Form, folder As String)
+        Dim dlg = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If dlg Is Nothing OrElse Not TypeOf dlg.GetValue(f) Is FolderBrowserDialog Then Exit Sub
+        CType(dlg.GetValue(f), FolderBrowserDialog).SelectedPath = folder
+        f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+    End Sub
+
     ''' <summary>The open forms of type T on the UI thread.</summary>
     Public Function Open_count(Of T As Form)() As Integer
         Return [Get](Function() Application.OpenForms.OfType(Of T)().Count(Function(f) Not f.IsDisposed))
