@@ -115,6 +115,16 @@ Public Class CutJoinExtractTests
         Assert.False(File.Exists(Path.Combine(Ui.Work, "vidlist.txt")))
     End Sub
 
+    ''' <summary>Form1's extract button, then Form40's Extract, until the main screen is back.</summary>
+    Private Shared Sub Extract()
+        Ui.Run(Sub()
+                   Streams_wf_obj.Clear()
+                   My.Forms.Form1.Button40.PerformClick()
+               End Sub)
+        Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
+        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+    End Sub
+
     <Fact>
     Public Sub Extract_writes_each_stream_and_the_chapters()
         Ui.Start()
@@ -130,12 +140,7 @@ Public Class CutJoinExtractTests
                          End If
                      End Sub
         Try
-            Ui.Run(Sub()
-                       Streams_wf_obj.Clear()
-                       My.Forms.Form1.Button40.PerformClick()
-                   End Sub)
-            Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
-            Ui.WaitFor(Function() My.Forms.Form1.Visible)
+            Extract()
         Finally
             Ui.Dialogs = Nothing
         End Try
@@ -149,12 +154,7 @@ Public Class CutJoinExtractTests
     <Fact>
     Public Sub Each_extracted_stream_gets_the_extension_of_its_own_codec()
         Ui.Select_source(Ui.Make_clip("ex_order.mkv", "-f lavfi -i sine=duration=1 -f lavfi -i testsrc=size=160x120:rate=25:duration=1 -map 0 -map 1 -c:a aac -c:v mpeg4"))
-        Ui.Run(Sub()
-                   Streams_wf_obj.Clear()
-                   My.Forms.Form1.Button40.PerformClick()
-               End Sub)
-        Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
-        Ui.WaitFor(Function() My.Forms.Form1.Visible)
+        Extract()
         ' The video after the audio is kept in the source's container, not in the audio's.
         Assert.All({"ex_order_0.aac", "ex_order_1.mkv"}, Sub(n) Assert.True(New FileInfo(Path.Combine(Ui.Work, n)).Length > 0, n))
     End Sub
@@ -164,12 +164,7 @@ Public Class CutJoinExtractTests
         Dim ttf As String = "/usr/share/fonts/truetype/dejavu/DejaVuSans.ttf"
         Ui.Select_source(Ui.Make_clip("ex_font.mkv", "-f lavfi -i testsrc=size=320x240:rate=25:duration=1 -attach " & ttf & " -metadata:s:t mimetype=application/x-truetype-font -c:v mpeg4"))
         For Each n In {"DejaVuSans.ttf", "DejaVuSans_1.ttf"}
-            Ui.Run(Sub()
-                       Streams_wf_obj.Clear()
-                       My.Forms.Form1.Button40.PerformClick()
-                   End Sub)
-            Ui.Post(Sub() My.Forms.Form40.Button4.PerformClick())
-            Ui.WaitFor(Function() My.Forms.Form1.Visible)
+            Extract()
             Assert.Equal(New FileInfo(ttf).Length, New FileInfo(Path.Combine(Ui.Work, n)).Length)
             Assert.Contains(Streams_wf_obj, Function(wf) Path.GetFileName(wf.Split("?"c)(0)) = n)
         Next
