@@ -4,8 +4,6 @@ Imports System.IO
 Imports System.Media
 Imports System.Text
 Imports clever_FFmpeg_GUI.Module1
-Imports Microsoft.WindowsAPICodePack
-Imports PortableSettingsProvider
 Imports System.Threading.Tasks
 Imports System.Reflection.Emit
 Imports System.Security.Cryptography
@@ -108,7 +106,7 @@ Public Class A_extra
     End Sub
 
     ' Patch AC3 5.1 sound
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Form4.Label18.Text = "Patching AC3: 2ch --> 5.1ch"
         AC3_header_Change()
         ' The Async Sub returns at its first Await, so the form hides while FFmpeg is still
@@ -116,13 +114,13 @@ Public Class A_extra
         Me.Hide()
     End Sub
     ' Volume detection
-    Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Form4.Label18.Text = "Audio volume detection"
         Volumedetect1()
         Me.Hide()
     End Sub
     ' Spectrogram
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Form4.Label18.Text = "Audio spectrogram"
         Audio_spec()
         Me.Hide()
@@ -212,19 +210,19 @@ Public Class A_extra
         Dim br As New BinaryReader(File.Open(output1, FileMode.Open))
         Dim lngth As Long = br.BaseStream.Length
         br.BaseStream.Seek(0, SeekOrigin.Begin)
-        Dim streamReader As Byte() = br.ReadBytes(8)
+        Dim frame_head As Byte() = br.ReadBytes(8)
         ' Keeps bytes 5 and 6 of the first frame, the header value the frames at the start of the
         ' file carry, to compare each later frame against.
-        Dim comk As Byte() = streamReader.Skip(5).Take(2).ToArray()
+        Dim comk As Byte() = frame_head.Skip(5).Take(2).ToArray()
         ' Searches in 16-byte steps for the second sync word, so only offsets that are multiples
         ' of 16 are checked. Its offset, s_pos2, is taken as the length of every frame.
         Do While ret_var = 0
             s_pos = s_pos + 16
             If s_pos > (lngth - 1) Then Exit Do
             br.BaseStream.Seek(s_pos, SeekOrigin.Begin)
-            streamReader = br.ReadBytes(8)
+            frame_head = br.ReadBytes(8)
             ' 11 and 119 are 0x0B 0x77, the AC3 sync word at the start of each frame.
-            If streamReader(0) = 11 And streamReader(1) = 119 Then
+            If frame_head(0) = 11 And frame_head(1) = 119 Then
                 s_pos2 = s_pos
                 ret_var = 1
             End If
@@ -235,9 +233,9 @@ Public Class A_extra
             ' missed.
             For i = s_pos2 To lngth - 16 Step s_pos2
                 br.BaseStream.Seek(i, SeekOrigin.Begin)
-                streamReader = br.ReadBytes(8)
-                If streamReader(0) = 11 And streamReader(1) = 119 Then
-                    selected = streamReader.Skip(5).Take(2).ToArray()
+                frame_head = br.ReadBytes(8)
+                If frame_head(0) = 11 And frame_head(1) = 119 Then
+                    selected = frame_head.Skip(5).Take(2).ToArray()
                     ' A value differing from the first frame restarts the count at its position.
                     ' Repeats of that value raise the count, and frames equal to the first value
                     ' are skipped without resetting it.
@@ -268,13 +266,13 @@ Public Class A_extra
                 ' The loop adds s_pos2 - 1 and Next adds 1, so the write moves ahead one frame
                 ' each time. For last_pos 7680 and s_pos2 1536 it writes at offsets 5, 1541 …
                 ' 6149, which is 5 frames.
-                For num2 As Integer = 0 To last_pos - 1
-                    bw.Seek(num2 + 5, SeekOrigin.Begin)
+                For frame_pos As Integer = 0 To last_pos - 1
+                    bw.Seek(frame_pos + 5, SeekOrigin.Begin)
                     ' selected still holds the value counted 10 times, because the search stops
                     ' right after reaching 10.
                     bw.Write(selected)
                     ret_var = ret_var + 1
-                    num2 = num2 + (s_pos2 - 1)
+                    frame_pos = frame_pos + (s_pos2 - 1)
                 Next
                 bw.Close()
             End Using

@@ -21,24 +21,24 @@ Public Class A_flt
 
     Private Sub Start_controls()
         Label2.Hide()
-        ' Setting Text raises TextChanged, which rewrites Form4.volume and array1(0) from the
+        ' Setting Text raises TextChanged, which rewrites Form4.volume and summary_lines(0) from the
         ' normalized value.
         TextBox1.Text = Form4.volume
         Pre_check()
-        ' array1 holds volume at 0 and filters 1 to 5 in checkbox order. Restoring a check raises
-        ' its CheckedChanged handler, and the settings dialog is skipped because af3 or array1(5)
+        ' summary_lines holds volume at 0 and filters 1 to 5 in checkbox order. Restoring a check raises
+        ' its CheckedChanged handler, and the settings dialog is skipped because af3 or summary_lines(5)
         ' already holds the filter.
-        If Form4.array1(1) = "DynAudNorm" Then CheckBox1.Checked = True
-        If Form4.array1(2) = "LoudNorm" Then
+        If Form4.summary_lines(1) = "DynAudNorm" Then CheckBox1.Checked = True
+        If Form4.summary_lines(2) = "LoudNorm" Then
             CheckBox2.Checked = True
             If Form4.Loud_norm <> "" Then
                 ' Label2 shows the pass count, the first Loud_norm field.
                 Label2.Text = Form4.Loud_norm.Split("?")(0)
             End If
         End If
-        If Form4.array1(3) = "SpeechNorm" Then CheckBox3.Checked = True
-        If Form4.array1(4) = "Compand" Then CheckBox4.Checked = True
-        If Form4.array1(5) = "cleverNorm" Then CheckBox5.Checked = True
+        If Form4.summary_lines(3) = "SpeechNorm" Then CheckBox3.Checked = True
+        If Form4.summary_lines(4) = "Compand" Then CheckBox4.Checked = True
+        If Form4.summary_lines(5) = "cleverNorm" Then CheckBox5.Checked = True
         Lb13_disp_check()
     End Sub
     Private Sub Pre_check()
@@ -60,12 +60,12 @@ Public Class A_flt
         ' "Volume 0 db".
         If Val(result) = 0 Then
             Form4.volume = ""
-            Form4.array1(0) = ""
+            Form4.summary_lines(0) = ""
             Lb13_disp_check()
             Exit Sub
         End If
         Form4.volume = result
-        Form4.array1(0) = "Volume " & result & " db"
+        Form4.summary_lines(0) = "Volume " & result & " db"
         Lb13_disp_check()
     End Sub
 
@@ -152,14 +152,14 @@ Public Class A_flt
                 ' Every filter in af3 ends with a comma; the removal branches strip the final
                 ' character on that basis.
                 Form4.af3 &= ","
-                Form4.array1(1) = selected
+                Form4.summary_lines(1) = selected
                 Lb13_disp_check()
             End If
         Else
             ' Unchecking clears all of af3, not just the dynaudnorm part.
             Form4.dyn_aud_norm = ""
             Form4.af3 = ""
-            Form4.array1(1) = ""
+            Form4.summary_lines(1) = ""
             Lb13_disp_check()
         End If
         CB_check()
@@ -184,7 +184,7 @@ Public Class A_flt
                     Case "2"
                         Form4.af3 = "loudnorm=I=" & Form4.Loud_norm.Split("?")(1) & ":LRA=" & Form4.Loud_norm.Split("?")(2) & ":TP=" & Form4.Loud_norm.Split("?")(3) & ":print_format=json,"
                 End Select
-                Form4.array1(2) = selected
+                Form4.summary_lines(2) = selected
                 Lb13_disp_check()
             End If
         Else
@@ -204,7 +204,7 @@ Public Class A_flt
                 End If
                 Form4.Loud_norm = ""
             End If
-            Form4.array1(2) = ""
+            Form4.summary_lines(2) = ""
             Lb13_disp_check()
         End If
         CB_check()
@@ -219,8 +219,8 @@ Public Class A_flt
                 While Sn_set.Visible
                     'Wait
                 End While
-                ' af3 is not written here; array1(3) only records the choice for the list.
-                Form4.array1(3) = selected
+                ' af3 is not written here; summary_lines(3) only records the choice for the list.
+                Form4.summary_lines(3) = selected
                 Lb13_disp_check()
             End If
         Else
@@ -237,7 +237,7 @@ Public Class A_flt
                     Form4.af3 = ""
                 End If
             End If
-            Form4.array1(3) = ""
+            Form4.summary_lines(3) = ""
             Lb13_disp_check()
         End If
         CB_check()
@@ -252,7 +252,7 @@ Public Class A_flt
                 While Comp_set.Visible
                     'Wait
                 End While
-                Form4.array1(4) = selected
+                Form4.summary_lines(4) = selected
                 Lb13_disp_check()
             End If
         Else
@@ -269,7 +269,7 @@ Public Class A_flt
                     Form4.af3 = ""
                 End If
             End If
-            Form4.array1(4) = ""
+            Form4.summary_lines(4) = ""
             Lb13_disp_check()
         End If
         CB_check()
@@ -278,11 +278,11 @@ Public Class A_flt
     Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox5.CheckedChanged
         selected = "cleverNorm"
         If CheckBox5.Checked = True Then
-            ' The guard is array1(5), not af3. The plain marker "cleverNorm" is put in af3 before
+            ' The guard is summary_lines(5), not af3. The plain marker "cleverNorm" is put in af3 before
             ' the dialog opens.
-            If Form4.array1(5) = "" Then
+            If Form4.summary_lines(5) = "" Then
                 Form4.af3 = "cleverNorm"
-                Form4.array1(5) = selected
+                Form4.summary_lines(5) = selected
                 CLN_set.ShowDialog(msbx_cf)
                 While CLN_set.Visible
                     'Wait
@@ -291,8 +291,7 @@ Public Class A_flt
             ' With the "8 to 6" downmix, Vol_add runs and Gb13_off is called; unchecking calls
             ' Gb13_on to pair with it.
             If Form4.DomainUpDown3.SelectedItem = "8 to 6" Then
-                Dim input_config As String = ""
-                Downmix.Vol_add(input_config)
+                Downmix.Vol_add("")
                 Form4.Gb13_off()
             End If
             Lb13_disp_check()
@@ -310,7 +309,7 @@ Public Class A_flt
                     Form4.af3 = ""
                 End If
             End If
-            Form4.array1(5) = ""
+            Form4.summary_lines(5) = ""
             If Form4.DomainUpDown3.SelectedItem = "8 to 6" Then Form4.Gb13_on()
             Lb13_disp_check()
         End If
@@ -318,7 +317,7 @@ Public Class A_flt
     End Sub
     ''' <summary>
     ''' Keeps the five filters mutually exclusive. Setting Checked to False raises the other
-    ''' handlers, which clear their array1 entry and af3 part.
+    ''' handlers, which clear their summary_lines entry and af3 part.
     ''' </summary>
     Private Sub CB_check()
         Label2.Hide()
@@ -388,12 +387,12 @@ Public Class A_flt
         Form4.Label13.Text = ""
         For n = 0 To 5
             ' Each non-empty entry goes on its own CR LF line, in index order.
-            If Form4.array1(n).Length > 0 Then Form4.Label13.Text &= Form4.array1(n) & vbCr & vbLf
+            If Form4.summary_lines(n).Length > 0 Then Form4.Label13.Text &= Form4.summary_lines(n) & vbCr & vbLf
         Next
     End Sub
     Public Sub Reset_array()
         For n = 0 To 5
-            Form4.array1(n) = ""
+            Form4.summary_lines(n) = ""
         Next
     End Sub
 End Class

@@ -32,28 +32,28 @@ Public Class Chl_cs
         Me.Dispose()
     End Sub
     Private Sub CH_info()
-        Dim a As String = ""
+        Dim ch_names As String = ""
         Select Case Form4.DomainUpDown3.SelectedItem
             Case "1"
-                a = "FC"
+                ch_names = "FC"
             Case "2"
-                a = "FL?FR"
+                ch_names = "FL?FR"
             Case "3"
-                a = "FL?FR?FC"
+                ch_names = "FL?FR?FC"
             Case "4"
-                a = "FL?FR?FC?BC"
+                ch_names = "FL?FR?FC?BC"
             Case "5"
-                a = "FL?FR?FC?BL?BR"
+                ch_names = "FL?FR?FC?BL?BR"
             Case "6", "8 to 6"
-                a = "FL?FR?FC?LFE?BL?BR"
+                ch_names = "FL?FR?FC?LFE?BL?BR"
             Case "7"
-                a = "FL?FR?FC?BL?BR?SL?SR"
+                ch_names = "FL?FR?FC?BL?BR?SL?SR"
             Case "8"
-                a = "FL?FR?FC?LFE?BL?BR?SL?SR"
+                ch_names = "FL?FR?FC?LFE?BL?BR?SL?SR"
         End Select
 
         ' active_ch counts from 1, so channel 1 gets the first position name.
-        Label1.Text = "Set for channel " & Ch_remap.active_ch.ToString & " - " & a.Split("?"c)(Ch_remap.active_ch - 1)
+        Label1.Text = "Set for channel " & Ch_remap.active_ch.ToString & " - " & ch_names.Split("?"c)(Ch_remap.active_ch - 1)
         TextBox1.Text = "c1"
     End Sub
 
@@ -64,22 +64,22 @@ Public Class Chl_cs
     End Sub
 
     Private Sub Replace_ch()
-        Dim a As String = TextBox1.Text
+        Dim formula As String = TextBox1.Text
 
-        If a.Length = 1 Then
+        If formula.Length = 1 Then
             ' A one-character entry is taken as a bare channel number, so "2" becomes "1".
-            a = (Val(a) - 1).ToString
+            formula = (Val(formula) - 1).ToString
         Else
-            For b = 0 To a.Length - 1
-                If UCase(a.Substring(b, 1)) = "C" AndAlso b + 1 < a.Length AndAlso Char.IsDigit(a(b + 1)) Then
+            For i = 0 To formula.Length - 1
+                If UCase(formula.Substring(i, 1)) = "C" AndAlso i + 1 < formula.Length AndAlso Char.IsDigit(formula(i + 1)) Then
                     ' Shifts the single digit after each C down by one, so "0.4*c1+0.6*c2" becomes
                     ' "0.4*c0+0.6*c1". A C with no digit after it, as in "FC", stays.
-                    a = a.Substring(0, b) & "c" & (Val(a.Substring(b + 1, 1)) - 1).ToString & a.Substring(b + 2)
+                    formula = formula.Substring(0, i) & "c" & (Val(formula.Substring(i + 1, 1)) - 1).ToString & formula.Substring(i + 2)
                 End If
             Next
         End If
 
-        TextBox1.Text = a
+        TextBox1.Text = formula
 
     End Sub
 

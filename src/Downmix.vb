@@ -122,10 +122,10 @@ Public Class Downmix
         End If
     End Sub
 
-    Private Sub Clear_array1()
+    Private Sub Clear_summary_lines()
         Dim q As Integer = 1
         Do
-            Form4.array1(q) = ""
+            Form4.summary_lines(q) = ""
             q += 1
         Loop Until q > 5
     End Sub
@@ -176,17 +176,17 @@ Public Class Downmix
 
     Private Sub Lb13_disp_check()
         Form4.Label13.Text = ""
-        Dim array1index As Integer = 0
+        Dim summary_index As Integer = 0
         Do
             ' Entries 0 to 5 must not be Nothing, since Length is read directly. Index 0 holds the
             ' volume line.
-            If Not Form4.array1(array1index).Length = 0 Then
+            If Not Form4.summary_lines(summary_index).Length = 0 Then
                 With Form4.Label13
-                    .Text &= Form4.array1(array1index) & vbCrLf
+                    .Text &= Form4.summary_lines(summary_index) & vbCrLf
                 End With
             End If
-            array1index += 1
-        Loop Until array1index > 5
+            summary_index += 1
+        Loop Until summary_index > 5
     End Sub
 
     Public Sub Vol_add(ByRef flt_vol0 As String)
@@ -215,11 +215,11 @@ Public Class Downmix
         Select Case Val(new_vol)
             Case 0
                 Form4.volume = ""
-                Form4.array1(0) = ""
+                Form4.summary_lines(0) = ""
                 Lb13_disp_check()
             Case Else
                 Form4.volume = new_vol
-                Form4.array1(0) = "Volume " & new_vol & " db"
+                Form4.summary_lines(0) = "Volume " & new_vol & " db"
                 Lb13_disp_check()
         End Select
     End Sub

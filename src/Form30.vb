@@ -1,6 +1,6 @@
 Namespace clever_FFmpeg_GUI
 ''' <summary>
-''' Edits Form4.af3 (the audio filter string) and Form4.array1, whose five slots hold the summary
+''' Edits Form4.af3 (the audio filter string) and Form4.summary_lines, whose five slots hold the summary
 ''' lines: 0 volume, 1 DynAudNorm, 2 LoudNorm, 3 SpeechNorm, 4 Compand.
 ''' </summary>
 Public Class Form30
@@ -26,21 +26,21 @@ Public Class Form30
         TextBox1.Text = Form4.volume
         If Form4.af3.Contains("dynaudnorm") = True Then
             CheckBox1.Checked = True
-            Form4.array1(1) = "DynAudNorm"
+            Form4.summary_lines(1) = "DynAudNorm"
         End If
         If Form4.af3.Contains("loudnorm") = True Then
             CheckBox2.Checked = True
             ' Label2 shows the LoudNorm pass count, the first "?"-separated field of Loud_norm.
             If Form4.Loud_norm <> "" Then Label2.Text = Form4.Loud_norm.Split("?"c)(0)
-            Form4.array1(2) = "LoudNorm"
+            Form4.summary_lines(2) = "LoudNorm"
         End If
         If Form4.af3.Contains("speechnorm") = True Then
             CheckBox3.Checked = True
-            Form4.array1(3) = "SpeechNorm"
+            Form4.summary_lines(3) = "SpeechNorm"
         End If
         If Form4.af3.Contains("compand") = True Then
             CheckBox4.Checked = True
-            Form4.array1(4) = "Compand"
+            Form4.summary_lines(4) = "Compand"
         End If
         Lb13_disp_check()
     End Sub
@@ -54,11 +54,11 @@ Public Class Form30
         ' typing 0.
         If Val(vol) = 0 Then
             Form4.volume = ""
-            Form4.array1(0) = ""
+            Form4.summary_lines(0) = ""
             Lb13_disp_check()
         Else
             Form4.volume = vol
-            Form4.array1(0) = "Volume " & vol & " db"
+            Form4.summary_lines(0) = "Volume " & vol & " db"
             Lb13_disp_check()
         End If
     End Sub
@@ -117,12 +117,12 @@ Public Class Form30
                     End If
                 End If
                 Form4.af3 &= ","
-                Form4.array1(1) = selected
+                Form4.summary_lines(1) = selected
                 Lb13_disp_check()
             End If
         Else
             Form4.af3 = ""
-            Form4.array1(1) = ""
+            Form4.summary_lines(1) = ""
             Lb13_disp_check()
         End If
         CB_check()
@@ -143,7 +143,7 @@ Public Class Form30
                     Case "2"
                         Form4.af3 = "loudnorm=I=" & Form4.Loud_norm.Split("?"c)(1) & ":LRA=" & Form4.Loud_norm.Split("?"c)(2) & ":TP=" & Form4.Loud_norm.Split("?"c)(3) & ":print_format=json -f null - "
                 End Select
-                Form4.array1(2) = selected
+                Form4.summary_lines(2) = selected
                 Lb13_disp_check()
             End If
         Else
@@ -163,7 +163,7 @@ Public Class Form30
                     Form4.af3 = ""
                 End If
                 Form4.Loud_norm = ""
-                Form4.array1(2) = ""
+                Form4.summary_lines(2) = ""
                 Lb13_disp_check()
             End If
         End If
@@ -178,7 +178,7 @@ Public Class Form30
                 Sn_set.ShowDialog(Me)
                 Do Until Sn_set.Visible = False : Loop
                 ' af3 is not changed here; only the summary slot is set once the dialog closes.
-                Form4.array1(3) = selected
+                Form4.summary_lines(3) = selected
                 Lb13_disp_check()
             End If
         Else
@@ -194,7 +194,7 @@ Public Class Form30
                 Else
                     Form4.af3 = ""
                 End If
-                Form4.array1(3) = ""
+                Form4.summary_lines(3) = ""
                 Lb13_disp_check()
             End If
         End If
@@ -207,7 +207,7 @@ Public Class Form30
                 Module1.form_pos = Me.Left & "?" & Me.Top
                 Comp_set.ShowDialog(Me)
                 Do Until Comp_set.Visible = False : Loop
-                Form4.array1(4) = selected
+                Form4.summary_lines(4) = selected
                 Lb13_disp_check()
             End If
         Else
@@ -223,7 +223,7 @@ Public Class Form30
                 Else
                     Form4.af3 = ""
                 End If
-                Form4.array1(4) = ""
+                Form4.summary_lines(4) = ""
                 Lb13_disp_check()
             End If
         End If
@@ -280,12 +280,12 @@ Public Class Form30
         ' Rebuilds the summary in slot order, one non-empty slot per line.
         Form4.Label13.Text = ""
         For i As Integer = 0 To 4
-            If Form4.array1(i).Length > 0 Then Form4.Label13.Text &= Form4.array1(i) & vbNewLine
+            If Form4.summary_lines(i).Length > 0 Then Form4.Label13.Text &= Form4.summary_lines(i) & vbNewLine
         Next
     End Sub
     Private Sub Reset_array()
         For i As Integer = 0 To 4
-            Form4.array1(i) = ""
+            Form4.summary_lines(i) = ""
         Next
     End Sub
 End Class

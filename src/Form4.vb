@@ -6,7 +6,7 @@ Public Class Form4
     '=============================================================================
     Public not_allwd As Integer = 0 ' 1 = FFmpeg has no encoder for the stream's codec
     Public volume As String = "" ' dB text or ""
-    Public array1() As String = {"", "", "", "", "", ""} ' summary lines shown in Label13
+    Public summary_lines() As String = {"", "", "", "", "", ""} ' shown in Label13
     Public af3 As String = "" ' -af chain, each filter ending in ","
     Public dyn_aud_norm As String = ""
     Public Loud_norm As String = ""
@@ -38,7 +38,7 @@ Public Class Form4
         If DomainUpDown1.Items.Count > 0 Then DomainUpDown1.SelectedIndex = 0
         Dispose_open_forms(active_form)
     End Sub
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form4_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         form_pos = Me.Left & "?" & Me.Top
         App_stop()
     End Sub
@@ -115,7 +115,7 @@ Public Class Form4
     Public Sub Vol_det()
         If valset = "" Then Exit Sub
         volume = valset
-        array1(0) = "Volume " & valset & " db"
+        summary_lines(0) = "Volume " & valset & " db"
         A_flt.Lb13_disp_check()
     End Sub
     Public Sub Gb13_off()

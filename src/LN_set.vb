@@ -70,43 +70,43 @@ Public Class LN_set
         'go further
         go_further = 1
         'the second output parameters - I
-        Dim str1 As Double = Val(TextBox1.Text.Replace(",", "."))
+        Dim value As Double = Val(TextBox1.Text.Replace(",", "."))
 
-        If str1 < -70 Or str1 > -5 Then
+        If value < -70 Or value > -5 Then
             msbx_info = "The value I is out of range (-70.0 to -5.0).~I out of range!~1"
             Show_msbx(msbx_cf)
             TextBox1.Text = "-24.0"
             go_further = 0
         Else
-            TextBox1.Text = Format$(str1, "0.0").ToString
+            TextBox1.Text = Format$(value, "0.0")
         End If
         ' Format$ follows the current culture and may write a comma, so it is turned back into a
         ' dot.
         ln_1 = TextBox1.Text.Replace(",", ".")
 
         'the third output parameters - LRA
-        str1 = Val(TextBox2.Text.Replace(",", "."))
+        value = Val(TextBox2.Text.Replace(",", "."))
 
-        If str1 < 1 Or str1 > 20 Then
+        If value < 1 Or value > 20 Then
             msbx_info = "The value LRA is out of range (1.0 to 20.0).~LRA out of range!~1"
             Show_msbx(msbx_cf)
             TextBox2.Text = "7.0"
             go_further = 0
         Else
-            TextBox2.Text = Format$(str1, "0.0").ToString
+            TextBox2.Text = Format$(value, "0.0")
         End If
         ln_2 = TextBox2.Text.Replace(",", ".")
 
         'the fourth output parameters - TP
-        str1 = Val(TextBox3.Text.Replace(",", "."))
+        value = Val(TextBox3.Text.Replace(",", "."))
 
-        If str1 < -9 Or str1 > 0 Then
+        If value < -9 Or value > 0 Then
             msbx_info = "The value TP is out of range (-9.0 to 0.0).~TP out of range!~1"
             Show_msbx(msbx_cf)
             TextBox3.Text = "-2.0"
             go_further = 0
         Else
-            TextBox3.Text = Format$(str1, "0.0").ToString
+            TextBox3.Text = Format$(value, "0.0")
         End If
         ln_3 = TextBox3.Text.Replace(",", ".")
     End Sub
