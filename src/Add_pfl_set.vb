@@ -24,9 +24,9 @@ Public Class Add_pfl_set
     Private Sub End_controls()
         ' Level and tier flag are joined with "?", e.g. "5.1?" or "5.1?1" for high tier.
         If CheckBox1.Checked = False Then
-            Form6.level_tire = DomainUpDown1.SelectedItem & "?"
+            Form6.level_tier = DomainUpDown1.SelectedItem & "?"
         Else
-            Form6.level_tire = DomainUpDown1.SelectedItem & "?1"
+            Form6.level_tier = DomainUpDown1.SelectedItem & "?1"
         End If
         Dispose()
     End Sub

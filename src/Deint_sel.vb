@@ -30,9 +30,9 @@ Public Class Deint_sel
             Case "yadif"
                 ' The mode range depends on the filter: yadif allows 0-3 and bwdif allows 0-1. The
                 ' value is reset to 0 on each switch.
-                NumericUpDown1.Minimum = CDec(0)
-                NumericUpDown1.Maximum = CDec(3)
-                NumericUpDown1.Value = CDec(0)
+                NumericUpDown1.Minimum = 0
+                NumericUpDown1.Maximum = 3
+                NumericUpDown1.Value = 0
                 ToolTip1.SetToolTip(DomainUpDown1, "yet another deinterlacing filter")
                 ToolTip1.SetToolTip(NumericUpDown1, "0 = send_frame (Output one frame for each frame) " + Chr(13) + Chr(10) +
                                     "1 = send_field (Output one frame for each field, doubles the framerate)" + Chr(13) + Chr(10) +
@@ -40,9 +40,9 @@ Public Class Deint_sel
                                     "3 = send_field_nospatial (Like send_field, but it skips the spatial interlacing check)" + Chr(13) + Chr(10) +
                                     "The default value is 0 ")
             Case "bwdif"
-                NumericUpDown1.Minimum = CDec(0)
-                NumericUpDown1.Maximum = CDec(1)
-                NumericUpDown1.Value = CDec(0)
+                NumericUpDown1.Minimum = 0
+                NumericUpDown1.Maximum = 1
+                NumericUpDown1.Value = 0
                 ToolTip1.SetToolTip(DomainUpDown1, "Bob Weaver Deinterlacing Filter")
                 ToolTip1.SetToolTip(NumericUpDown1, "0 = send_frame (Output one frame for each frame) " + Chr(13) + Chr(10) +
                                     "1 = send_field (Output one frame for each field, doubles the framerate)" + Chr(13) + Chr(10) +

@@ -27,9 +27,9 @@ Public Class Form43
     ''' </summary>
     Private Sub End_controls()
         If CheckBox1.Checked = False Then
-            Form6.level_tire = DomainUpDown1.SelectedItem & "?"
+            Form6.level_tier = DomainUpDown1.SelectedItem & "?"
         Else
-            Form6.level_tire = DomainUpDown1.SelectedItem & "?1"
+            Form6.level_tier = DomainUpDown1.SelectedItem & "?1"
         End If
         Me.Dispose()
     End Sub

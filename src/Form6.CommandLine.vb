@@ -72,7 +72,7 @@ Partial Public Class Form6
     End Sub
 
     Private Sub Prepare_commandline()
-        Dim fad_time As Integer, fad_time2 As Integer
+        Dim pad_x As Integer, pad_y As Integer
         Dim fi_val As Integer = 0, deint_cond As String
         ' These are rebuilt on each call. Every filter step appends its own trailing comma.
         video_filter = ""
@@ -130,7 +130,6 @@ Partial Public Class Form6
             video_filter += "crop=" + crop_string + ","
         End If
         Dim fade_div() As String
-        Dim fad_a As String
         Dim fad_t As Double
         Dim fps_rate As Double
         If NumericUpDown4.Value > 0 Or NumericUpDown5.Value > 0 Then
@@ -143,8 +142,7 @@ Partial Public Class Form6
             fade_div = fps.Split("/")
             fps_rate = Val(fade_div(0)) / Val(fade_div(1))
             fad_t = Int(Val(starttime) * fps_rate)
-            fad_a = fad_t.ToString
-            video_filter += "fade=t=out:s=" + fad_a + ":d=" + NumericUpDown6.Value.ToString() + ","
+            video_filter += "fade=t=out:s=" + fad_t.ToString + ":d=" + NumericUpDown6.Value.ToString() + ","
         End If
         ' Scale and pad are built only when source is empty. Otherwise the two tool buttons are
         ' hidden.
@@ -163,9 +161,9 @@ Partial Public Class Form6
                 ' The pad offset is half the difference, rounded down to an even number. Example:
                 ' pad width 1920 and width 1280 give Int(640/4)*2 = 320. Both pad boxes must then
                 ' hold numbers, because the text is subtracted as numbers.
-                fad_time = Int((TextBox10.Text - TextBox4.Text) / 4) * 2
-                fad_time2 = Int((TextBox11.Text - TextBox6.Text) / 4) * 2
-                video_filter += "pad=" + TextBox10.Text + ":" + TextBox11.Text + ":" + fad_time.ToString + ":" + fad_time2.ToString + ","
+                pad_x = Int((TextBox10.Text - TextBox4.Text) / 4) * 2
+                pad_y = Int((TextBox11.Text - TextBox6.Text) / 4) * 2
+                video_filter += "pad=" + TextBox10.Text + ":" + TextBox11.Text + ":" + pad_x.ToString + ":" + pad_y.ToString + ","
             End If
         Else
             Button3.Hide()
@@ -249,7 +247,7 @@ Partial Public Class Form6
                     crf = " -b:v " + TextBox7.Text + "k "
                 End If
                 preset = " -bufsize 1835k -maxrate 8000k -g " + gop.ToString + " -bf 2 -b_strategy 1 "
-                If RadioButton17.Checked Then preset += itra_mx + iter_mx + " "
+                If RadioButton17.Checked Then preset += intra_mx + inter_mx + " "
             Case "Theora"
                 proc_video_codec = "theora"
                 crf = "-q:v " + NumericUpDown7.Value.ToString + " "
@@ -299,7 +297,7 @@ Partial Public Class Form6
                 enc = "-c:v libx264 "
                 preset += profile
                 ' The level chosen with the profile (Add_pfl_set); "auto" gives none.
-                If profile <> "" And Val(level_tire) > 0 Then preset += "-level " + level_tire.Split("?")(0) + " "
+                If profile <> "" And Val(level_tier) > 0 Then preset += "-level " + level_tier.Split("?")(0) + " "
                 out_ext = ".mkv"
             Case "x265 (hevc)"
                 proc_video_codec = "hevc"
@@ -331,16 +329,16 @@ Partial Public Class Form6
         End Select
         If Not DomainUpDown1.SelectedItem = "DNxHR" Then
             If CheckBox6.Checked Then
-                Dim lut_check As String
-                lut_check = "lut3d=" + Chr(34) + selected_LUT + Chr(34)
+                Dim lut_filter As String
+                lut_filter = "lut3d=" + Chr(34) + selected_LUT + Chr(34)
                 ' Backslashes and colons in the path are escaped so that the filter parser does
                 ' not read them as separators.
-                lut_check = lut_check.Replace("\", "/\")
-                lut_check = lut_check.Replace(":", "\\:")
+                lut_filter = lut_filter.Replace("\", "/\")
+                lut_filter = lut_filter.Replace(":", "\\:")
                 ' The LUT is applied in rgb24. Afterwards the chain converts back to 8-bit or
                 ' 10-bit 4:2:0, following the source or the chosen bit depth.
                 video_filter += "format=rgb24,"
-                video_filter += lut_check + ","
+                video_filter += lut_filter + ","
                 If DomainUpDown10.SelectedItem = "Not changed" Then
                     If source_bitdepth = 8 Then
                         video_filter += "format=yuv420p,"

@@ -44,7 +44,7 @@ Partial Public Class Form6
             If aborted <> 1 Then
                 ' A short or unparsable line only skips this progress update.
                 Try
-                    If (inst > 0 And New_time.ToString <> "") Then
+                    If (inst > 0 And New_time <> "") Then
                         ' InStr is 1-based, so inst + 4 is the 0-based index just past "time=";
                         ' the next 11 characters hold a stamp such as 00:01:23.45.
                         time1 = line1.Substring(inst + 4, 11)

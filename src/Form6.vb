@@ -82,9 +82,9 @@ Partial Public Class Form6
     Public tl_speed As Decimal = 1
     Public HDR10 As Integer = 0
     Public HDR_encoder As Integer = 0
-    Public level_tire As String = ""
-    Public itra_mx As String = ""
-    Public iter_mx As String = ""
+    Public level_tier As String = ""
+    Public intra_mx As String = ""
+    Public inter_mx As String = ""
     Public sample_dur As Integer = 0
 
     Public Sub New()
@@ -162,7 +162,7 @@ Partial Public Class Form6
         DomainUpDown1.SelectedItem = "x264 (avc)"
     End Sub
 
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form6_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Open_Processes_check()
         Temp_file_delete()
         Pos_sichern()
@@ -509,7 +509,7 @@ Partial Public Class Form6
         ' A chosen profile gets its level (and for hevc the tier).
         If DomainUpDown6.SelectedIndex > 0 And Visible Then
             Show_dialog(Add_pfl_set)
-            Label27.Text = "Level " & level_tire.Split("?")(0) & If(level_tire.EndsWith("?1"), " High Tier", "")
+            Label27.Text = "Level " & level_tier.Split("?")(0) & If(level_tier.EndsWith("?1"), " High Tier", "")
             Label27.Show()
         Else
             Label27.Hide()

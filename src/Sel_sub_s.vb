@@ -273,7 +273,7 @@ Public Class Sel_sub_s
     '#########################################################################################################################################
 
     Private Sub Start_controls()
-        Dim act_sub_id As Integer
+        Dim item_count As Integer
         NumericUpDown2.Minimum = 0
         NumericUpDown2.Maximum = Int(Form6.TextBox6.Text)
         If Form6.pad_top > 0 Then
@@ -304,7 +304,7 @@ Public Class Sel_sub_s
             RadioButton1.Checked = True
             ' Count - 1 skips the last split element, which a trailing comma leaves empty; "2,3,"
             ' gives s_count 2.
-            Dim s_count As Integer = S_streams.Split(CChar(",")).Count - 1
+            Dim s_count As Integer = S_streams.Split(","c).Count - 1
             ' Items are added in reverse, so "2,3," lists "3" then "2", and Items(s_count - 1) is
             ' the first stream named in S_streams.
             For i = s_count - 1 To 0 Step -1
@@ -323,10 +323,10 @@ Public Class Sel_sub_s
             Lb_extern()
             Button3.Text = "Select File"
         End If
-        act_sub_id = DomainUpDown1.Items.Count
+        item_count = DomainUpDown1.Items.Count
         ' Selects the last item, which is the first stream, and raises SelectedItemChanged, so
         ' Embedded_check runs again now that the list is filled.
-        DomainUpDown1.SelectedItem = DomainUpDown1.Items(act_sub_id - 1)
+        DomainUpDown1.SelectedItem = DomainUpDown1.Items(item_count - 1)
 
     End Sub
 #End Region

@@ -9,7 +9,7 @@ Public Class Time_lapse
         F6_nt_show()
         starter = 1
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         End_controls()
         Me.Dispose()
     End Sub

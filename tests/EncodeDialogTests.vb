@@ -109,7 +109,7 @@ Public Class EncodeDialogTests
                              DirectCast(d, Mpeg2_mx).DomainUpDown1.SelectedItem = "FOX Home Entertainment"
                              DirectCast(d, Mpeg2_mx).Button3.PerformClick()
                          End If
-                     End Sub, Sub() f.RadioButton17.Checked = True, Function() f.iter_mx <> "" AndAlso f.Enabled)
+                     End Sub, Sub() f.RadioButton17.Checked = True, Function() f.inter_mx <> "" AndAlso f.Enabled)
         cmd = EncodeTests.Command_line(f)
         Assert.Contains(" -intra_matrix 08,08,09,11,13,13,14,17,08,08,11,12,13,14,17,18,09,11,13,13,14,17,17,16,", cmd)
         Assert.Contains(" -inter_matrix 08,08,08,09,09,09,09,10,", cmd)
