@@ -73,7 +73,7 @@ Public Class Form8
         MaskedTextBox1.Select()
     End Sub
 
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form8_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Open_Processes_check()
         Pos_sichern()
         ' Closing this dialog ends the whole application.
@@ -155,8 +155,8 @@ Public Class Form8
             ' only when CheckBox1 is checked.
             If loops = 1 And Val(sta_sec) > 0 Or loops = 2 And CheckBox1.Checked = True Then
                 'search for kfs:
-                For sba As Integer = 0 To 1
-                    If sba = 0 Then
+                For probe_pass As Integer = 0 To 1
+                    If probe_pass = 0 Then
                         a = "-loglevel error -read_intervals 10%+1 -select_streams v:0 " &
                         "-show_entries frame=pkt_pts_time -of csv=print_section=0 " & Chr(34) & InputVideo & Chr(34)
                     Else
@@ -167,28 +167,28 @@ Public Class Form8
                         Else
                             time_of_kf = "pkt_pts_time"
                         End If
-                        a = "-loglevel error -read_intervals " & time4.ToString.Replace(",", ".") & "%+20 " &
+                        a = "-loglevel error -read_intervals " & time4.Replace(",", ".") & "%+20 " &
                         "-select_streams v:0 -show_entries frame=" & time_of_kf & ",pict_type,key_frame -of csv=print_section=0 " _
                         & Chr(34) & InputVideo & Chr(34)
                     End If
                     If show_cmd = 1 Then MessageBox.Show("ffprobe.exe " & a, "ffprobe Command Line")
                     Ffp_proc.StartInfo.Arguments = a
-                    Dim sbywalt As StreamReader
-                    Dim sbystring As String = ""
+                    Dim probe_reader As StreamReader
+                    Dim probe_output As String = ""
                     Ffp_proc.Start()
                     ProcessId1 = Ffp_proc.Id
                     ' This runs on the UI thread, so the dialog does not repaint until ffprobe
                     ' exits. StandardOutput needs Ffp_proc to be set up with redirected output.
                     Do
-                        sbywalt = Ffp_proc.StandardOutput
-                        sbystring += sbywalt.ReadLine & vbCrLf
+                        probe_reader = Ffp_proc.StandardOutput
+                        probe_output += probe_reader.ReadLine & vbCrLf
                     Loop While Not Ffp_proc.HasExited
                     ' Lines still in the pipe when ffprobe has exited.
-                    sbystring += sbywalt.ReadToEnd
+                    probe_output += probe_reader.ReadToEnd
                     ProcessId1 = 0
-                    sbywalt.Close()
+                    probe_reader.Close()
                     Ffp_proc.Close()
-                    pts_time = sbystring
+                    pts_time = probe_output
                 Next
             End If
             Select Case loops
@@ -351,26 +351,26 @@ Public Class Form8
             If Val(endtime) = Val(dursec) Then
                 CheckBox1.Checked = False
             End If
-            Dim dummy As String
-            dummy = (Val(starttime) / 1000).ToString.Replace(",", ".")
-            Dim l = dummy.IndexOf(".")
+            Dim start_text As String
+            start_text = (Val(starttime) / 1000).ToString.Replace(",", ".")
+            Dim l = start_text.IndexOf(".")
             ' Pads to three decimals: 12.3 becomes "12.300" and 12 becomes "12.000".
             If l > 0 Then
-                dummy += "000"
-                TextBox10.Text = dummy.Substring(0, l + 4)
+                start_text += "000"
+                TextBox10.Text = start_text.Substring(0, l + 4)
             Else
-                dummy += ".000"
-                TextBox10.Text = dummy
+                start_text += ".000"
+                TextBox10.Text = start_text
             End If
-            Dim dummy2 As String
-            dummy2 = (Val(endtime) / 1000).ToString.Replace(",", ".")
-            l = dummy2.IndexOf(".")
+            Dim end_text As String
+            end_text = (Val(endtime) / 1000).ToString.Replace(",", ".")
+            l = end_text.IndexOf(".")
             If l > 0 Then
-                dummy2 += "000"
-                TextBox11.Text = dummy2.Substring(0, l + 4)
+                end_text += "000"
+                TextBox11.Text = end_text.Substring(0, l + 4)
             Else
-                dummy2 += ".000"
-                TextBox11.Text = dummy2
+                end_text += ".000"
+                TextBox11.Text = end_text
             End If
             sta_sec = (Val(starttime) / 1000).ToString.Replace(",", ".")
             end_sec = (Val(endtime) / 1000).ToString.Replace(",", ".")
@@ -378,15 +378,15 @@ Public Class Form8
             ' 10.245.
             dur_sec = Math.Round(Val(endtime) / 1000 - Val(starttime) / 1000, 3).ToString.Replace(",", ".")
             If Val(dur_sec) > 0 Then
-                Dim dummy1 As String
-                dummy1 = dur_sec
-                l = dummy1.IndexOf(".")
+                Dim dur_text As String
+                dur_text = dur_sec
+                l = dur_text.IndexOf(".")
                 If l > 0 Then
-                    dummy1 += "000"
-                    TextBox13.Text = dummy1.Substring(0, l + 4)
+                    dur_text += "000"
+                    TextBox13.Text = dur_text.Substring(0, l + 4)
                 Else
-                    dummy1 += ".000"
-                    TextBox13.Text = dummy1
+                    dur_text += ".000"
+                    TextBox13.Text = dur_text
                 End If
                 Button2.Show()
             Else
@@ -415,25 +415,25 @@ Public Class Form8
     End Sub
     Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
         Button4.Hide()
-        Dim dummy, dummy1, dummy2, dummy3 As String
-        dummy1 = " -ss " & sta_sec
-        dummy2 = " -t " & (Val(dur_sec) + 0.001).ToString.Replace(",", ".")
-        ' Chr(120) is "x". source_res must be in WxH form, or res_ary(1) throws.
-        Dim res_ary = source_res.Split(Chr(120))
+        Dim play_args, seek_arg, length_arg, scale_filter As String
+        seek_arg = " -ss " & sta_sec
+        length_arg = " -t " & (Val(dur_sec) + 0.001).ToString.Replace(",", ".")
+        ' source_res must be in WxH form, or res_ary(1) throws.
+        Dim res_ary = source_res.Split("x"c)
         Dim x = res_ary(0).Trim
         Dim y = res_ary(1).Trim
         Dim newsize = 720 / Val(x)
         ' Width 720, with height kept proportional and even. 1920x1080 gives 405, halved 202.5,
         ' rounded to even 202, so the height is 404.
-        dummy3 = "scale=720:" & (Math.Round(Val(y) * newsize / 2, 0) * 2).ToString
+        scale_filter = "scale=720:" & (Math.Round(Val(y) * newsize / 2, 0) * 2).ToString
         ' Colons inside filter options are escaped because the filter syntax uses ":" as its
         ' separator.
-        dummy = dummy1 & dummy2 & " -vf " & dummy3 & ",drawtext=text='%{pts\:hms}':fontfile='C\:/Windows/Fonts/arialn.ttf':fontsize=20:box=1:x=(w-tw)/2:y=h-(2*lh) " & Chr(34) & InputVideo & Chr(34)
-        If show_cmd = 1 Then MessageBox.Show("ffplay.exe " & dummy, "ffplay Command Line")
+        play_args = seek_arg & length_arg & " -vf " & scale_filter & ",drawtext=text='%{pts\:hms}':fontfile='C\:/Windows/Fonts/arialn.ttf':fontsize=20:box=1:x=(w-tw)/2:y=h-(2*lh) " & Chr(34) & InputVideo & Chr(34)
+        If show_cmd = 1 Then MessageBox.Show("ffplay.exe " & play_args, "ffplay Command Line")
         Pos_sichern()
         Form13.Show()
         Form13.Refresh()
-        Play_it(dummy)
+        Play_it(play_args)
         ' Blocks the UI thread until ffplay closes.
         Do
         Loop While Not Fpl_proc.HasExited
@@ -471,9 +471,9 @@ Public Class Form8
     End Sub
 
     Private Async Sub Button2_ClickAsync(sender As Object, e As EventArgs) Handles Button2.Click 'cutting
-        Dim cutting_timing3 As Double
+        Dim cut_ms As Double
         Dim lb1 As Integer
-        Dim brrright As StreamReader
+        Dim err_reader As StreamReader
         Button3.Hide()
         Button6.Hide()
         If Not (IsNothing(video_offset) Or Val(video_offset) = 0) Then
@@ -484,12 +484,12 @@ Public Class Form8
         dur_sec = (Val(dur_sec) - frame_diff).ToString.Replace(",", ".")
         ' -ss before -i seeks the input. With -c copy nothing is re-encoded, which is why the
         ' start is moved to a keyframe. -y overwrites an existing target.
-        Dim JAR = "-y" & " -ss " & sta_sec & " -t " & dur_sec & " -i " & Chr(34) & InputVideo & Chr(34) & " -map 0 -map_metadata -1 -c copy " & writing_app
-        cutting_timing3 = Val(dur_sec) * 1000
-        Ffm_proc.StartInfo.Arguments = JAR
+        Dim cut_args = "-y" & " -ss " & sta_sec & " -t " & dur_sec & " -i " & Chr(34) & InputVideo & Chr(34) & " -map 0 -map_metadata -1 -c copy " & writing_app
+        cut_ms = Val(dur_sec) * 1000
+        Ffm_proc.StartInfo.Arguments = cut_args
         saveas = Chr(34) & output1 & Chr(34)
-        JAR = JAR & saveas
-        If show_cmd = 1 Then MessageBox.Show("ffmpeg.exe " & JAR, "ffmpeg Command Line")
+        cut_args = cut_args & saveas
+        If show_cmd = 1 Then MessageBox.Show("ffmpeg.exe " & cut_args, "ffmpeg Command Line")
         Kf_hide()
         Button2.Hide()
         Button7.Show()
@@ -497,25 +497,25 @@ Public Class Form8
         Label4.Show()
         Label9.Show()
         ProgressBar1.Show()
-        Ffm_proc.StartInfo.Arguments = JAR
+        Ffm_proc.StartInfo.Arguments = cut_args
         Ffm_proc.Start()
         ProcessId = Ffm_proc.Id
         Do
-            brrright = Ffm_proc.StandardError
+            err_reader = Ffm_proc.StandardError
             ' FFmpeg writes its progress to standard error. Await returns control to the message
             ' loop between lines, which is what lets the Abort click run during the cut.
-            Dim brrrightstring As String = Await brrright.ReadLineAsync()
-            Label9.Text = String.Format("{0, -15}{1}", "FFmpeg:", brrrightstring)
-            lb1 = InStr(1, brrrightstring, "time=")
+            Dim err_line As String = Await err_reader.ReadLineAsync()
+            Label9.Text = String.Format("{0, -15}{1}", "FFmpeg:", err_line)
+            lb1 = InStr(1, err_line, "time=")
             If aborted <> 1 Then
                 Try
                     If lb1 > 0 Then
                         ' InStr is 1-based, so lb1 + 4 is the 0-based index just past "time=".
                         ' "time=00:01:23.45" parses to 83450 ms. Values that cannot be parsed,
                         ' such as N/A, fall into the empty Catch.
-                        time1 = TimeSpan.Parse(brrrightstring.Substring(lb1 + 4, 11)).TotalMilliseconds
+                        time1 = TimeSpan.Parse(err_line.Substring(lb1 + 4, 11)).TotalMilliseconds
                         ' ProgressBar.Value throws outside 0 to 100, so the percentage is clamped.
-                        per_cent = Math.Min(Math.Max(Math.Round((time1 / cutting_timing3) * 100), 0), 100)
+                        per_cent = Math.Min(Math.Max(Math.Round((time1 / cut_ms) * 100), 0), 100)
                         ProgressBar1.Value = per_cent
                         Label4.Text = per_cent & "%"
                     End If
@@ -526,7 +526,7 @@ Public Class Form8
                 Exit Do
             End If
         Loop While Not Ffm_proc.HasExited
-        brrright.Close()
+        err_reader.Close()
         Ffm_proc.Close()
         ' Set to 100 even after an abort.
         ProgressBar1.Value = 100
