@@ -206,14 +206,14 @@ Public Class Form38
             'REM --- Check used streams ---'Start up window
             If DataGridView1.Rows.Count = 0 Then
                 Save_my_set()
-                Dim yp = 0
-                Dim yp1 = 0
+                Dim mux_count = 0
+                Dim join_count = 0
                 For c = 0 To Streams_wf_obj.Count - 1
                     Select Case Streams_wf_obj(c).Split("?")(3)
                         Case "P", "B"
-                            yp += 1
+                            mux_count += 1
                         Case "C"
-                            yp1 += 1
+                            join_count += 1
                     End Select
                 Next
                 ' caller becomes 99 only when the grid emptied because tasks ran, not because of
@@ -224,9 +224,9 @@ Public Class Form38
                 ' or B go to Form7, then C to Form9, then Form2 if there is no input video, else
                 ' Form1.
                 Select Case True
-                    Case yp > 0
+                    Case mux_count > 0
                         Form7.Show()
-                    Case yp1 > 0
+                    Case join_count > 0
                         Form9.Show()
                     Case InputVideo = ""
                         Form2.Show()
@@ -240,7 +240,7 @@ Public Class Form38
             End If
         End If
     End Sub
-    Private Sub FrmProgramma_FormClosing(sender As Object,
+    Private Sub Form38_FormClosing(sender As Object,
                                      e As FormClosingEventArgs) Handles Me.FormClosing
         'REM --- Close all opened forms & ffmpeg ---
         Close_all()
@@ -414,11 +414,11 @@ Public Class Form38
     ''' <summary>
     ''' With an empty grid both tests match, and "All" wins because it is set last.
     ''' </summary>
-    Private Sub CB2_test(ByVal x1 As Integer)
-        If x1 = DataGridView1.Rows.Count Then
+    Private Sub CB2_test(ByVal checked_count As Integer)
+        If checked_count = DataGridView1.Rows.Count Then
             Button8.Text = "None"
         End If
-        If x1 = 0 Then
+        If checked_count = 0 Then
             Button8.Text = "All"
         End If
     End Sub
@@ -462,9 +462,9 @@ Public Class Form38
         If msbx_result = 1 Then
             For w = DataGridView1.Rows.Count - 1 To 0 Step -1
                 If DataGridView1(0, w).Value = True Then
-                    Dim xx As String = DataGridView1(6, w).Value
+                    Dim output_path As String = DataGridView1(6, w).Value
                     For b = BT_open_obj.Count - 1 To 0 Step -1
-                        If BT_open_obj(b).Split("?")(4) = xx Then
+                        If BT_open_obj(b).Split("?")(4) = output_path Then
                             BT_open_obj.RemoveAt(b)
                             Exit For
                         End If
@@ -642,22 +642,22 @@ Public Class Form38
     ''' </summary>
     Private Sub Add_to_scan()
         Dim nm = IO.Path.GetFileNameWithoutExtension(inp_file)
-        Dim bt_error = ""
+        Dim scan_args = ""
         Select Case DomainUpDown1.SelectedItem
             Case "none"
             Case "vulkan"
-                bt_error = bt_error & "-init_hw_device ""vulkan=vk:0"" "
+                scan_args = scan_args & "-init_hw_device ""vulkan=vk:0"" "
             Case Else
-                bt_error = bt_error & "-hwaccel " & DomainUpDown1.SelectedItem & " "
+                scan_args = scan_args & "-hwaccel " & DomainUpDown1.SelectedItem & " "
         End Select
-        bt_error = bt_error & "-i " & ChrW(34) & inp_file & ChrW(34) & " " & "-f null - "
+        scan_args = scan_args & "-i " & ChrW(34) & inp_file & ChrW(34) & " " & "-f null - "
         If change_destination = 0 Then
             output1 = System.IO.Path.Combine(target_folder, nm & "_errors.txt")
         Else
             output1 = System.IO.Path.Combine(IO.Path.GetDirectoryName(inp_file), nm & "_errors.txt")
         End If
         Out_file_check(output1)
-        Dim bt0 = "Scan for errors:?" & inp_file & "??" & bt_error & "?" & output1 & "?0?"
+        Dim bt0 = "Scan for errors:?" & inp_file & "??" & scan_args & "?" & output1 & "?0?"
         BT_open_obj.Add(bt0)
         DGV_add(bt0)
     End Sub
@@ -666,8 +666,7 @@ Public Class Form38
     ''' Adding a row checks every row again.
     ''' </summary>
     Private Sub DGV_add(ByRef bt0 As String)
-        Dim bc = DataGridView1.Rows.Count
-        dgv_counter = bc
+        dgv_counter = DataGridView1.Rows.Count
         If dgv_counter > 9999 Then
             msbx_info = "The grid can hold 9999 entries." & vbLf & "This value was exceeded." & "~Max entries reached." & "~1"
             Show_msbx(msbx_cf)
@@ -706,19 +705,19 @@ Public Class Form38
         available_obj.AddRange(source_elements_obj)
         Analyze_ns_input = inp_file
         source_elements_obj = Analyze_new_source(msbx_cf)
-        For Each xx As Stream In source_elements_obj
-            Select Case xx.GetType
+        For Each element As Stream In source_elements_obj
+            Select Case element.GetType
                 Case GetType(Video)
-                    If String.IsNullOrEmpty(xx.Duration) Then Continue For
-                    new_durationms = xx.Duration
+                    If String.IsNullOrEmpty(element.Duration) Then Continue For
+                    new_durationms = element.Duration
                     Exit For
                 Case GetType(Audio)
-                    If String.IsNullOrEmpty(xx.Duration) Then Continue For
-                    new_durationms = xx.Duration
+                    If String.IsNullOrEmpty(element.Duration) Then Continue For
+                    new_durationms = element.Duration
                     Exit For
                 Case GetType(Subtitle)
-                    If Not String.IsNullOrEmpty(xx.Duration) Then
-                        new_durationms = xx.Duration
+                    If Not String.IsNullOrEmpty(element.Duration) Then
+                        new_durationms = element.Duration
                         Exit For
                     End If
             End Select
@@ -731,7 +730,7 @@ Public Class Form38
     ''' The editing TextBox can be reused between cells, so the digit filter is removed for columns
     ''' other than Idx.
     ''' </summary>
-    Private Sub DataGridView_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
         If DataGridView1.CurrentCell.ColumnIndex = 1 Then
             Dim tb As TextBox = CType(e.Control, TextBox)
             AddHandler tb.KeyPress, AddressOf TextBox_keyPress
@@ -764,12 +763,12 @@ Public Class Form38
         Select Case True
             Case batch0_cmd.Contains("Stream cut:"), (batch0_cmd = "Scan for errors:"), (Not e.ColumnIndex = 2), (Not e.RowIndex = 0)
             Case Else
-                Dim row1 = DataGridView1.Item(5, e.RowIndex).Value.ToString
-                Dim pp = row1.IndexOf("-i ")
+                Dim ff_args = DataGridView1.Item(5, e.RowIndex).Value.ToString
+                Dim pp = ff_args.IndexOf("-i ")
                 If pp > -1 Then
-                    row1 = row1.Substring(pp)
+                    ff_args = ff_args.Substring(pp)
                 End If
-                Label2.Text = "FFmpeg " & row1
+                Label2.Text = "FFmpeg " & ff_args
                 Label6.BackColor = DataGridView1.Rows(e.RowIndex).DefaultCellStyle.BackColor
                 Label6.ForeColor = Color.Black
         End Select
@@ -831,23 +830,23 @@ Public Class Form38
         For i = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(i).Visible = True Then
                 'REM --- Execute rows ---
-                Dim input As String = DataGridView1(4, i).Value
+                Dim durationms As String = DataGridView1(4, i).Value
                 output1 = DataGridView1(6, i).Value
                 LB20_LB5(i)
                 Dim command As String
                 command = DataGridView1(5, i).Value & " " & ChrW(34) & DataGridView1(6, i).Value & ChrW(34)
                 'REM --- Start Proc ---
-                Dim out As String
+                Dim tag As String
                 Select Case True
                     ' Scan tasks pass no output path to FFmpeg. The "F38S?" prefix carries the
                     ' error-file path instead.
                     Case DataGridView1(2, i).Value.contains("Scan for errors:")
-                        out = "F38S?" & DataGridView1(6, i).Value
+                        tag = "F38S?" & DataGridView1(6, i).Value
                         command = DataGridView1(5, i).Value
                     Case DataGridView1(2, i).Value.contains("Audio ---> ")
-                        out = "F4N1?"
+                        tag = "F4N1?"
                     Case Else
-                        out = "?"
+                        tag = "?"
                 End Select
                 If show_cmd = 1 Then
                     If MessageBox.Show("FFmpeg.exe " & command, "FFmpeg Command Line", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
@@ -866,7 +865,7 @@ Public Class Form38
                 Label1.Show()
                 Label3.Show()
                 ' The await keeps the form responsive, so Abort can set aborted while FFmpeg runs.
-                Await Myproc_Doit(ProgressBar1, Label1, Label3, input, command, out, msbx_cf)
+                Await Myproc_Doit(ProgressBar1, Label1, Label3, durationms, command, tag, msbx_cf)
                 If Not DataGridView1(2, i).Value.contains("Scan for errors:") Then
                     File_test(output1, DataGridView1(1, i).Value)
                 End If

@@ -60,7 +60,7 @@ Public Class Form40
         form_pos = Me.Left & "?" & Me.Top
         Form1.Show()
     End Sub
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form40_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         form_pos = Me.Left & "?" & Me.Top
         App_stop()
     End Sub
@@ -304,12 +304,12 @@ Public Class Form40
         If DataGridView1.Rows.Count > 0 Then
             If Button8.Text = "All" Then
                 Button8.Text = "None"
-                Dim ea As Integer = 0
+                Dim video_count As Integer = 0
                 For i As Integer = 0 To DataGridView1.Rows.Count - 1
                     DataGridView1(0, i).Value = True
                     If DataGridView1(2, i).Value = "Video" Then
-                        ea += 1
-                        If ea > 1 Then DataGridView1(0, i).Value = False
+                        video_count += 1
+                        If video_count > 1 Then DataGridView1(0, i).Value = False
                     End If
                 Next
             Else
@@ -326,25 +326,25 @@ Public Class Form40
     ''' form. A video_stream_export value of 2 selects the raw extension, and MPEG-1/2 video also
     ''' gets "-f rawvideo".
     ''' </summary>
-    Private Sub V_ext_check(ByRef aa0 As String, selected_vid_streams As Integer)
-        If "h263 h264 hevc mpeg1video mpeg2video".Contains(aa0) Then
+    Private Sub V_ext_check(ByRef codec As String, selected_vid_streams As Integer)
+        If "h263 h264 hevc mpeg1video mpeg2video".Contains(codec) Then
             svs = selected_vid_streams
             form_pos = Me.Left & "?" & Me.Top
             Vs_ext.ShowDialog(Me)
-            Dim fl As Boolean = Vs_ext.Visible
-            Do While fl
+            Dim vs_ext_visible As Boolean = Vs_ext.Visible
+            Do While vs_ext_visible
             Loop
             Select Case True
-                Case aa0.Split("?")(0) = "h263" And video_stream_export = 2
+                Case codec.Split("?")(0) = "h263" And video_stream_export = 2
                     ext2 = ".h263"
-                Case aa0.Split("?")(0) = "h264" And video_stream_export = 2
+                Case codec.Split("?")(0) = "h264" And video_stream_export = 2
                     ext2 = ".h264"
-                Case aa0.Split("?")(0) = "hevc" And video_stream_export = 2
+                Case codec.Split("?")(0) = "hevc" And video_stream_export = 2
                     ext2 = ".h265"
-                Case aa0.Split("?")(0) = "mpeg1video" And video_stream_export = 2
+                Case codec.Split("?")(0) = "mpeg1video" And video_stream_export = 2
                     ext2 = ".m1v"
                     fmt = " -f rawvideo "
-                Case aa0.Split("?")(0) = "mpeg2video" And video_stream_export = 2
+                Case codec.Split("?")(0) = "mpeg2video" And video_stream_export = 2
                     ext2 = ".m2v"
                     fmt = " -f rawvideo "
             End Select
@@ -358,8 +358,8 @@ Public Class Form40
     ''' Maps an audio codec to an extension whose container accepts it with stream copy. Unlisted
     ''' codecs go to Matroska audio.
     ''' </summary>
-    Private Sub A_ext_check(ByRef aa0 As String)
-        Select Case aa0
+    Private Sub A_ext_check(ByRef codec As String)
+        Select Case codec
             Case "atrac3", "pcm_s16le", "pcm_s24le", "pcm_s32le"
                 ext2 = ".wav"
             Case "pcm_s16be", "pcm_s24be", "pcm_s32be"
@@ -371,7 +371,7 @@ Public Class Form40
             Case "truehd"
                 ext2 = ".thd"
             Case "ac3", "mp1", "mp2", "mp3", "aac", "flac", "dts", "eac3"
-                ext2 = "." & aa0
+                ext2 = "." & codec
             Case Else
                 ext2 = ".mka"
         End Select
@@ -379,8 +379,8 @@ Public Class Form40
     ''' <summary>
     ''' Bitmap and teletext subtitles have no plain text file form here, so they go into .mkv.
     ''' </summary>
-    Private Sub Sub_ext_check(ByRef aa0 As String)
-        Select Case aa0
+    Private Sub Sub_ext_check(ByRef codec As String)
+        Select Case codec
             Case "webvtt"
                 ext2 = ".vtt"
             Case "hdmv_pgs_subtitle"
@@ -404,7 +404,7 @@ Public Class Form40
         Button6.Hide()
         Button8.Hide()
         Button4.DialogResult = DialogResult.OK
-        Dim dursec As String = ""
+        Dim itsoffset As String = ""
         Dim ff_cmd As String
         extract_maps = ""
         fmt = ""
@@ -431,7 +431,7 @@ Public Class Form40
                 ' For example, 1.4 gives "-itsoffset -1.4 " placed before -i. The loop runs
                 ' backwards, so the lowest-index ticked video row sets the final value.
                 If Val(DataGridView1(10, i).Value) > 0 Then
-                    dursec = "-itsoffset -" & DataGridView1(10, i).Value & " "
+                    itsoffset = "-itsoffset -" & DataGridView1(10, i).Value & " "
                 End If
             End If
         Next
@@ -442,7 +442,7 @@ Public Class Form40
         ' analyzeduration is in microseconds, so 100000000 is 100 s of probing; probesize is
         ' 100000000 bytes. Together they let streams that start late still be found. +genpts
         ' rebuilds missing timestamps for stream copy.
-        ff_cmd = " -analyzeduration 100000000 -probesize 100000000 -y -fflags +genpts " & dursec & " -i " & Chr(34) & InputVideo & Chr(34) & extract_maps
+        ff_cmd = " -analyzeduration 100000000 -probesize 100000000 -y -fflags +genpts " & itsoffset & " -i " & Chr(34) & InputVideo & Chr(34) & extract_maps
 
         If show_cmd = 1 Then
             If MessageBox.Show("FFmpeg.exe " & ff_cmd, "FFmpeg Command Line", MessageBoxButtons.OKCancel) = DialogResult.Cancel Then
