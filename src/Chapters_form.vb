@@ -7,7 +7,7 @@ Public Class Chapters_form
     Dim chapters_counter As Integer = 0
     Dim Chapter_last_start As String = ""
     ''' <summary>
-    ''' Entries are "HH:mm:ss-Title" in the order added; Button24_Click keeps the start times
+    ''' Entries are "HH:mm:ss-Title" in the order added; Button1_Click keeps the start times
     ''' strictly ascending.
     ''' </summary>
     Dim chapters_obj As New List(Of String)
@@ -22,7 +22,7 @@ Public Class Chapters_form
         End Get
     End Property
 
-    Private Sub Chapters_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Chapters_form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Text = "clever FFmpeg-GUI v" & Me.ProductVersion & "   © by CaldaLia"
         Me.BackColor = bg_color_code
@@ -114,7 +114,7 @@ Public Class Chapters_form
 
     End Sub
 
-    Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button8.Click
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Chap_help.Dispose()
         Me.Dispose()
     End Sub
@@ -204,7 +204,7 @@ Public Class Chapters_form
 
     End Sub
 
-    Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
         Create_Chapters()
         GroupBox1.Hide()
@@ -283,7 +283,7 @@ Public Class Chapters_form
 
     End Sub
 
-    Private Sub Button22_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim chck_notepad As Integer = 0
         Notepad_check(chck_notepad, msbx_cf)
 
@@ -301,7 +301,7 @@ Public Class Chapters_form
 
     End Sub
 
-    Private Sub Button23_Click(sender As Object, e As EventArgs) Handles Button5.Click
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Dim New_chapter As New OpenFileDialog
         New_chapter.Title = "Open Chapters Text File"
         New_chapter.Multiselect = False
@@ -321,14 +321,14 @@ Public Class Chapters_form
 
     End Sub
 
-    Private Sub Button21_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         chapters_activated = 1
         chapters_type = "E"
         Chapters_0()
 
     End Sub
 
-    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
 
         ' For embedded chapters Chapters_Source is empty, so no file is offered for deletion and
         ' only the state is reset.
@@ -370,7 +370,7 @@ Public Class Chapters_form
         Chapters_0()
     End Sub
 
-    Private Sub Button24_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim chp_l As Integer = 0
         Dim dateValue As DateTime
         ' The format "HH:mm:ss" rejects hours above 23 and minutes or seconds above 59.
@@ -455,10 +455,9 @@ Public Class Chapters_form
         Dim xywh As String
         ' The preview width is the height divided by H/W, rounded down to even. With p_height 720
         ' and 1920 x 1080, 720 / 0.5625 gives 1280.
-        Dim test As Object = Int(Val(p_height) / act_ar / 2) * 2
-        Preview_within_bounds(test, ycnt, xcnt, act_ar, ar_res)
+        Dim p_width As Object = Int(Val(p_height) / act_ar / 2) * 2
+        Preview_within_bounds(p_width, ycnt, xcnt, act_ar, ar_res)
 
-        Dim test2 As Double = test
         xywh = "scale=" & ar_res(0) & ":" & ar_res(1)
 
         pl_start = "0"

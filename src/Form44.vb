@@ -15,7 +15,7 @@ Public Class Form44
         msbx_cf = Me
         Start_controls()
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         End_controls()
         Me.Dispose()
     End Sub
@@ -69,8 +69,7 @@ Public Class Form44
                     Case 1
                         ' Lowercasing lets ".JPG" or ".PNG" match; ".jpeg" falls through to the
                         ' not-allowed message.
-                        Dim ext As String : ext = Path.GetExtension(MyFiles(0)).ToLower
-                        Select Case ext
+                        Select Case Path.GetExtension(MyFiles(0)).ToLower
                             Case ".jpg", ".png"
                                 If img_cntr = 0 Then
                                     Label2.Text &= " " & Path.GetFileName(MyFiles(0))

@@ -47,7 +47,7 @@ Public Class Form7
             DataGridView1.Columns(shown(i)).Visible = True
         Next
     End Sub
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form7_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         form_pos = Me.Left & "?" & Me.Top
         App_stop()
     End Sub

@@ -17,7 +17,7 @@ Public Class Mux_att
         Me.ControlBox = False
         Call Start_controls()
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Call End_controls()
         Me.Dispose()
     End Sub
