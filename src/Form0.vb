@@ -39,7 +39,7 @@ Public Class Form0
         End If
     End Sub
 
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form0_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Pos_sichern()   'Save position to settings    
         App_stop()
     End Sub
@@ -64,13 +64,13 @@ Public Class Form0
 
         ' Reads the path from My.Settings rather than ff_path, so it also sees a path that
         ' FFmpeg_locate has just saved.
-        Dim string1 As String = My.Settings.ffmpeg_path & "\ffmpeg.exe" 'String with path of ffmpeg.exe
-        Dim string2 As String = My.Settings.ffmpeg_path & "\ffprobe.exe" 'String with path of ffprobe.exe
-        Dim string3 As String = My.Settings.ffmpeg_path & "\ffplay.exe" 'String with path of ffplay.exe
+        Dim ffmpeg_exe As String = My.Settings.ffmpeg_path & "\ffmpeg.exe" 'String with path of ffmpeg.exe
+        Dim ffprobe_exe As String = My.Settings.ffmpeg_path & "\ffprobe.exe" 'String with path of ffprobe.exe
+        Dim ffplay_exe As String = My.Settings.ffmpeg_path & "\ffplay.exe" 'String with path of ffplay.exe
 
-        If IO.File.Exists(string1) = True Then counter = counter + 1  'Yes, ffmpeg.exe is present
-        If IO.File.Exists(string2) = True Then counter = counter + 1  'Yes, ffprobe.exe is present
-        If IO.File.Exists(string3) = True Then counter = counter + 1  'Yes, ffplay.exe is present
+        If IO.File.Exists(ffmpeg_exe) = True Then counter = counter + 1  'Yes, ffmpeg.exe is present
+        If IO.File.Exists(ffprobe_exe) = True Then counter = counter + 1  'Yes, ffprobe.exe is present
+        If IO.File.Exists(ffplay_exe) = True Then counter = counter + 1  'Yes, ffplay.exe is present
 
         ' Counter runs from 0 to 3. All three executables must be present. One or two found closes
         ' the program; none found asks the user to locate them.

@@ -29,7 +29,7 @@ Public Class Form1
         Location = New Point(My.Settings.spos_x, My.Settings.spos_y)
     End Sub
 
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Pos_sichern()
         App_stop()
     End Sub

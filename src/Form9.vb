@@ -8,7 +8,7 @@ Public Class Form9
     Dim inp_video As String = ""
     Dim output1 As String = ""
 
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form9_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The version text is padded to 160 characters to push the credit to the right of the
         ' title bar.
         Title_text = $"{"clever FFmpeg-GUI v" & ProductVersion,-160}{"© by CaldaLia"}"
@@ -85,7 +85,7 @@ Public Class Form9
         End If
     End Sub
 
-    Private Sub FrmProgramma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Form9_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' Beenden
         Open_Processes_check()
         Pos_sichern()

@@ -112,10 +112,10 @@ Public Module Module1
     Public Sub Out_file_check(ByRef path As String)
         Dim n As Integer = 0
         Dim stem As String = IO.Path.Combine(IO.Path.GetDirectoryName(path), IO.Path.GetFileNameWithoutExtension(path))
-        Dim ex As String = IO.Path.GetExtension(path)
+        Dim extension As String = IO.Path.GetExtension(path)
         Do While IO.File.Exists(path)
             n += 1
-            path = stem & "_" & n & ex
+            path = stem & "_" & n & extension
         Loop
     End Sub
 
