@@ -145,7 +145,8 @@ Public Class Form4
                     flt &= ","
                 End If
             Case "Simple"
-                ' FFmpeg's own downmix through -ac 2
+                ' FFmpeg's own downmix, as -ac 2 does it, ahead of the filters
+                flt = "aformat=channel_layouts=stereo,"
             Case Else
                 flt = "pan=stereo|" & downmix_formula & ","
         End Select

@@ -112,7 +112,6 @@ Public Class AudioTests
     <InlineData("1", 3, "Sn_set", "RadioButton2", "Button3", "speechnorm=e=6.25:r=0.00001:l=1,")>
     <InlineData("1", 4, "Comp_set", "RadioButton2", "Button3", "compand=attacks=0:decays=0.1:points=-80/-80|-6/-6|20/-6:gain=0,")>
     <InlineData("1", 5, "CLN_set", "", "Button1", "cleverNorm")>
-    <InlineData("2", 2, "LN_set", "RadioButton1", "Button1", "loudnorm=I=-24.0:LRA=7.0:TP=-2.0,")>
     Public Sub Each_filter_is_chosen_in_its_dialog_and_the_stream_encoded_with_it(stream As String, box As Integer, dialog As String, radio As String, ok As String, af As String)
         Open_audio(stream)
         On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
@@ -123,12 +122,28 @@ Public Class AudioTests
                             End Sub}})
         Dialog_from_form4("Button7", "A_flt")
         Assert.Equal(af, Ui.Get(Function() My.Forms.Form4.af3))
-        ' The filter dialog shows the 5.1 stream's downmix as "Simple"
-        If stream = "2" Then Assert.Equal("Simple", Ui.Get(Function() My.Forms.Form4.Label17.Text))
         Dim out As String = Encode()
         Assert.Equal("stereo", Channels(out))
         ' cleverNorm raises the peak to 0 dB through its first pass
         If box = 5 Then Assert.InRange(Max_volume(out, "0:a"), -1, 0.1)
+    End Sub
+
+    ''' <summary>A 5.1 stream with sound in the centre and surround channels too: LoudNorm works on the stereo downmix.</summary>
+    <Fact>
+    Public Sub LoudNorm_on_a_5_1_stream_gives_the_stereo_the_loudness_chosen()
+        Dim tone As String = "0.5*sin(440*2*PI*t)"
+        Open_audio("1", Ui.Make_clip("audio_51.mkv", "-f lavfi -i testsrc=size=160x120:rate=10:duration=3 -f lavfi -i aevalsrc=" &
+                                     tone & "|" & tone & "|0.5*" & tone & "|0|0.3*" & tone & "|0.3*" & tone & ":c=5.1:d=3 -c:v mpeg4 -c:a ac3"))
+        On_dialogs(New Dictionary(Of String, Action(Of Form)) From {
+                   {"A_flt", Sub(f) Ctl(Of CheckBox)(f, "CheckBox2").Checked = True},
+                   {"LN_set", Sub(f) Ctl(Of Button)(f, "Button1").PerformClick()}})
+        Dialog_from_form4("Button7", "A_flt")
+        ' The filter dialog shows the 5.1 stream's downmix as "Simple"
+        Assert.Equal("Simple", Ui.Get(Function() My.Forms.Form4.Label17.Text))
+        Dim out As String = Encode()
+        Assert.Equal("stereo", Channels(out))
+        Dim log As String = Probe(out, "-af ebur128")
+        Assert.InRange(Val(log.Substring(log.LastIndexOf("I:") + 2)), -25, -23)
     End Sub
 
     <Fact>
